@@ -1,0 +1,53 @@
+Partial Class UserControl_DJELATNIK_TOUCH
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents btn_menu_SIFRA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_DODAJ_ARTIKAL As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_BRISI_SVE_STAVKE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_BRISI_STAVKU As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_KOL As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_POVRATAK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_ZAKLJUCAK_OPCIJE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_ZAKLJUCAK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_LADICA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_AKCIJE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_IZBORNIK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_LIST_UP As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_LIST_DOWN As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_KOL_MINUS As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_KOL_PLUS As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_SPLITTER_DOWN As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_menu_SPLITTER_UP As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents panel_back_1 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents panel_back_2 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents UltraGrid_Main_2 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents picbox_logo As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents Panel_DjelatnikVrijeme As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents lbl_Time As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_date As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_Djel_Static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_djelatnik As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_ObjektType As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_ObjektName As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_popust As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_licence_expire As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_bottom_right_2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_bottom_right_1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nap_posl_prostor_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nap_uredaj_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_certifikat_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_fiskalizacija_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nefiskal_racuni_info As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel_Iznos As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents lbl_pov_nak_static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_PDV_total As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_Price_BezPopusta As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_discount As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_napomena As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_pdv_static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_iznos_bez_popusta_static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_discount_stat As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_TotalPrice As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_pred_racun As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_pov_nak As Infragistics.Win.Misc.UltraLabel
+End Class

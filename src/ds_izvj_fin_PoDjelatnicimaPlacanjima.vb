@@ -1,0 +1,2 @@
+Partial Class ds_izvj_fin_PoDjelatnicimaPlacanjima
+End Class

@@ -1,0 +1,2 @@
+Partial Class ds_sklad_Lista_ZPC
+End Class

@@ -1,0 +1,2 @@
+Partial Class ds_sklad_ZPC
+End Class

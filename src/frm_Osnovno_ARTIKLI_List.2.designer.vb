@@ -1,0 +1,64 @@
+Partial Public Class frm_Osnovno_ARTIKLI_List
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_sortBy As System.Windows.Forms.Label
+    Friend WithEvents lbl_main As System.Windows.Forms.Label
+    Friend WithEvents PanelMain2 As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_Keyboard As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lab_F_options_2 As System.Windows.Forms.Label
+    Friend WithEvents lab_F_options_1 As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_PregledPodataka As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Tisak As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Brisi As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Izmjena As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Upis As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Redoslijed As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel_Buttons_UpDown As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Bottom_Buttons As System.Windows.Forms.Panel
+    Friend WithEvents lbl_stat2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_jmj As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_sifra As System.Windows.Forms.Label
+    Friend WithEvents lbl_name As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat7 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_PDV As System.Windows.Forms.Label
+    Friend WithEvents lbl_articleGroup As System.Windows.Forms.Label
+    Friend WithEvents lbl_price_vpc As System.Windows.Forms.Label
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents lbl_stat14 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat15 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat16 As System.Windows.Forms.Label
+    Friend WithEvents lbl_barcode As System.Windows.Forms.Label
+    Friend WithEvents lbl_artikal_aktivan As System.Windows.Forms.Label
+    Friend WithEvents lbl_opis As System.Windows.Forms.Label
+    Friend WithEvents picbox_barcode_empty As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintDialog2 As System.Windows.Forms.PrintDialog
+    Friend WithEvents Barcode_Artikal As TechnoRiver.BarcodeDeveloper.BarcodeControl
+    Friend WithEvents lbl_size_index As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat19 As System.Windows.Forms.Label
+    Friend WithEvents lbl_color_index As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat18 As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_Prikaz As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_stat23 As System.Windows.Forms.Label
+    Friend WithEvents lbl_price_3_mpc As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat22 As System.Windows.Forms.Label
+    Friend WithEvents lbl_price_2_mpc As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat21 As System.Windows.Forms.Label
+    Friend WithEvents lbl_price_mpc As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat26 As System.Windows.Forms.Label
+    Friend WithEvents lbl_povratna_naknada As System.Windows.Forms.Label
+    Friend WithEvents lbl_search_static As System.Windows.Forms.Label
+    Friend WithEvents Panel_Pretraga As System.Windows.Forms.Panel
+    Friend WithEvents lbl_search As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_SearchBarCode As Infragistics.Win.Misc.UltraButton
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_Service_Info_LICENCA_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_main As System.Windows.Forms.Label
+    Friend WithEvents lbl_activation_code As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_4_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_1_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_1_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_1_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_1_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_8 As System.Windows.Forms.Label
+    Friend WithEvents lbl_datum_registracije As System.Windows.Forms.Label
+    Friend WithEvents lbl_tip_objekta As System.Windows.Forms.Label
+    Friend WithEvents lbl_adresa_objekta_naziv As System.Windows.Forms.Label
+    Friend WithEvents lbl_postanski_broj_objekta As System.Windows.Forms.Label
+    Friend WithEvents lbl_naziv_objekta As System.Windows.Forms.Label
+    Friend WithEvents lbl_naziv_tvrtke As System.Windows.Forms.Label
+    Friend WithEvents lbl_adresa_tvrtke_naziv As System.Windows.Forms.Label
+    Friend WithEvents lbl_vlasnik As System.Windows.Forms.Label
+    Friend WithEvents lbl_postanski_broj_tvrtke As System.Windows.Forms.Label
+    Friend WithEvents lbl_tel As System.Windows.Forms.Label
+    Friend WithEvents lbl_oib As System.Windows.Forms.Label
+    Friend WithEvents lbl_fax As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_main_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_main_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_main_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_4_11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_calc_hardware_ID As System.Windows.Forms.Label
+    Friend WithEvents txt_tip_objekta As System.Windows.Forms.TextBox
+    Friend WithEvents txt_naziv_tvrtke As System.Windows.Forms.TextBox
+    Friend WithEvents txt_adresa_tvrtke_naziv As System.Windows.Forms.TextBox
+    Friend WithEvents txt_postanski_broj_tvrtke As System.Windows.Forms.TextBox
+    Friend WithEvents txt_vlasnik As System.Windows.Forms.TextBox
+    Friend WithEvents txt_oib As System.Windows.Forms.TextBox
+    Friend WithEvents txt_tel As System.Windows.Forms.TextBox
+    Friend WithEvents txt_fax As System.Windows.Forms.TextBox
+    Friend WithEvents txt_postanski_broj_objekta As System.Windows.Forms.TextBox
+    Friend WithEvents txt_adresa_objekta_naziv As System.Windows.Forms.TextBox
+    Friend WithEvents txt_naziv_objekta As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_main_hardware_ID As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_4_9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_4_10 As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_Tisak As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_admin_oib As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_9_2 As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_TestData As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_OnlineReg As Infragistics.Win.Misc.UltraButton
+End Class

@@ -1,0 +1,51 @@
+Partial Class frm_Service_Info_LICENCA_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt_skladiste As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_skladiste As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_3_7 As System.Windows.Forms.Label
+    Friend WithEvents txt_IBAN As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_IBAN As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2_10 As System.Windows.Forms.Label
+    Friend WithEvents txt_add_demo_licenca As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_stat_7_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_add_demo_licenca As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_main_7 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_9_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_admin_name As System.Windows.Forms.Label
+    Friend WithEvents lab_F_options As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_8_5 As System.Windows.Forms.Label
+    Friend WithEvents txt_napomena As System.Windows.Forms.TextBox
+    Friend WithEvents UltraButton_Izmjena As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_stat_9_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_lic_ID As System.Windows.Forms.Label
+    Friend WithEvents txt_adresa_objekta_broj As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_stat_1_5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_adresa_objekta_broj As System.Windows.Forms.Label
+    Friend WithEvents txt_mjesto_objekta As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_stat_1_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_mjesto_objekta As System.Windows.Forms.Label
+    Friend WithEvents txt_mjesto_tvrtke As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_stat_2_12 As System.Windows.Forms.Label
+    Friend WithEvents lbl_mjesto_tvrtke As System.Windows.Forms.Label
+    Friend WithEvents txt_adresa_tvrtke_broj As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_stat_2_11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_adresa_tvrtke_broj As System.Windows.Forms.Label
+    Friend WithEvents lbl_program_type As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_main_5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_korisnik_type As System.Windows.Forms.Label
+    Friend WithEvents txt_kontakt_osoba As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_kontakt_osoba As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_11_1 As System.Windows.Forms.Label
+    Friend WithEvents txt_kontakt_email As System.Windows.Forms.TextBox
+    Friend WithEvents txt_kontakt_mob As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_kontakt_email As System.Windows.Forms.Label
+    Friend WithEvents lbl_kontakt_mob As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_11_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_11_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_korisnik_type_int As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Keyboard As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txt_korisnik_type As System.Windows.Forms.TextBox
+End Class

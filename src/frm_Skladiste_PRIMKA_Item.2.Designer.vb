@@ -1,0 +1,62 @@
+Partial Class frm_Skladiste_PRIMKA_Item
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_F_opt_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_F_opt_1 As System.Windows.Forms.Label
+    Friend WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lbl_Stat_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_broj As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_dobavljac As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_7 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_8 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ukupno As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_pdv As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_napomena As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_datum As System.Windows.Forms.Label
+    Friend WithEvents lbl_datumKnjizenja As System.Windows.Forms.Label
+    Friend WithEvents lbl_Count_TOTAL As System.Windows.Forms.Label
+    Friend WithEvents lbl_main As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_datumDospijeca As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_sys_broj As System.Windows.Forms.Label
+    Friend WithEvents lbl_dobavljac_id As System.Windows.Forms.Label
+    Friend WithEvents UltraCalendarInfo1 As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo
+    Friend WithEvents lbl_Count_NETTO As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_12 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Count_PDV As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_13 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Stat_17 As System.Windows.Forms.Label
+    Friend WithEvents lbl_netto As System.Windows.Forms.Label
+    Friend WithEvents lbl_Count_Offset_TOTAL As System.Windows.Forms.Label
+    Friend WithEvents lbl_Count_Offset_PDV As System.Windows.Forms.Label
+    Friend WithEvents lbl_Count_Offset_NETTO As System.Windows.Forms.Label
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents PanelMain2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel_GridMain As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_PonistiPrimku As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_UpisStavke As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_KnjizenjePrimke As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_IzmjenaZaglavlja As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_BrisanjeStavke As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_IzmjenaStavke As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Tisak As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_DetaljiStavke As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel_Bottom_Buttons As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Buttons_UpDown As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_Prikaz As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Totals As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_storno_sys_broj As System.Windows.Forms.Label
+    Friend WithEvents lbl_storno_sign As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_Skladiste_PRIMKA_Stavka
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblStat_1_1 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_1_2 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_2_2 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_2_1 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_2_5 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_3_1 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_3_2 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_3_3 As System.Windows.Forms.Label
+    Friend WithEvents txt_nab_kolicina As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_artikal_naziv As System.Windows.Forms.Label
+    Friend WithEvents lbl_artikal_JMJ As System.Windows.Forms.Label
+    Friend WithEvents txt_nab_pdv_grupa As System.Windows.Forms.TextBox
+    Friend WithEvents txt_nab_rabat As System.Windows.Forms.TextBox
+    Friend WithEvents txt_tot_osnovica As System.Windows.Forms.TextBox
+    Friend WithEvents txt_tot_ukupno As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_nab_kolicina As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_pdv_grupa As System.Windows.Forms.Label
+    Friend WithEvents lbl_tot_osnovica As System.Windows.Forms.Label
+    Friend WithEvents lbl_tot_pdv As System.Windows.Forms.Label
+    Friend WithEvents lbl_tot_ukupno As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_rabat As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Artikal As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_Ukupno As System.Windows.Forms.GroupBox
+    Friend WithEvents lblStat_1_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_artikal_grupa As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_pdv_ID As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_pdv_postotak As System.Windows.Forms.Label
+    Friend WithEvents lbl_F_options_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_F_options_2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Nabava As System.Windows.Forms.GroupBox
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Keyboard As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_OK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_nab_PDV_Clear As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_nab_PDV_Select As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblStat_2_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_osnovna_VPC As System.Windows.Forms.Label
+    Friend WithEvents txt_nab_zavisni_trosak As System.Windows.Forms.TextBox
+    Friend WithEvents lblStat_2_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_zavisni_trosak As System.Windows.Forms.Label
+    Friend WithEvents txt_nab_VPC As System.Windows.Forms.TextBox
+    Friend WithEvents lblStat_2_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_VPC As System.Windows.Forms.Label
+    Friend WithEvents lblStat_2_7 As System.Windows.Forms.Label
+    Friend WithEvents lbl_nab_MPC As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Kalkulacija As System.Windows.Forms.GroupBox
+    Friend WithEvents lblStat_4_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_kalk_pdv_grupa As System.Windows.Forms.Label
+End Class
