@@ -74,6 +74,7 @@ Public Module mod_STARTUP
             ' The thread defaults make threads started later use the same formats.
             CultureInfo.DefaultThreadCurrentCulture = Application.CurrentCulture
             CultureInfo.DefaultThreadCurrentUICulture = Application.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = Application.CurrentCulture
 
 
             'obriši package update pripreme ako postoji na disku (ovo je mehanizam sa verzije 5.0.1.0 koji je sada obsolete - radi review svih config datoteka pred izlazak nove verzije)
