@@ -2,24 +2,11 @@ Option Strict Off
 Option Explicit On
 
 Imports BluePOSM
-Namespace Global.ElveRen
 Partial Public Class ds_sklad_Inventura
     Inherits Global.System.Data.DataSet
     
     Partial Public Class dt_Rekap_Poreza_NABAVA_VisakDataTable
         Inherits Global.System.Data.TypedTableBase(Of dt_Rekap_Poreza_NABAVA_VisakRow)
-        
-        Private columnis_pdv_id_fk As Global.System.Data.DataColumn
-        
-        Private columngpdv_name As Global.System.Data.DataColumn
-        
-        Private columngpdv_postotak As Global.System.Data.DataColumn
-        
-        Private columnOSNOVICA As Global.System.Data.DataColumn
-        
-        Private columnPDV As Global.System.Data.DataColumn
-        
-        Private columnTOTAL As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -92,18 +79,6 @@ Partial Public Class ds_sklad_Inventura
                 Return CType(Me.Rows(index),dt_Rekap_Poreza_NABAVA_VisakRow)
             End Get
         End Property
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event dt_Rekap_Poreza_NABAVA_VisakRowChanging As dt_Rekap_Poreza_NABAVA_VisakRowChangeEventHandler
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event dt_Rekap_Poreza_NABAVA_VisakRowChanged As dt_Rekap_Poreza_NABAVA_VisakRowChangeEventHandler
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event dt_Rekap_Poreza_NABAVA_VisakRowDeleting As dt_Rekap_Poreza_NABAVA_VisakRowChangeEventHandler
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event dt_Rekap_Poreza_NABAVA_VisakRowDeleted As dt_Rekap_Poreza_NABAVA_VisakRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -290,18 +265,6 @@ Partial Public Class ds_sklad_Inventura
     Partial Public Class dt_Rekap_Poreza_ZADUZENJE_VisakDataTable
         Inherits Global.System.Data.TypedTableBase(Of dt_Rekap_Poreza_ZADUZENJE_VisakRow)
         
-        Private columnis_pdv_id_fk As Global.System.Data.DataColumn
-        
-        Private columngpdv_name As Global.System.Data.DataColumn
-        
-        Private columngpdv_postotak As Global.System.Data.DataColumn
-        
-        Private columnOSNOVICA As Global.System.Data.DataColumn
-        
-        Private columnPDV As Global.System.Data.DataColumn
-        
-        Private columnTOTAL As Global.System.Data.DataColumn
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
@@ -397,4 +360,3 @@ Partial Public Class ds_sklad_Inventura
     End Class
     
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports BluePOSM
-Namespace Global.ElveRen
 Partial Public Class frm_Izvj_Fin_DETALJNO
     Inherits System.Windows.Forms.Form
 
@@ -9,14 +8,6 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
 
     '************************************************************************
     '** Measures
-    Private v_NR_TOTAL_LENGTH As Integer
-    ''' <summary>
-    ''' These widths must be set before DisplayResult_FINANC_PO_KASAMA runs, since every padded
-    ''' column uses them.
-    ''' </summary>
-    Private v_NR_HALF_LENGTH As Integer
-    Private v_NR_COL3_1_LENGTH As Integer
-    Private v_NR_COL3_3_LENGTH As Integer
     '************************************************************************
     '** Povrat sa ostalih klasa
 
@@ -136,4 +127,3 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
 
 
 End Class
-End Namespace

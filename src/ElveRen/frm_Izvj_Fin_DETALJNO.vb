@@ -7,53 +7,9 @@ Imports System.Drawing.Drawing2D
 Imports Infragistics.Win.UltraWinChart
 Imports System.Math
 
-Namespace Global.ElveRen
 Partial Public Class frm_Izvj_Fin_DETALJNO
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Selects whether the chart is drawn as a pie or a bar chart.
-    ''' </summary>
-    Private enum_ChartTypeDisplay As Enum_ChartType
-    ''' <summary>
-    ''' Selects which of the six report objects below is current. Only the matching object is read,
-    ''' and the others may still hold objects from earlier calls.
-    ''' </summary>
-    Private enum_FinRepData As Enum_FinReport_Data
-    Private Cur_LabelSize As Integer
-
-    ''' <summary>
-    ''' Set by the SetData_* methods. Only the one matching enum_FinRepData is used when displaying.
-    ''' </summary>
-    Public varCurrentObj_Fin_Po_Grupama_Artikala As cls_izvj_Fin_GRUPE_ARTIKALA
-    Public varCurrentObj_Fin_Po_Kasama As cls_izvj_Fin_KASE
-
-    Public varCurrentObj_Fin_Po_Djelatnicima As cls_izvj_Fin_DJELATNICI
-    Public varCurrentObj_Fin_Po_Vrstama_Placanja As cls_izvj_Fin_VRSTE_PLACANJA
-    Public varCurrentObj_Fin_Po_Vrstama_Placanja_Porezi As cls_izvj_Fin_VRSTE_PLACANJA_POREZI
-    Public varCurrentObj_Fin_Po_Kategorijama_Porezi As cls_izvj_Fin_KATEGORIJE_POREZI
-
-    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Tisak As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents rtxt As System.Windows.Forms.RichTextBox
-    Friend WithEvents lab_F_options As System.Windows.Forms.Label
-    Private WithEvents UltraChart_Main As Infragistics.Win.UltraWinChart.UltraChart
-    Friend WithEvents Panel_Bottom_Buttons As System.Windows.Forms.Panel
-    Friend WithEvents btn_graf_labels As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents btn_graf_type As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents lbl_period As System.Windows.Forms.Label
-    Friend WithEvents lbl_main As System.Windows.Forms.Label
-    Friend WithEvents lbl_stanje_gotovine As System.Windows.Forms.Label
-    Friend WithEvents lbl_dnevni_polog As System.Windows.Forms.Label
-    Friend WithEvents lbl_ukupno As System.Windows.Forms.Label
-    Friend WithEvents lbl_pov_nak As System.Windows.Forms.Label
-    Friend WithEvents lbl_pdv As System.Windows.Forms.Label
-    Friend WithEvents lbl_osnovica As System.Windows.Forms.Label
-    Friend WithEvents lbl_zavrsni_racun As System.Windows.Forms.Label
-    Friend WithEvents lbl_pocetni_racun As System.Windows.Forms.Label
-    Friend WithEvents lbl_uk_broj_racuna As System.Windows.Forms.Label
 
     ''' <summary>
     ''' Shows the report for whichever kind the most recent SetData_* call selected.
@@ -413,4 +369,3 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
 
 
 End Class
-End Namespace

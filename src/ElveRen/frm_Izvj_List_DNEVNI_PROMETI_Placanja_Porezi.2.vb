@@ -2,7 +2,6 @@ Imports BluePOSM
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 
-Namespace Global.ElveRen
 Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
     Inherits System.Windows.Forms.Form
 
@@ -252,4 +251,3 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
     End Sub
 
 End Class
-End Namespace

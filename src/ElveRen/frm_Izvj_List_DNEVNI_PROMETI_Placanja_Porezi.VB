@@ -3,58 +3,12 @@ Option Strict On
 Imports BluePOSM
 Imports System.Drawing.Printing
 
-Imports ElveRen.mod_STARTUP
-Imports ElveRen.mod_LANGUAGES
+Imports BluePOSM.mod_STARTUP
+Imports BluePOSM.mod_LANGUAGE
 
-Imports ElveRen.RtlHistoryAction_PROMET
-Imports ElveRen.RtlHistoryAction_KNJIGA_ULAZNA_IZLAZNA
-Imports ElveRen.RtlHistoryAction_POREZI
-
-
-Namespace Global.ElveRen
 Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Panel_Bottom_Buttons As System.Windows.Forms.Panel
-    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Tisak As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_PrikazZaglavlja As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Text As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_CurItem As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_RightAll As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Minus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_LeftAll As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Minus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Left As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Right As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Plus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Plus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_All As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents lab_F_options_2 As System.Windows.Forms.Label
-    Friend WithEvents lab_F_options_1 As System.Windows.Forms.Label
-    Friend WithEvents lbl_POVRATNA_NAKNADA As System.Windows.Forms.Label
-    Friend WithEvents lbl_stat_10 As System.Windows.Forms.Label
-    Friend WithEvents SplitContainerMain As System.Windows.Forms.SplitContainer
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents UltraChart_Main As Infragistics.Win.UltraWinChart.UltraChart
-    Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents PanelGrid As System.Windows.Forms.Panel
-    Friend WithEvents Panel_Buttons_UpDown As System.Windows.Forms.Panel
-    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
-    Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents lbl_stat_9 As System.Windows.Forms.Label
-    Friend WithEvents lbl_total As System.Windows.Forms.Label
-    Friend WithEvents lbl_OSNOVICA As System.Windows.Forms.Label
-    Friend WithEvents lbl_period As System.Windows.Forms.Label
-    Friend WithEvents lbl_main As System.Windows.Forms.Label
-    Friend WithEvents lbl_PDV As System.Windows.Forms.Label
-    Friend WithEvents lbl_stat_7 As System.Windows.Forms.Label
-    Friend WithEvents lbl_stat_6 As System.Windows.Forms.Label
-    Friend WithEvents lab_F_options_3 As System.Windows.Forms.Label
 
     Sub New()
 
@@ -69,7 +23,7 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
             Call DisplayGraphAndList()
 
             'FORM BORDER FIXED !
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
@@ -145,4 +99,3 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
 
 
 End Class
-End Namespace

@@ -1,48 +1,7 @@
 Imports BluePOSM
-Namespace Global.ElveRen
 Partial Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents lbl_Stat6 As System.Windows.Forms.Label
-    Friend WithEvents lbl_TOTAL_KOLICINA As System.Windows.Forms.Label
-    Friend WithEvents lbl_Stat5 As System.Windows.Forms.Label
-    Friend WithEvents lbl_POVRATNA_NAKNADA As System.Windows.Forms.Label
-    Friend WithEvents lbl_Stat4 As System.Windows.Forms.Label
-    Friend WithEvents lbl_osnovica As System.Windows.Forms.Label
-    Friend WithEvents lbl_Stat2 As System.Windows.Forms.Label
-    Friend WithEvents lbl_period As System.Windows.Forms.Label
-    Friend WithEvents lbl_Stat3 As System.Windows.Forms.Label
-    Friend WithEvents lbl_main As System.Windows.Forms.Label
-    Friend WithEvents lbl_TOTAL As System.Windows.Forms.Label
-    Friend WithEvents lab_F_options_3 As System.Windows.Forms.Label
-    Friend WithEvents lbl_PDV As System.Windows.Forms.Label
-    Friend WithEvents lab_F_options_2 As System.Windows.Forms.Label
-    Friend WithEvents SplitContainerMain As System.Windows.Forms.SplitContainer
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Private WithEvents UltraChart_Main As Infragistics.Win.UltraWinChart.UltraChart
-    Friend WithEvents PanelGrid As System.Windows.Forms.Panel
-    Friend WithEvents Panel_Buttons_UpDown As System.Windows.Forms.Panel
-    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
-    Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents Panel_Bottom_Buttons As System.Windows.Forms.Panel
-    Friend WithEvents UltraButton_Graf As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Text As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_RightAll As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Minus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_LeftAll As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Left As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Right As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_Plus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Graf_All As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_PrikazZaglavlja As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Minus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Tisak As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Plus As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents lab_F_options_1 As System.Windows.Forms.Label
 
 #Region " Windows Form Designer generated code "
     Public Sub New()
@@ -57,7 +16,7 @@ Partial Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
             DisplayGraphAndList()
             ' With the toolbar setting on, the form gets a fixed single border; otherwise it has
             ' no border at all.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else : Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             End If
@@ -104,4 +63,3 @@ Partial Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
 
 #End Region
 End Class
-End Namespace

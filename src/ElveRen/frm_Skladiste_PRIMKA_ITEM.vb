@@ -5,25 +5,9 @@ Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 
 
-Namespace Global.ElveRen
 Partial Public Class frm_Skladiste_PRIMKA_Item
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents UltraButton_PonistiPrimku As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_UpisStavke As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_KnjizenjePrimke As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_IzmjenaZaglavlja As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_BrisanjeStavke As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_IzmjenaStavke As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_DetaljiStavke As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents Panel_Bottom_Buttons As System.Windows.Forms.Panel
-    Friend WithEvents UltraButton_Prikaz As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Totals As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents UltraButton_Redoslijed As Infragistics.Win.Misc.UltraButton
-
-    Dim var_ListView_Index As Int32
 
     Private Sub Panel_Bottom_Buttons_Resize_EDIT()
         Try
@@ -201,4 +185,3 @@ Partial Public Class frm_Skladiste_PRIMKA_Item
 
 
 End Class
-End Namespace

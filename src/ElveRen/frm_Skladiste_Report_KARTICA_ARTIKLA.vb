@@ -1,12 +1,8 @@
 Imports BluePOSM
 Imports Infragistics.Win.UltraWinGrid
-Namespace Global.ElveRen
 Partial Public Class frm_Skladiste_Report_KARTICA_ARTIKLA
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents UltraButton_Detalji_Dokumenta As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents gbox_saldo As System.Windows.Forms.GroupBox
-    Friend WithEvents UltraButton_UrediDokument As Infragistics.Win.Misc.UltraButton
 
     ''' <summary>
     ''' Styling runs before texts and layout, and all of them run after InitializeComponent, because
@@ -26,7 +22,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_ARTIKLA
 
             ' The toolbar setting decides whether the window keeps a fixed single border or has
             ' none.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
@@ -410,4 +406,3 @@ Partial Public Class frm_Skladiste_Report_KARTICA_ARTIKLA
     End Sub
 #End Region
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports BluePOSM
-Namespace Global.ElveRen
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frm_Skladiste_Servis_ZPC_ZA_ARTIKAL
     Inherits System.Windows.Forms.Form
@@ -371,4 +370,3 @@ Partial Class frm_Skladiste_Servis_ZPC_ZA_ARTIKAL
     Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
     Friend WithEvents UltraButton_ZPC_Detalji As Infragistics.Win.Misc.UltraButton
 End Class
-End Namespace

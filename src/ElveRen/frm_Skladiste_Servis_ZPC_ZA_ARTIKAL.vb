@@ -1,7 +1,6 @@
 Option Explicit On
 Imports BluePOSM
 Imports System.Data.SqlClient
-Namespace Global.ElveRen
 Partial Public Class frm_Skladiste_Servis_ZPC_ZA_ARTIKAL
 
     'Current Object
@@ -631,4 +630,3 @@ Partial Public Class frm_Skladiste_Servis_ZPC_ZA_ARTIKAL
     End Sub
 
 End Class
-End Namespace

@@ -8,20 +8,8 @@ Imports Infragistics.Win.UltraWinToolbars
 
 Imports Microsoft.Reporting.WinForms
 
-Namespace Global.ElveRen
 Partial Public Class frm_Skladiste_Report_SKLADISTE_DETALJNO
     Inherits Form
-
-    Public var_CurrentObj As cls_sklad_REPORT_Stanje_Detaljno
-
-    Private enum_FrmListView As mod_CONSTANTS.Enum_FormListView
-    Private enum_ChartDisplay As mod_CONSTANTS.Enum_ChartView
-
-
-    Private FILTER_OPTIONS_dtable As DataTable
-
-    Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
-    Private WithEvents UltraChart_Main As Infragistics.Win.UltraWinChart.UltraChart
 
 
     Public Sub StartOption_REDOSLIJED()
@@ -336,4 +324,3 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_DETALJNO
     End Sub
 
 End Class
-End Namespace

@@ -1,5 +1,4 @@
 Imports BluePOSM
-Namespace Global.ElveRen
 Public Module mod_OBJECT_TO_OBJECT
     ''' <summary>
     ''' Builds a new quote from an invoice. Header fields and lines are copied, the date is now, and
@@ -938,4 +937,3 @@ Public Module mod_OBJECT_TO_OBJECT
     End Function
     '
 End Module
-End Namespace

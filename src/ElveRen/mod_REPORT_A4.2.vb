@@ -1,7 +1,6 @@
 Imports BluePOSM
 Imports Microsoft.Reporting.WinForms
 
-Namespace Global.ElveRen
 Partial Module mod_REPORT_A4
 
 #Region "SKLADISTE"
@@ -396,4 +395,3 @@ Partial Module mod_REPORT_A4
 #End Region
 
 End Module
-End Namespace

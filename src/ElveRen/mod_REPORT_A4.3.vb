@@ -6,7 +6,6 @@ Imports Microsoft.Reporting.WinForms
 Imports System.Collections.Generic
 Imports System.Drawing.Printing
 
-Namespace Global.ElveRen
 Partial Module mod_REPORT_A4
 
     ''' <summary>
@@ -204,4 +203,3 @@ Partial Module mod_REPORT_A4
     End Sub
 
 End Module
-End Namespace

@@ -7,11 +7,8 @@ Imports System.ComponentModel
 Imports Gma.QrCodeNet.Encoding.Windows.Forms
 Imports Gma.QrCodeNet.Encoding
 Imports System.Drawing
-Namespace Global.ElveRen
 Partial Module mod_REPORT_A4
 
-    Private ReportPath_ProjectName As String
-    Public var_Print_SYSTEM_NAME As String
 
 #Region "REPORT_CREATE - Izvjestaji"
 
@@ -204,4 +201,3 @@ Partial Module mod_REPORT_A4
 #End Region
 
 End Module
-End Namespace
