@@ -5,7 +5,7 @@ Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
 
 ''' <summary>
-''' Renders a LocalReport to in-memory EMF page images and prints them. The page streams are closed
+''' Renders a LocalReport to in-memory PNG page images and prints them. The page streams are closed
 ''' at the end of each PrintReport call.
 ''' </summary>
 Public Class cls_print_REPORT_A4
@@ -94,9 +94,9 @@ Public Class cls_print_REPORT_A4
   Private Sub Export(ByVal report As LocalReport)
 
 
-    ' EMF output gives one metafile per page on an 8.5 by 11 inch page with these margins.
+    ' PNG output gives one image per page on an 8.5 by 11 inch page with these margins.
     Dim deviceInfo As String = "<DeviceInfo>" & _
-                               "  <OutputFormat>EMF</OutputFormat>" & _
+                               "  <OutputFormat>PNG</OutputFormat>" & _
                                "  <PageWidth>8.5in</PageWidth>" & _
                                "  <PageHeight>11in</PageHeight>" & _
                                "  <MarginTop>0.1in</MarginTop>" & _
@@ -108,13 +108,13 @@ Public Class cls_print_REPORT_A4
     m_streams = New List(Of Stream)()
     report.Render("Image", deviceInfo, AddressOf CreateStream, warnings)
     For Each stream As Stream In m_streams
-      ' Rewound so each Metafile reads its page from the start.
+      ' Rewound so each page image reads from the start.
       stream.Position = 0
     Next
   End Sub
 
   Private Sub PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
-    Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
+    Dim pageImage As Image = Image.FromStream(m_streams(m_currentPageIndex))
     ' The image is stretched to the full page bounds, not the printable margins.
     ev.Graphics.DrawImage(pageImage, ev.PageBounds)
     m_currentPageIndex += 1
