@@ -455,5 +455,16 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
 
     End Sub
 
+    ''' <summary>
+    ''' The article buttons' panel takes the skin's TouchArtikli_Panel_BackColor.
+    ''' </summary>
+    Private Sub temp_SET_GUI_UC_PANEL_TOUCH_ARTIKLI(ByRef inObj As Panel)
+        Try
+            inObj.BackColor = ObjSkin_UC.TouchArtikli_Panel_BackColor
+        Catch ex As Exception
+            mod_log_ErrorFileWrite("2501119770090" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
 
 End Class

@@ -345,4 +345,301 @@ Partial Public Class ds_izvj_fin_PoKategorijamaArtikala
         
     End Class
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub dt_izvj_fin_rek_poreza_ROBARowChangeEventHandler(ByVal sender As Object, ByVal e As dt_izvj_fin_rek_poreza_ROBARowChangeEvent)
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class dt_izvj_fin_rek_poreza_ROBARow
+        Inherits Global.System.Data.DataRow
+        
+        Private tabledt_izvj_fin_rek_poreza_ROBA As dt_izvj_fin_rek_poreza_ROBADataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabledt_izvj_fin_rek_poreza_ROBA = CType(Me.Table,dt_izvj_fin_rek_poreza_ROBADataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property TOTAL() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.TOTALColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'TOTAL' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.TOTALColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property OSNOVICA() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.OSNOVICAColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'OSNOVICA' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.OSNOVICAColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PDV() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.PDVColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PDV' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.PDVColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property gpdv_name() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_nameColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'gpdv_name' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_nameColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property gpdv_postotak() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_postotakColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'gpdv_postotak' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_postotakColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property gpdv_id_fk() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_id_fkColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'gpdv_id_fk' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_id_fkColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property POV_NAK() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.POV_NAKColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'POV_NAK' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.POV_NAKColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ar_kat_id_fk() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.ar_kat_id_fkColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ar_kat_id_fk' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.ar_kat_id_fkColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property KATEGORIJA_ARTIKALA() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.KATEGORIJA_ARTIKALAColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'KATEGORIJA_ARTIKALA' in table 'dt_izvj_fin_rek_poreza_ROBA' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.KATEGORIJA_ARTIKALAColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsTOTALNull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.TOTALColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetTOTALNull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.TOTALColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOSNOVICANull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.OSNOVICAColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOSNOVICANull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.OSNOVICAColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPDVNull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.PDVColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPDVNull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.PDVColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isgpdv_nameNull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_nameColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setgpdv_nameNull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_nameColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isgpdv_postotakNull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_postotakColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setgpdv_postotakNull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_postotakColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isgpdv_id_fkNull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_id_fkColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setgpdv_id_fkNull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.gpdv_id_fkColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPOV_NAKNull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.POV_NAKColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPOV_NAKNull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.POV_NAKColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isar_kat_id_fkNull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.ar_kat_id_fkColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setar_kat_id_fkNull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.ar_kat_id_fkColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsKATEGORIJA_ARTIKALANull() As Boolean
+            Return Me.IsNull(Me.tabledt_izvj_fin_rek_poreza_ROBA.KATEGORIJA_ARTIKALAColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetKATEGORIJA_ARTIKALANull()
+            Me(Me.tabledt_izvj_fin_rek_poreza_ROBA.KATEGORIJA_ARTIKALAColumn) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class dt_izvj_fin_rek_poreza_ROBARowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As dt_izvj_fin_rek_poreza_ROBARow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As dt_izvj_fin_rek_poreza_ROBARow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As dt_izvj_fin_rek_poreza_ROBARow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
 End Class

@@ -318,4 +318,220 @@ Partial Public Class ds_sklad_Inventura
         
     End Class
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub dt_Rekap_Poreza_NABAVA_ManjakRowChangeEventHandler(ByVal sender As Object, ByVal e As dt_Rekap_Poreza_NABAVA_ManjakRowChangeEvent)
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class dt_Rekap_Poreza_NABAVA_ManjakRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tabledt_Rekap_Poreza_NABAVA_Manjak As dt_Rekap_Poreza_NABAVA_ManjakDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabledt_Rekap_Poreza_NABAVA_Manjak = CType(Me.Table,dt_Rekap_Poreza_NABAVA_ManjakDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property is_pdv_id_fk() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.is_pdv_id_fkColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'is_pdv_id_fk' in table 'dt_Rekap_Poreza_NABAVA_Manjak' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.is_pdv_id_fkColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property gpdv_name() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_nameColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'gpdv_name' in table 'dt_Rekap_Poreza_NABAVA_Manjak' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_nameColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property gpdv_postotak() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_postotakColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'gpdv_postotak' in table 'dt_Rekap_Poreza_NABAVA_Manjak' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_postotakColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property OSNOVICA() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.OSNOVICAColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'OSNOVICA' in table 'dt_Rekap_Poreza_NABAVA_Manjak' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.OSNOVICAColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PDV() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.PDVColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PDV' in table 'dt_Rekap_Poreza_NABAVA_Manjak' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.PDVColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property TOTAL() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.TOTALColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'TOTAL' in table 'dt_Rekap_Poreza_NABAVA_Manjak' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.TOTALColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isis_pdv_id_fkNull() As Boolean
+            Return Me.IsNull(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.is_pdv_id_fkColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setis_pdv_id_fkNull()
+            Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.is_pdv_id_fkColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isgpdv_nameNull() As Boolean
+            Return Me.IsNull(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_nameColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setgpdv_nameNull()
+            Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_nameColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isgpdv_postotakNull() As Boolean
+            Return Me.IsNull(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_postotakColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setgpdv_postotakNull()
+            Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.gpdv_postotakColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOSNOVICANull() As Boolean
+            Return Me.IsNull(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.OSNOVICAColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOSNOVICANull()
+            Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.OSNOVICAColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPDVNull() As Boolean
+            Return Me.IsNull(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.PDVColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPDVNull()
+            Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.PDVColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsTOTALNull() As Boolean
+            Return Me.IsNull(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.TOTALColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetTOTALNull()
+            Me(Me.tabledt_Rekap_Poreza_NABAVA_Manjak.TOTALColumn) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class dt_Rekap_Poreza_NABAVA_ManjakRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As dt_Rekap_Poreza_NABAVA_ManjakRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As dt_Rekap_Poreza_NABAVA_ManjakRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As dt_Rekap_Poreza_NABAVA_ManjakRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
 End Class

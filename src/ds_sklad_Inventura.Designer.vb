@@ -4,6 +4,66 @@ Partial Public Class ds_sklad_Inventura
     Partial Public Class dt_sklad_InventuraDataTable
         Inherits Global.System.Data.TypedTableBase(Of dt_sklad_InventuraRow)
         
+        Private columnis_id_pk As Global.System.Data.DataColumn
+        
+        Private columnis_iz_id_fk As Global.System.Data.DataColumn
+        
+        Private columnis_ar_id_fk As Global.System.Data.DataColumn
+        
+        Private columnar_sifra As Global.System.Data.DataColumn
+        
+        Private columnar_naziv As Global.System.Data.DataColumn
+        
+        Private columnar_jmj As Global.System.Data.DataColumn
+        
+        Private columnga_name As Global.System.Data.DataColumn
+        
+        Private columnis_kol_blagajna As Global.System.Data.DataColumn
+        
+        Private columnis_kol_zatecena As Global.System.Data.DataColumn
+        
+        Private columnis_kol_razlika As Global.System.Data.DataColumn
+        
+        Private columnis_pros_nab_vpc As Global.System.Data.DataColumn
+        
+        Private columnis_vpc As Global.System.Data.DataColumn
+        
+        Private columnis_pdv_id_fk As Global.System.Data.DataColumn
+        
+        Private columngpdv_name As Global.System.Data.DataColumn
+        
+        Private columnis_mpc As Global.System.Data.DataColumn
+        
+        Private columnis_tot_pros_nab_vpc As Global.System.Data.DataColumn
+        
+        Private columnis_tot_osnovica As Global.System.Data.DataColumn
+        
+        Private columnis_tot_pdv As Global.System.Data.DataColumn
+        
+        Private columnis_tot_ukupno As Global.System.Data.DataColumn
+        
+        Private columnis_pov_naknada As Global.System.Data.DataColumn
+        
+        Private columnis_tot_pov_naknada As Global.System.Data.DataColumn
+        
+        Private columnis_zat_osnovica As Global.System.Data.DataColumn
+        
+        Private columnis_zat_pdv As Global.System.Data.DataColumn
+        
+        Private columnis_zat_ukupno As Global.System.Data.DataColumn
+        
+        Private columnis_zat_pov_naknada As Global.System.Data.DataColumn
+        
+        Private columnis_zat_tot_pros_nab_vpc As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property is_id_pkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnis_id_pk
+            End Get
+        End Property
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property is_iz_id_fkColumn() As Global.System.Data.DataColumn
@@ -431,4 +491,42 @@ Partial Public Class ds_sklad_Inventura
         
     End Class
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub dt_sklad_InventuraRowChangeEventHandler(ByVal sender As Object, ByVal e As dt_sklad_InventuraRowChangeEvent)
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class dt_sklad_InventuraRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As dt_sklad_InventuraRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As dt_sklad_InventuraRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As dt_sklad_InventuraRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
 End Class

@@ -288,4 +288,139 @@ Partial Public Class ds_sklad_Primka_calvatec
         
     End Class
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub dt_sklad_Primka_RekapPoreza_ZADUZENJERowChangeEventHandler(ByVal sender As Object, ByVal e As dt_sklad_Primka_RekapPoreza_ZADUZENJERowChangeEvent)
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class dt_sklad_Primka_RekapPoreza_ZADUZENJERow
+        Inherits Global.System.Data.DataRow
+        
+        Private tabledt_sklad_Primka_RekapPoreza_ZADUZENJE As dt_sklad_Primka_RekapPoreza_ZADUZENJEDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE = CType(Me.Table,dt_sklad_Primka_RekapPoreza_ZADUZENJEDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property gpdv_name() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.gpdv_nameColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'gpdv_name' in table 'dt_sklad_Primka_RekapPoreza_ZADUZENJE' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.gpdv_nameColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property OSNOVICA() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.OSNOVICAColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'OSNOVICA' in table 'dt_sklad_Primka_RekapPoreza_ZADUZENJE' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.OSNOVICAColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PDV() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.PDVColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PDV' in table 'dt_sklad_Primka_RekapPoreza_ZADUZENJE' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.PDVColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isgpdv_nameNull() As Boolean
+            Return Me.IsNull(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.gpdv_nameColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setgpdv_nameNull()
+            Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.gpdv_nameColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOSNOVICANull() As Boolean
+            Return Me.IsNull(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.OSNOVICAColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOSNOVICANull()
+            Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.OSNOVICAColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPDVNull() As Boolean
+            Return Me.IsNull(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.PDVColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPDVNull()
+            Me(Me.tabledt_sklad_Primka_RekapPoreza_ZADUZENJE.PDVColumn) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class dt_sklad_Primka_RekapPoreza_ZADUZENJERowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As dt_sklad_Primka_RekapPoreza_ZADUZENJERow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As dt_sklad_Primka_RekapPoreza_ZADUZENJERow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As dt_sklad_Primka_RekapPoreza_ZADUZENJERow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
 End Class

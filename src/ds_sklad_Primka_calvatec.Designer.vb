@@ -4,6 +4,296 @@ Partial Public Class ds_sklad_Primka_calvatec
     Partial Public Class dt_sklad_PrimkaDataTable
         Inherits Global.System.Data.TypedTableBase(Of dt_sklad_PrimkaRow)
         
+        Private columnps_id_pk As Global.System.Data.DataColumn
+        
+        Private columnps_pr_id_fk As Global.System.Data.DataColumn
+        
+        Private columnps_ar_id_fk As Global.System.Data.DataColumn
+        
+        Private columnps_ar_kolicina As Global.System.Data.DataColumn
+        
+        Private columnps_ar_cijena_vpc_osn As Global.System.Data.DataColumn
+        
+        Private columnps_ar_rabat As Global.System.Data.DataColumn
+        
+        Private columnps_ar_cijena_vpc As Global.System.Data.DataColumn
+        
+        Private columnps_ar_pdv_id_fk As Global.System.Data.DataColumn
+        
+        Private columnps_ar_cijena_mpc As Global.System.Data.DataColumn
+        
+        Private columnps_ar_zavisni_trosak_vpc As Global.System.Data.DataColumn
+        
+        Private columnps_tot_osnovica As Global.System.Data.DataColumn
+        
+        Private columnps_tot_pdv As Global.System.Data.DataColumn
+        
+        Private columnps_tot_ukupno As Global.System.Data.DataColumn
+        
+        Private columnps_old_vpc As Global.System.Data.DataColumn
+        
+        Private columnps_old_pdv_id_fk As Global.System.Data.DataColumn
+        
+        Private columnps_old_mpc As Global.System.Data.DataColumn
+        
+        Private columnps_calc_marza As Global.System.Data.DataColumn
+        
+        Private columnps_calc_vpc As Global.System.Data.DataColumn
+        
+        Private columnps_calc_pdv_id_fk As Global.System.Data.DataColumn
+        
+        Private columnps_calc_mpc As Global.System.Data.DataColumn
+        
+        Private columnps_zaduzenje_vpc As Global.System.Data.DataColumn
+        
+        Private columnps_zaduzenje_pdv As Global.System.Data.DataColumn
+        
+        Private columnps_zaduzenje_mpc As Global.System.Data.DataColumn
+        
+        Private columnar_sifra As Global.System.Data.DataColumn
+        
+        Private columnar_naziv As Global.System.Data.DataColumn
+        
+        Private columnar_jmj As Global.System.Data.DataColumn
+        
+        Private columnar_grupa_fk As Global.System.Data.DataColumn
+        
+        Private columnga_name As Global.System.Data.DataColumn
+        
+        Private columngpdv_name As Global.System.Data.DataColumn
+        
+        Private columngpdv_postotak As Global.System.Data.DataColumn
+        
+        Private columngpdv_calc_name As Global.System.Data.DataColumn
+        
+        Private columngpdv_calc_postotak As Global.System.Data.DataColumn
+        
+        Private columngpdv_old_name As Global.System.Data.DataColumn
+        
+        Private columngpdv_old_postotak As Global.System.Data.DataColumn
+        
+        Private columnps_pov_naknada As Global.System.Data.DataColumn
+        
+        Private columnps_tot_pov_naknada As Global.System.Data.DataColumn
+        
+        Private columnmarza_postotak As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_id_pkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_id_pk
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_pr_id_fkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_pr_id_fk
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_id_fkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_id_fk
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_kolicinaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_kolicina
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_cijena_vpc_osnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_cijena_vpc_osn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_rabatColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_rabat
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_cijena_vpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_cijena_vpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_pdv_id_fkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_pdv_id_fk
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_cijena_mpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_cijena_mpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_ar_zavisni_trosak_vpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_ar_zavisni_trosak_vpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_tot_osnovicaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_tot_osnovica
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_tot_pdvColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_tot_pdv
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_tot_ukupnoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_tot_ukupno
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_old_vpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_old_vpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_old_pdv_id_fkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_old_pdv_id_fk
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_old_mpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_old_mpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_calc_marzaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_calc_marza
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_calc_vpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_calc_vpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_calc_pdv_id_fkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_calc_pdv_id_fk
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_calc_mpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_calc_mpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_zaduzenje_vpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_zaduzenje_vpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_zaduzenje_pdvColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_zaduzenje_pdv
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ps_zaduzenje_mpcColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnps_zaduzenje_mpc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ar_sifraColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnar_sifra
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ar_nazivColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnar_naziv
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ar_jmjColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnar_jmj
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ar_grupa_fkColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnar_grupa_fk
+            End Get
+        End Property
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property ga_nameColumn() As Global.System.Data.DataColumn
@@ -342,4 +632,42 @@ Partial Public Class ds_sklad_Primka_calvatec
         
     End Class
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub dt_sklad_PrimkaRowChangeEventHandler(ByVal sender As Object, ByVal e As dt_sklad_PrimkaRowChangeEvent)
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class dt_sklad_PrimkaRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As dt_sklad_PrimkaRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As dt_sklad_PrimkaRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As dt_sklad_PrimkaRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
 End Class

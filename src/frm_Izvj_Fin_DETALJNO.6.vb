@@ -25,7 +25,6 @@ Imports Infragistics.Win
 Partial Public Class frm_Izvj_Fin_DETALJNO
     Inherits System.Windows.Forms.Form
 
-    Private Property UltraChart_Main As Infragistics.Win.UltraWinChart.UltraChart
 
 
 

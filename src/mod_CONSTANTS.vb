@@ -1,4 +1,4 @@
-Module mod_CONSTANTS
+Public Module mod_CONSTANTS
 
     ''' <summary>
     ''' None of the members is 0, so a variable of this type that was never assigned holds 0 and

@@ -10,6 +10,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 Module mod_PUBLIC_FUNCTIONS
 
+    Public Const modPUB_CloseBill_ERR_RADNO_VRIJEME_OUT_OF_RANGE As String = "Akcija je zaustavljena! Trenutno vrijeme je izvan definiranog radnog vremena."
 
     ''' <summary>
     ''' OK, 2016.02.23
