@@ -147,7 +147,7 @@ Private Sub bw_main_DoWork(ByVal sender As Object, ByVal e As System.ComponentMo
     End Sub
 
     Sub bw_main_Subwork_BRISI_ACTIVITY_LOG()
-        Dim obj As cls_DBase_Database
+        Dim obj As cls_db_DATABASE
         obj = var_DatabaseObject
 
         Dim ndate As Date = ArgumentObj_1
@@ -158,14 +158,14 @@ Private Sub bw_main_DoWork(ByVal sender As Object, ByVal e As System.ComponentMo
     End Sub
 
     Sub bw_main_Subwork_DATABASE_REINDEX()
-        Dim obj As cls_DBase_Database
+        Dim obj As cls_db_DATABASE
         obj = var_DatabaseObject
 
         Call obj.DBase_DATABASE_REINDEX()
     End Sub
 
     Sub bw_main_Subwork_PROVJERA_DOSTUPNOSTI_ARTIKALA()
-        Dim obj As cls_DBase_Database
+        Dim obj As cls_db_DATABASE
         obj = var_DatabaseObject
         Dim ReportObj As cls_sklad_REPORT_Dostupnost_Info
         ReportObj = Me.ArgumentObj_1
