@@ -164,8 +164,74 @@ Public Module Module7
         End Try
     End Function
 
+    ''' <summary>
+    ''' Slanje E-racuna na cekanju s blagajne (uredivanje racuna). Uz posrednika Moj-eRacun svaki racun
+    ''' na cekanju se provjerava, salje (ERacun_Send_MOJ_E_RACUN) i oznacava poslanim; za ePoslovanje se
+    ''' otvara radni prostor posrednika.
+    ''' </summary>
     Public Sub Forma_ZA_SLANJE_ERACUNA_KROZ_DIO_ZA_DJETANIKA()
+        Try
+            Select Case varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider_Index
+                Case Module8_MER.Enum_ERACUN_PROVIDERI.E_POSLOVANJE
+                    Dim eposl As New Frm_Eracun_Eposlovanje_MAIN
+                    eposl.ShowDialog()
+                    memfrm_frmMain.StartAction_BrojNefiskaliziranihRacuna()
+                    Exit Sub
+                Case Module8_MER.Enum_ERACUN_PROVIDERI.MER
+                Case Else
+                    Dim msg1 As New frm_Pub_MESSAGEBOX("Opcija nije dozvoljena! Nije definiran ERačun posrednik!", Enum_MessageBox.MSG_ERROR)
+                    msg1.ShowDialog()
+                    Exit Sub
+            End Select
 
+            Dim ListaObj As New cls_preg_Racuni_FISK2
+            ListaObj.Query_Day_START = New DateTime(2000, 1, 1)
+            ListaObj.Query_Day_END = New DateTime(2100, 1, 1)
+            ListaObj.Query_STATUS = 2
+            ListaObj.var_Enum_ERacun_List = Enum_ERACUN_LIST.RACUNI_U_CEKANJU
+            ListaObj = var_DatabaseObject.DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_FISK_2(ListaObj)
+
+            If ListaObj.ListaRacuna_DTable.Rows.Count = 0 Then
+                Dim msg2 As New frm_Pub_MESSAGEBOX(strMAIN_BrojNefiskERacuna_NE_POSTOJI, Enum_MessageBox.MSG_INFO)
+                msg2.ShowDialog()
+                Exit Sub
+            End If
+
+            Dim msgAsk As New frm_Pub_MESSAGEBOX("E-računa na čekanju: " & ListaObj.ListaRacuna_DTable.Rows.Count & ". Poslati ih posredniku?", Enum_MessageBox.MSG_QUESTION)
+            msgAsk.ShowDialog()
+            If msgAsk.DialogResult <> Windows.Forms.DialogResult.OK Then Exit Sub
+
+            Dim BrojPoslanih As Integer = 0
+            Dim Greske As String = ""
+            For Each RacunRow As DataRow In ListaObj.ListaRacuna_DTable.Rows
+                Dim RacunObj As cls_main_RACUN = var_DatabaseObject.DBase_Pregledi_Get_RACUN_BY_ID(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(RacunRow("rz_id_pk")))
+                Dim Poruka As String = mod_eracun_MOJ_E_RACUN_Is_Racun_MAL_Valid_For_Eracun(RacunObj)
+                If Poruka = "" Then
+                    RacunObj = ERacun_Send_MOJ_E_RACUN(RacunObj)
+                    Poruka = RacunObj.Fisk2_ERROR
+                    If Poruka = "" Then
+                        var_DatabaseObject.DBase_Djelatnik_Update_RACUN_FISKAL_2(RacunObj)
+                        BrojPoslanih += 1
+                    End If
+                End If
+                If Poruka <> "" Then Greske = Greske & RacunObj.Racun_Full_Nr & ": " & Poruka & vbNewLine
+            Next
+
+            memfrm_frmMain.StartAction_BrojNefiskaliziranihRacuna()
+
+            If Greske = "" Then
+                Dim msg3 As New frm_Pub_MESSAGEBOX("Poslano E-računa: " & BrojPoslanih & ".", Enum_MessageBox.MSG_INFO)
+                msg3.ShowDialog()
+            Else
+                Dim msg4 As New frm_Pub_MESSAGEBOX("Poslano E-računa: " & BrojPoslanih & "." & vbNewLine & Greske, Enum_MessageBox.MSG_ERROR)
+                msg4.ShowDialog()
+            End If
+
+        Catch ex As Exception
+            Dim msgErr As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            msgErr.ShowDialog()
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("56473455450646" & vbNewLine & ex.ToString)
+        End Try
     End Sub
 
     ''' <summary>

@@ -18,8 +18,8 @@ INSERT IGNORE INTO SYS_JMJ (sy_jmj_id_pk, sy_jmj_name) VALUES
 -- Sustavski nacini placanja (kategorije nacina placanja, np_category_fk); kratko ime je oznaka
 -- nacina placanja u fiskalizaciji (G gotovina, K kartice, T transakcijski racun, O ostalo, C cek).
 INSERT IGNORE INTO SYS_PLACANJA (sypl_id_pk, sypl_name_long, sypl_name_short, sypl_sort) VALUES
-  (1, 'Gotovina', 'G', 1),
-  (2, 'Kartice', 'K', 2),
+  (1, 'Kartice', 'K', 2),
+  (2, 'Gotovina', 'G', 1),
   (3, 'Transakcijski raèun', 'T', 3),
   (4, 'Ostalo', 'O', 4),
   (5, 'Èek', 'C', 5);
@@ -48,8 +48,8 @@ INSERT IGNORE INTO GRUPE_PDV (gpdv_id_pk, gpdv_name, gpdv_postotak, gpdv_text_po
 
 -- Nacini placanja.
 INSERT IGNORE INTO NACINI_PLACANJA (np_id_pk, np_name, np_category_fk, np_index, np_sort, np_kar_provizija, np_active) VALUES
-  (1, 'Gotovina', 1, 1, 1, 0, 1),
-  (2, 'Kartica', 2, 2, 2, 0, 1),
+  (1, 'Gotovina', 2, 1, 1, 0, 1),
+  (2, 'Kartica', 1, 2, 2, 0, 1),
   (3, 'Transakcijski raèun', 3, 3, 3, 0, 1);
 
 -- Naplatni uredaj (kasa).
