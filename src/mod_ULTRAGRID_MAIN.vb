@@ -32,7 +32,7 @@ Public Module mod_ULTRAGRID_MAIN
     ''' </summary>
     Public Sub mod_ultra_grid_SetAppereanceOfColumn(ByVal inGrid As UltraGrid, ByVal inColumnKey As String, ByVal inCaption As String,
                                                     ByVal inFormat As String, ByVal inWidth As Integer,
-                                                    ByVal inHeaderAlign As HAlign, ByVal inCellAlign As HAlign, ByVal inVisiblePosition As Integer)
+                                                    Optional ByVal inHeaderAlign As HAlign = HAlign.Default, Optional ByVal inCellAlign As HAlign = HAlign.Default, Optional ByVal inVisiblePosition As Integer = 0)
         Dim col As UltraGridColumn = inGrid.DisplayLayout.Bands(0).Columns(inColumnKey)
         col.Hidden = False
         col.Header.Caption = inCaption

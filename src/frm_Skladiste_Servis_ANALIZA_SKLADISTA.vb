@@ -1,0 +1,144 @@
+''' <summary>
+''' Rezultat analize skladišta: lista problema koje je našla analiza (neaktivni artikli i usluge u
+''' skladišnim dokumentima, dokumenti izvan poslovne godine), složena po vrsti objekta i nazivu.
+''' </summary>
+Public Class frm_Skladiste_Servis_ANALIZA_SKLADISTA
+    Public CurObj As cls_sklad_SERVIS_Analiza_Skladista
+
+    Public Sub New()
+        Try
+            InitializeComponent()
+            Call Display_GUI()
+            Call SetAllStaticStrings()
+
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
+                Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+            Else
+                Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            End If
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672200" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub frm_Skladiste_Servis_ANALIZA_SKLADISTA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        Try
+            If e.KeyCode = Keys.Escape Then
+                Me.DialogResult = DialogResult.Cancel
+            ElseIf e.KeyCode = Keys.F10 Then
+                memFrm_Calculator.ShowDialog()
+            ElseIf e.KeyCode = Keys.F11 Then
+                memFrm_Calendar.ShowDialog()
+            End If
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672201" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub SetAllStaticStrings()
+        Try
+            Me.Text = str_UC_Admin_tool_sklad_ALATI_ANALIZA_SKLADISTA
+            Me.lbl_main.Text = str_UC_Admin_tool_sklad_ALATI_ANALIZA_SKLADISTA.ToUpper
+            Me.lbl_description.Text = "Artikli i skladišni dokumenti koje treba provjeriti (neaktivni artikli, usluge i dokumenti izvan poslovne godine)."
+            Me.lab_F_options.Text = "F10 - Kalkulator    F11 - Kalendar    ESC - Izlaz"
+            Me.UltraButton_Cancel.Text = str_Btn_ODUSTANI
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672202" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub SetData(ByVal InObj As cls_sklad_SERVIS_Analiza_Skladista)
+        Try
+            CurObj = InObj
+
+            Me.lbl_nr.Text = str_PT_BROJ_STAVKI_U_LISTI & " " & CStr(CurObj.ResultList_DView.Count)
+            Me.UltraGrid_Main.DataSource = CurObj.ResultList_DView
+            Call mod_ultra_grid_SelectRow(Me.UltraGrid_Main, 0)
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672203" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub Display_GUI()
+        Try
+            Me.BackColor = ObjSkin_FORMS.Form_BackColor
+
+            Call SET_GUI_FORMS_LABEL_HEADLINE(Me.lbl_main)
+            Call SET_GUI_FORMS_LABEL_DESCRIPTION(Me.lbl_description)
+            Call SET_GUI_FORMS_LABEL_SORTBY(Me.lbl_nr)
+            Call SET_GUI_FORMS_LABEL_F_OPTIONS(Me.lab_F_options)
+            Call SET_GUI_FORMS_ULTRA_GRID(Me.UltraGrid_Main)
+            Call SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_Cancel)
+            Call SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_page_up)
+            Call SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_up)
+            Call SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_down)
+            Call SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_page_down)
+
+            ' PC: grid preko cijele površine, bez touch botuna, s F opcijama.
+            If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC Then
+                Me.UltraGrid_Main.Dock = DockStyle.Fill
+                Me.Panel_Buttons_UpDown.Visible = False
+                Me.Panel_Bottom_Buttons.Visible = False
+                Me.lab_F_options.Visible = True
+            Else
+                Me.Panel_Buttons_UpDown.Visible = True
+                Me.Panel_Bottom_Buttons.Visible = True
+                Me.lab_F_options.Visible = False
+            End If
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672204" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraGrid_Main_InitializeLayout(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid_Main.InitializeLayout
+        Try
+            Call mod_ultra_grid_SetAllColumns_Unvisible_NoEdit(Me.UltraGrid_Main)
+            Me.UltraGrid_Main.DisplayLayout.Bands(0).HeaderVisible = False
+            Me.UltraGrid_Main.DisplayLayout.Bands(0).ColHeadersVisible = True
+
+            Call mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "Objekt", str_GridHeader_TIP_DOKUMENTA_1 & " " & str_GridHeader_TIP_DOKUMENTA_2, "", 90, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 0)
+            Call mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "Name", str_GridHeader_NAZIV, "", 220, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 1)
+            Call mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "Description", str_GridHeader_OPIS, "", 230, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 2)
+            Call mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "Note", str_GridHeader_NAPOMENA, "", 260, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 3)
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672205" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraGrid_Main_AfterRowActivate(sender As Object, e As EventArgs) Handles UltraGrid_Main.AfterRowActivate
+        Try
+            Me.UltraGrid_Main.ActiveRow.Selected = True
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672206" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub Panel_Buttons_UpDown_Resize(sender As Object, e As EventArgs) Handles Panel_Buttons_UpDown.Resize
+        Try
+            ' Četiri botuna dijele visinu panela; zadnji uzima ostatak zaokruživanja.
+            Dim H_Button As Integer = CInt((Me.Panel_Buttons_UpDown.Height - 3 * var_RazmakIzmedjuBotuna) / 4)
+            Me.UltraButton_page_up.SetBounds(Me.UltraButton_page_up.Left, 0, Me.UltraButton_page_up.Width, H_Button)
+            Me.UltraButton_up.SetBounds(Me.UltraButton_up.Left, H_Button + var_RazmakIzmedjuBotuna, Me.UltraButton_up.Width, H_Button)
+            Me.UltraButton_down.SetBounds(Me.UltraButton_down.Left, 2 * (H_Button + var_RazmakIzmedjuBotuna), Me.UltraButton_down.Width, H_Button)
+            Me.UltraButton_page_down.SetBounds(Me.UltraButton_page_down.Left, 3 * (H_Button + var_RazmakIzmedjuBotuna), Me.UltraButton_page_down.Width, Me.Panel_Buttons_UpDown.Height - 3 * (H_Button + var_RazmakIzmedjuBotuna))
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672207" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraButton_NAVIGATION_Click(sender As Object, e As EventArgs) Handles UltraButton_up.Click, UltraButton_page_up.Click, UltraButton_page_down.Click, UltraButton_down.Click
+        Try
+            Call mod_ultra_grid_NavigateBtnPresseed(Me.UltraGrid_Main, CType(sender, Infragistics.Win.Misc.UltraButton).Name)
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672208" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraButton_Cancel_Click(sender As Object, e As EventArgs) Handles UltraButton_Cancel.Click
+        Try
+            Me.DialogResult = DialogResult.Cancel
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("40672209" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+End Class
