@@ -290,7 +290,7 @@ Partial Public Class cls_print_PRINTER_POS
             API_PRINT_NORMAL_Enter()
             API_PRINT_NORMAL_Enter()
 
-            Dim chk_obj_SUM_Total_Days As cls_izvj_Fin_VRSTE_PLACANJA
+            Dim chk_obj_SUM_Total_Days As cls_izvj_Fin_VRSTE_PLACANJA_POREZI
             '
             '
 

@@ -91,7 +91,7 @@ Partial Public Class cls_print_PRINTER_POS
             '== END ACTIVITY
 
             '=== FOOTER: DORLAVIO
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 API_PRINT_NORMAL_Enter()
                 API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If
@@ -217,7 +217,7 @@ Partial Public Class cls_print_PRINTER_POS
             End If
 
             '=== FOOTER: DORLAVIO
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 API_PRINT_NORMAL_Enter()
                 API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If
@@ -383,7 +383,7 @@ Partial Public Class cls_print_PRINTER_POS
             API_PRINT_NORMAL_Enter()
 
             '=== FOOTER: DORLAVIO
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 API_PRINT_NORMAL_Enter()
                 API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If

@@ -74,7 +74,7 @@ Partial Public Class cls_print_PRINTER_POS
             API_PRINT_BOLD_1_LeftAndRight_Smart(str_PRINT_UK_RUC, InObj.UKUPNO_ruc.ToString("####,##0.00"))
 
             '=== FOOTER: DORLAVIO
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 API_PRINT_NORMAL_Enter()
                 API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If

@@ -74,7 +74,7 @@ Public Class frm_Djelatnik_OPCIJE_SKLADISTE
     Public Sub Display_GUI()
 
         Try
-            Me.BackColor = ObjSkin_FORMS.Form_BackColor()
+            Me.BackColor = ObjSkin_FORMS.Form_BackColor
 
             ' PC builds let the buttons take focus and draw them in the lost-focus style, so the
             ' GotFocus and LostFocus handlers can highlight the focused one. Other program types
