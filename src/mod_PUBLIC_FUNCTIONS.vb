@@ -744,6 +744,7 @@ Module mod_PUBLIC_FUNCTIONS
                 webRequest.ContentLength = bytes.Length
                 Dim requestStream As System.IO.Stream = webRequest.GetRequestStream()
                 requestStream.Write(bytes, 0, bytes.Length)
+                requestStream.Close()
 
                 Dim webResponce = webRequest.GetResponse()
                 If webResponce IsNot Nothing Then
@@ -752,6 +753,7 @@ Module mod_PUBLIC_FUNCTIONS
                     Dim encoding As System.Text.Encoding = System.Text.Encoding.GetEncoding("utf-8")
                     Dim responseStreamReader As New System.IO.StreamReader(responseStream, encoding)
                     Dim vText As String = responseStreamReader.ReadToEnd()
+                    webResponce.Close()
                     xmlResponse = New System.Xml.XmlDocument()
                     xmlResponse.XmlResolver = Nothing
                     xmlResponse.LoadXml(vText)
