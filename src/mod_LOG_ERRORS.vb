@@ -1,5 +1,6 @@
 Imports System.IO
 Module mod_LOG_ERRORS
+    Public Enum eSifra : err973824000 = 973824000 : err973824001 = 973824001 : err973824002 = 973824002 : err973824003 = 973824003 : err973824004 = 973824004 : err973824005 = 973824005 : err973824006 = 973824006 : err973824007 = 973824007 : err973824008 = 973824008 : err973824009 = 973824009 : err973824010 = 973824010 : err973824011 = 973824011 : err973824012 = 973824012 : err973824013 = 973824013 : err973824014 = 973824014 : err973824015 = 973824015 : End Enum ' šifre zapisa grešaka (frm_Osnovno_NACINI_PLACANJA_List)
 
     ''' <summary>
     ''' Failures are swallowed, so a logging error never reaches the caller.
