@@ -85,13 +85,13 @@ Partial Public Class cls_db_DATABASE
                 Racun.Total_Osnovica = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(Racun.Total_Osnovica, 2)
                 Racun.Racun_Placanje_1_ID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DSet.Tables(0).Rows(0).Item("rz_pl_1_id_fk"))
                 Racun.Racun_Placanje_1_Name = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(DSet.Tables(0).Rows(0).Item("NP_NAZIV_1"))
-                Racun.Racun_Placanje_1_IZNOS = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DSet.Tables(0).Rows(0).Item("rz_pl_1_iznos"))
+                Racun.Racun_Placanje_1_IZNOS = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(DSet.Tables(0).Rows(0).Item("rz_pl_1_iznos"))
                 Racun.Racun_Placanje_2_ID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DSet.Tables(0).Rows(0).Item("rz_pl_2_id_fk"))
                 Racun.Racun_Placanje_2_Name = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(DSet.Tables(0).Rows(0).Item("NP_NAZIV_2"))
-                Racun.Racun_Placanje_2_IZNOS = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DSet.Tables(0).Rows(0).Item("rz_pl_2_iznos"))
+                Racun.Racun_Placanje_2_IZNOS = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(DSet.Tables(0).Rows(0).Item("rz_pl_2_iznos"))
                 Racun.Racun_Placanje_3_ID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DSet.Tables(0).Rows(0).Item("rz_pl_3_id_fk"))
                 Racun.Racun_Placanje_3_Name = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(DSet.Tables(0).Rows(0).Item("NP_NAZIV_3"))
-                Racun.Racun_Placanje_3_IZNOS = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DSet.Tables(0).Rows(0).Item("rz_pl_3_iznos"))
+                Racun.Racun_Placanje_3_IZNOS = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(DSet.Tables(0).Rows(0).Item("rz_pl_3_iznos"))
 
                 ' Fiscal registration data for the receipt. The Fisk_Nap fields below hold the
                 ' separately registered tip with its own payment method and timestamps.
