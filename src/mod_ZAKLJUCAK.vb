@@ -53,6 +53,14 @@ Public Module mod_ZAKLJUCAK
 
             'podaci racuna
             Dim tmpNow As Date = Now
+            'BELNERIO (custom\cust.txt v_Belnerio_OdabirNadnevkaRacun) - nadnevak racuna se odabire, vrijeme ostaje trenutno
+            If mod_custom_BELNERIO_ODABIR_NADNEVKA_RACUN Then
+                Dim DanFrm As New frm_Pub_SELECT_DAY
+                DanFrm.Display_GUI()
+                DanFrm.ShowDialog()
+                If DanFrm.DialogResult <> DialogResult.OK Then Return Nothing
+                tmpNow = DanFrm.var_SelectedDay.Date.Add(tmpNow.TimeOfDay)
+            End If
             inRacunObj.Nadnevak_Vrijeme = New Date(tmpNow.Year, tmpNow.Month, tmpNow.Day, tmpNow.Hour, tmpNow.Minute, tmpNow.Second)
             inRacunObj.Nadnevak_Dan = mod_public_Get_NadnevakRada_From_DateTime(inRacunObj.Nadnevak_Vrijeme)
             inRacunObj.Kasa_ID = varConfig_KASA_INFO.Kasa_ID

@@ -1,0 +1,132 @@
+' The customer variants: the switches in custom\cust.txt, CALVATEC's receipt items by article group, the bakery
+' module (SOLSATO) opened with the program's settings, and BELNERIO's choice of the receipt date.
+Imports System.IO
+Imports System.Runtime.Serialization
+
+Public Class VariantsTests
+
+    Private Shared Sub PcLayout()
+        ObjSkin_FORMS = mod_skin_colors_GetSkin_Forms(1)
+        varConfig_LICENCE_WORK = New cls_settings_licence With {.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC}
+        varConfig_LICENCE_MAIN = New cls_settings_licence With {.var_PROGRAM_KORISNIK_TYPE_ENUM = Enum_KORISNIK_INDEX.BLAGAJNA}
+        varConfig_RAD_OSNOVNO = Init_Config_Default_MAIN()
+    End Sub
+
+    ''' <summary>Hands every modal window that opens while the code under test waits to handle, until disposed.</summary>
+    Private Shared Function OnDialogs(handle As Action(Of Form)) As System.Windows.Forms.Timer
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.Modal Then handle(f)
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub Switches_are_read_from_cust_txt_and_a_new_program_starts_with_all_off()
+        PcLayout()
+        Dim before As String = app_directory
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "VariantsTests_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(dir, "custom"))
+        app_directory = dir
+        Try
+            Dim template As String = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "custom", "cust_orig.bps"))
+            File.WriteAllText(Path.Combine(dir, "custom", "cust_orig.bps"), template)
+            mod_custom_INIT_ALL()
+            Assert.False(mod_custom_CALVATEC_IS_USED Or mod_custom_SOLSATO_IS_USED Or mod_custom_BELNERIO_ODABIR_NADNEVKA_RACUN)
+            Assert.Equal(template, File.ReadAllText(Path.Combine(dir, "custom", "cust.txt")))
+
+            File.WriteAllText(Path.Combine(dir, "custom", "cust.txt"), template.Replace("IsUsed = False", "IsUsed = True") _
+                .Replace("v_Belnerio_OdabirNadnevkaRacun = False", "v_Belnerio_OdabirNadnevkaRacun = True"))
+            mod_custom_INIT_ALL()
+            Assert.True(mod_custom_CALVATEC_IS_USED And mod_custom_SOLSATO_IS_USED And mod_custom_BELNERIO_ODABIR_NADNEVKA_RACUN)
+            Assert.Equal("server=LOCALHOST\SQLEXPRESS;database=BluePOS_External;uid=sa;pwd=password;", mod_custom_SOLSATO_EXTERNAL_DB_CONNECTION_STRING)
+        Finally
+            app_directory = before
+            mod_custom_CALVATEC_IS_USED = False : mod_custom_SOLSATO_IS_USED = False : mod_custom_BELNERIO_ODABIR_NADNEVKA_RACUN = False
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Calvatec_receipt_items_of_a_group_show_the_period_the_group_and_the_items_by_receipt_number()
+        PcLayout()
+        Dim t As New DataTable
+        t.Columns.Add("rz_broj", GetType(Integer)) : t.Columns.Add("rz_broj_full", GetType(String))
+        t.Columns.Add("ar_naziv", GetType(String)) : t.Columns.Add("rs_iznos", GetType(Double))
+        t.Rows.Add(12, "12/P1/1", "Kruh", 2.5)
+        t.Rows.Add(3, "3/P1/1", "Kifla", 0.8)
+        Dim stavke As New cls_custom_CALVATEC_RACUNI_STAVKE With {.DateStart = New Date(2024, 3, 1), .DateEnd = New Date(2024, 3, 31, 23, 59, 59),
+            .Grupa_Artikala_ID = 4, .Grupa_Artikala_NAME = "Pekarski proizvodi", .Result_DTable = t, .Result_DView = t.DefaultView}
+        Using frm As New frm_Custom_CALVATEC_Racuni_Stavke_Grupa_Lista
+            frm.SetData(stavke)
+            Assert.Equal("01.03.2024 - 31.03.2024", frm.lbl_dateStartEnd.Text)
+            Assert.Equal("Pekarski proizvodi", frm.lbl_grupa_name.Text)
+            Assert.Equal("Kifla", stavke.Result_DView(0)("ar_naziv"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bakery_module_opens_borderless_with_the_programs_settings_and_the_object_code_for_accounting()
+        PcLayout()
+        mod_custom_SOLSATO_PROGRAM_ID = "7" : mod_custom_SOLSATO_IS_DEMO = True : mod_custom_SOLSATO_PROGRAM_TYPE = 2
+        mod_custom_SOLSATO_EXTERNAL_DB_CONNECTION_STRING = "server=127.0.0.1;database=Pekara;uid=sa;pwd=x;"
+        mod_custom_SIFRA_OBJEKTA = "OBJ9"
+        var_Config_DBASE = New cls_settings_dbase("127.0.0.1", "BluePOSM_2024", "sa", "p", 2024)
+        Dim shownBorderless As Boolean
+        Dim admin = CType(FormatterServices.GetUninitializedObject(GetType(UserControl_ADMINISTRATOR)), UserControl_ADMINISTRATOR)
+        Using OnDialogs(Sub(f)
+                            If TypeOf f Is BluePOSM_Pekara_Solsato.frm_pub_MAIN Then shownBorderless = (f.FormBorderStyle = FormBorderStyle.None)
+                            f.Close()
+                        End Sub)
+            admin.StartOption_SERVIS_PODESAVANJE_EXTERNI_SUSTAVI_SOLSATO()
+            Assert.True(shownBorderless)
+            Assert.Equal("7", BluePOSM_Pekara_Solsato.mod_public.PubVar_settings_PROGRAM_ID)
+            Assert.True(BluePOSM_Pekara_Solsato.mod_public.PubVar_settings_IS_DEMO)
+            Assert.Equal(2, BluePOSM_Pekara_Solsato.mod_public.PubVar_settings_BLUE_POS_TYPE)
+            Assert.Equal(var_Config_DBASE.v_CONNECTION_STRING, BluePOSM_Pekara_Solsato.mod_public.PubVar_settings_CONN_STRING_BLUE_POS)
+            Assert.Equal(mod_custom_SOLSATO_EXTERNAL_DB_CONNECTION_STRING, BluePOSM_Pekara_Solsato.mod_public.PubVar_settings_CONN_STRING_EXTERNAL)
+
+            varConfig_LICENCE_MAIN.var_PROGRAM_KORISNIK_TYPE_ENUM = Enum_KORISNIK_INDEX.KNJIGOVODSTVO
+            admin.StartOption_SERVIS_PODESAVANJE_EXTERNI_SUSTAVI_SOLSATO()
+            Assert.Equal("OBJ9", BluePOSM_Pekara_Solsato.mod_public.PubVar_settings_PROGRAM_ID)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Belnerio_receipt_takes_the_chosen_day_and_the_current_time_and_without_the_switch_today()
+        PcLayout()
+        DisplayKupacObj = New cls_ser_DISPLAY_KUPAC(Init_Config_Default_DISPLAY_KUPAC())
+        varConfig_KASA_INFO = New cls_settings_kasa_info
+        varConfig_FISKALIZACIJA = New cls_settings_fiskalizacija
+        Dim info As New cls_main_RACUN_Info With {.Predefined_Placanje_ID = 1, .Predefined_Placanje_Name = "Gotovina", .Predefined_Placanje_Category_ID = 2}
+        Dim chosen As New Date(2024, 2, 29)
+        Dim pickerShown As Boolean
+
+        For Each switchOn In {True, False}
+            mod_custom_BELNERIO_ODABIR_NADNEVKA_RACUN = switchOn
+            pickerShown = False
+            Dim racun As New cls_main_RACUN
+            racun.StavkeRacunaDTable.Rows.Add(racun.StavkeRacunaDTable.NewRow)
+            ' the receipt is saved after its date is set; without a database that step fails, which is not looked at here
+            Using OnDialogs(Sub(f)
+                                Dim picker = TryCast(f, frm_Pub_SELECT_DAY)
+                                If picker Is Nothing Then f.DialogResult = DialogResult.Cancel : Return
+                                pickerShown = True
+                                picker.UltraCalCombo_Datum_DAN.Value = chosen
+                                picker.StartOption_NASTAVAK()
+                            End Sub)
+                Try
+                    mod_Zakljucak_StartOption_ZAKLJUCAK_RACUNA(racun, info)
+                Catch
+                End Try
+            End Using
+            Assert.Equal(switchOn, pickerShown)
+            Assert.Equal(If(switchOn, chosen, Today), racun.Nadnevak_Vrijeme.Date)
+            Assert.True(Math.Abs((racun.Nadnevak_Vrijeme.TimeOfDay - Now.TimeOfDay).TotalMinutes) < 5)
+        Next
+    End Sub
+
+End Class
