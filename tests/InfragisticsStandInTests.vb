@@ -44,24 +44,26 @@ Public Class InfragisticsStandInTests
     End Sub
 
     <Fact>
-    Public Sub Popup_lists_the_tools_under_its_key_and_a_click_reports_the_key()
+    Public Sub Popup_lists_its_declared_visible_tools_and_submenus_and_a_click_reports_the_key()
         Dim tm As New UltraToolbarsManager
-        For Each k As String In {"tool_a", "tool_a_lista", "tool_a_skriveni", "tool_a_b", "tool_a_b_x", "tool_c"}
+        Dim popup As New PopupMenuTool("tool_a"), nested As New PopupMenuTool("tool_a_b")
+        tm.Tools.AddRange(New ToolBase() {popup, nested})
+        ' keys need not extend the popup's key; a tool under the key that the popup does not declare is not listed
+        popup.Tools.AddRange(New ToolBase() {tm.Tools("tool_x"), tm.Tools("tool_a_skriveni"), tm.Tools("tool_a_b")})
+        nested.Tools.AddRange(New ToolBase() {tm.Tools("tool_a_b_x")})
+        For Each k As String In {"tool_a_lista", "tool_x", "tool_a_skriveni", "tool_a_b", "tool_a_b_x"}
             tm.Tools(k).SharedProps.Caption = k
         Next
         tm.Tools("tool_a_skriveni").SharedProps.Visible = False
-        Assert.Same(tm.Tools("tool_a"), tm.Tools("tool_a"))
-        Using udd As New Infragistics.Win.Misc.UltraDropDownButton, udd2 As New Infragistics.Win.Misc.UltraDropDownButton
-            udd.PopupItem = tm.Tools("tool_a")
-            udd2.PopupItem = tm.Tools("tool_a_b")
-            Dim build As MethodInfo = GetType(ToolBase).GetMethod("BuildMenu", BindingFlags.Instance Or BindingFlags.NonPublic)
-            Using menu As ContextMenuStrip = build.Invoke(tm.Tools("tool_a"), Nothing)
-                Assert.Equal({"tool_a_lista"}, menu.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text.Trim()).ToArray())
-                Dim clicked As String = Nothing
-                AddHandler tm.ToolClick, Sub(s, e) clicked = e.Tool.Key
-                menu.Items(0).PerformClick()
-                Assert.Equal("tool_a_lista", clicked)
-            End Using
+        Dim build As MethodInfo = GetType(PopupMenuTool).GetMethod("BuildMenu", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Using menu As ContextMenuStrip = build.Invoke(popup, Nothing)
+            Assert.Equal({"tool_x", "tool_a_b"}, menu.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).ToArray())
+            Dim submenu As ToolStripItemCollection = CType(menu.Items(1), ToolStripMenuItem).DropDownItems
+            Assert.Equal({"tool_a_b_x"}, submenu.Cast(Of ToolStripItem)().Select(Function(i) i.Text).ToArray())
+            Dim clicked As String = Nothing
+            AddHandler tm.ToolClick, Sub(s, e) clicked = e.Tool.Key
+            submenu(0).PerformClick()
+            Assert.Equal("tool_a_b_x", clicked)
         End Using
     End Sub
 End Class

@@ -157,4 +157,26 @@ Public Class SqlServerStandInTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Parameterized_backup_writes_the_bak_file_named_by_its_parameter()
+        Dim name = NewDatabase("_pbak")
+        ' a quote in the path: the value must reach the backup as a value, not pasted into the statement
+        Dim bak = Path.Combine(Path.GetTempPath(), name & " it's.bak")
+        Try
+            ExecuteScript(name, "CREATE TABLE ARTIKLI (ar_id_pk INT PRIMARY KEY)")
+            ' as frm_Dbase_BACKUP_BAK_PROGRESS (CommandType.Text with parameters: sp_executesql)
+            Dim api As New cls_db_DATABASE_API(Settings(name).v_CONNECTION_STRING)
+            api.SQL = "BACKUP DATABASE @db_name TO DISK = @disk_path WITH INIT"
+            api.InitializeCommand_SQLscript()
+            api.AddParameter("@db_name", SqlDbType.NVarChar, 128, name)
+            api.AddParameter("@disk_path", SqlDbType.NVarChar, 260, bak)
+            api.ExecuteStoredProcedure()
+            api.Dispose()
+            Assert.Contains("CREATE TABLE `ARTIKLI`", File.ReadAllText(bak))
+        Finally
+            File.Delete(bak)
+            ExecuteScript("master", "DROP DATABASE " & name)
+        End Try
+    End Sub
+
 End Class

@@ -1147,15 +1147,21 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
         End Sub
 
+        ''' <summary>Makes the row active on its first visible cell (binding leaves the current cell where the data
+        ''' source put it, often in the id column InitializeLayout hides). A row that already holds the current cell but
+        ''' was not activated since the binding is reported as activated now; a row selected before stays selected.</summary>
         Friend Sub ActivateRow(r As DataGridViewRow)
             If r Is Nothing OrElse r.Index < 0 OrElse Not r.Visible Then Return
-            Dim col As DataGridViewColumn = If(CurrentCell IsNot Nothing AndAlso CurrentCell.OwningColumn.Visible, CurrentCell.OwningColumn,
-                                               VisibleColumns().FirstOrDefault())
+            Dim col As DataGridViewColumn = VisibleColumns().FirstOrDefault()
             If col Is Nothing Then Return
+            Dim wasSelected As Boolean = r.Selected
             Try
                 CurrentCell = r.Cells(col.Index)
             Catch ex As InvalidOperationException
             End Try
+            If CurrentCell Is Nothing OrElse CurrentCell.OwningRow IsNot r Then Return
+            ReportActivation(CurrentCell)
+            If wasSelected AndAlso Not r.Selected Then r.Selected = True
         End Sub
 
         Public ReadOnly Property ActiveRow As UltraGridRow
@@ -1277,8 +1283,12 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
-            Dim c As DataGridViewCell = CurrentCell
-            If c Is Nothing OrElse _binding Then Return
+            If CurrentCell Is Nothing OrElse _binding Then Return
+            ReportActivation(CurrentCell)
+        End Sub
+
+        ''' <summary>AfterRowActivate / AfterCellActivate for a row / cell not reported active before.</summary>
+        Private Sub ReportActivation(c As DataGridViewCell)
             Dim r As DataGridViewRow = c.OwningRow
             If r IsNot _lastRow Then
                 _lastRow = r

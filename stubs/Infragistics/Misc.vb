@@ -206,17 +206,7 @@ Namespace Infragistics.Win.Misc
     Public Class UltraDropDownButton
         Inherits PaintedButton
 
-        Private _popup As Infragistics.Win.UltraWinToolbars.ToolBase
-
         Public Property PopupItem As Infragistics.Win.UltraWinToolbars.ToolBase
-            Get
-                Return _popup
-            End Get
-            Set(value As Infragistics.Win.UltraWinToolbars.ToolBase)
-                _popup = value
-                If value IsNot Nothing Then value.IsPopup = True
-            End Set
-        End Property
 
         Protected Overrides ReadOnly Property ArrowWidth As Integer
             Get
@@ -225,8 +215,9 @@ Namespace Infragistics.Win.Misc
         End Property
 
         Public Sub DropDown()
-            If PopupItem Is Nothing Then Return
-            Dim menu As ContextMenuStrip = PopupItem.BuildMenu()
+            Dim popup As Infragistics.Win.UltraWinToolbars.PopupMenuTool = TryCast(PopupItem, Infragistics.Win.UltraWinToolbars.PopupMenuTool)
+            If popup Is Nothing Then Return
+            Dim menu As ContextMenuStrip = popup.BuildMenu()
             If menu.Items.Count = 0 Then Return
             menu.Show(Me, New Point(0, Height))
         End Sub

@@ -1,8 +1,9 @@
 ' Stands in for the Infragistics WinForms control library (Infragistics.Win.UltraWinToolbars).
 ' Written from BluePOSM's callers: the manager keeps tools by key and makes a tool the first time a key is read (the
-' program reads Tools("key").SharedProps for keys no designer defines). A tool that is a drop-down button's PopupItem
-' shows as a popup menu of the tools whose keys extend its key ("tool_x" lists "tool_x_..."), nested keys indented,
-' except those that belong to another popup. Clicking an entry raises ToolClick with that tool.
+' program reads Tools("key").SharedProps for keys no designer defines). A PopupMenuTool, registered with the manager
+' (Tools.AddRange), lists the tools its designer adds to its own Tools, in that order; a listed PopupMenuTool opens as
+' a submenu, and each entry shows the caption and visibility of the manager's tool of its key. A drop-down button
+' shows its PopupItem's menu. Clicking an entry raises ToolClick with that tool.
 Imports System.ComponentModel
 Imports Infragistics.Win
 
@@ -16,9 +17,8 @@ Namespace Infragistics.Win.UltraWinToolbars
     Public Class ToolBase
         Private ReadOnly _key As String
         Private ReadOnly _shared As New SharedProps()
-        Friend ReadOnly Manager As UltraToolbarsManager
-        ''' <summary>Set when a drop-down button shows this tool as its popup menu.</summary>
-        Friend IsPopup As Boolean
+        ''' <summary>The manager whose Tools hold this tool (set when it is added there).</summary>
+        Friend Manager As UltraToolbarsManager
 
         Friend Sub New(manager As UltraToolbarsManager, key As String)
             Me.Manager = manager
@@ -36,30 +36,49 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return _shared
             End Get
         End Property
+    End Class
 
-        ''' <summary>The popup menu of this tool: the visible tools under its key, in the order they were made.</summary>
+    ''' <summary>A tool whose menu lists the tools added to its Tools.</summary>
+    Public Class PopupMenuTool
+        Inherits ToolBase
+        Private ReadOnly _tools As New ToolsCollection(Nothing)
+
+        Public Sub New(key As String)
+            MyBase.New(Nothing, key)
+        End Sub
+
+        Public ReadOnly Property Tools As ToolsCollection
+            Get
+                Return _tools
+            End Get
+        End Property
+
+        ''' <summary>The popup menu: the visible tools of this popup, a submenu for each popup among them.</summary>
         Friend Function BuildMenu() As ContextMenuStrip
             Dim menu As New ContextMenuStrip()
-            Dim ms As MenuSettings = Manager.MenuSettings
-            Dim back As Color = ms.Appearance.BackColor, fore As Color = ms.Appearance.ForeColor
+            Dim back As Color = Manager.MenuSettings.Appearance.BackColor
             If Not back.IsEmpty Then menu.BackColor = back
-            Dim prefix As String = _key & "_"
-            Dim listed As New List(Of ToolBase)
-            For Each t As ToolBase In Manager.Tools.All
-                If t Is Me OrElse Not t.Key.StartsWith(prefix, StringComparison.Ordinal) OrElse t.IsPopup Then Continue For
-                Dim other As Boolean = Manager.Tools.All.Any(Function(q) q.IsPopup AndAlso q IsNot Me AndAlso q.Key.Length > _key.Length AndAlso t.Key.StartsWith(q.Key & "_", StringComparison.Ordinal))
-                If Not other AndAlso t.SharedProps.Visible Then listed.Add(t)
-            Next
-            For Each t As ToolBase In listed
-                Dim depth As Integer = listed.Where(Function(p) p IsNot t AndAlso t.Key.StartsWith(p.Key & "_", StringComparison.Ordinal)).Count()
-                Dim item As New ToolStripMenuItem(New String(" "c, depth * 4) & If(t.SharedProps.Caption, t.Key))
-                If Not fore.IsEmpty Then item.ForeColor = fore
-                Dim tool As ToolBase = t
-                AddHandler item.Click, Sub() Manager.OnToolClick(tool)
-                menu.Items.Add(item)
-            Next
+            AddEntries(menu.Items)
             Return menu
         End Function
+
+        Private Sub AddEntries(items As ToolStripItemCollection)
+            Dim app As Infragistics.Win.Appearance = Manager.MenuSettings.Appearance
+            For Each listed As ToolBase In _tools.All
+                Dim tool As ToolBase = Manager.Tools(listed.Key)
+                If Not tool.SharedProps.Visible Then Continue For
+                Dim item As New ToolStripMenuItem(If(tool.SharedProps.Caption, tool.Key))
+                If Not app.ForeColor.IsEmpty Then item.ForeColor = app.ForeColor
+                Dim popup As PopupMenuTool = TryCast(tool, PopupMenuTool)
+                If popup IsNot Nothing Then
+                    popup.AddEntries(item.DropDownItems)
+                    If Not app.BackColor.IsEmpty Then item.DropDown.BackColor = app.BackColor
+                Else
+                    AddHandler item.Click, Sub() Manager.OnToolClick(tool)
+                End If
+                items.Add(item)
+            Next
+        End Sub
     End Class
 
     Public Class ToolClickEventArgs
@@ -77,7 +96,7 @@ Namespace Infragistics.Win.UltraWinToolbars
 
     Public Delegate Sub ToolClickEventHandler(sender As Object, e As ToolClickEventArgs)
 
-    ''' <summary>Tools by key; reading an unknown key makes the tool.</summary>
+    ''' <summary>Tools by key: the manager's (reading an unknown key makes the tool) or a popup's (no owner).</summary>
     Public Class ToolsCollection
         Private ReadOnly _owner As UltraToolbarsManager
         Private ReadOnly _list As New List(Of ToolBase)
@@ -91,6 +110,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             Get
                 Dim t As ToolBase = Nothing
                 If Not _byKey.TryGetValue(key, t) Then
+                    If _owner Is Nothing Then Throw New KeyNotFoundException("Key not found: " & key)
                     t = New ToolBase(_owner, key)
                     _byKey(key) = t
                     _list.Add(t)
@@ -98,6 +118,16 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return t
             End Get
         End Property
+
+        ''' <summary>Adds the tools in this order; a key may be there once.</summary>
+        Public Sub AddRange(tools As ToolBase())
+            For Each t As ToolBase In tools
+                If _byKey.ContainsKey(t.Key) Then Throw New ArgumentException("Key already exists: " & t.Key)
+                If _owner IsNot Nothing Then t.Manager = _owner
+                _byKey(t.Key) = t
+                _list.Add(t)
+            Next
+        End Sub
 
         Friend ReadOnly Property All As List(Of ToolBase)
             Get

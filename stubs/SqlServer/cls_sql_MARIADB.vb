@@ -2,7 +2,8 @@
 ' connection. SQL batches go to MariaDB as they are, except the few T-SQL-only statements the program sends
 ' (sys.databases, sys.triggers, CREATE DATABASE [x], ALTER DATABASE .. SET RECOVERY, DBCC SHRINKFILE, BACKUP
 ' DATABASE, USE), which are answered from MariaDB's catalog and tools. Stored procedure calls become CALL with the
-' arguments matched by name (conventions: README.md).
+' arguments matched by name; parameterized text (sp_executesql) runs like a batch with its values as MariaDB
+' command parameters (conventions: README.md).
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports MySqlConnector
@@ -17,7 +18,8 @@ Public Class cls_sql_MARIADB
     Private Shared ReadOnly RX_CREATE_DB As New Regex("^CREATE\s+DATABASE\s+" & NAME_RX & "$", RegexOptions.IgnoreCase)
     Private Shared ReadOnly RX_RECOVERY As New Regex("^ALTER\s+DATABASE\s+" & NAME_RX & "\s+SET\s+RECOVERY\s+(SIMPLE|FULL|BULK_LOGGED)$", RegexOptions.IgnoreCase)
     Private Shared ReadOnly RX_SHRINKFILE As New Regex("^DBCC\s+SHRINKFILE\s*\(\s*N?'((?:[^']|'')*)'\s*(,\s*\d+\s*)?\)$", RegexOptions.IgnoreCase)
-    Private Shared ReadOnly RX_BACKUP As New Regex("^BACKUP\s+DATABASE\s+" & NAME_RX & "\s+TO\s+DISK\s*=\s*N?'((?:[^']|'')*)'(\s+WITH\s+.*)?$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+    ' database: name or @variable; disk: literal or @variable (the variables of a parameterized batch)
+    Private Shared ReadOnly RX_BACKUP As New Regex("^BACKUP\s+DATABASE\s+(?:" & NAME_RX & "|(@\w+))\s+TO\s+DISK\s*=\s*(?:N?'((?:[^']|'')*)'|(@\w+))(\s+WITH\s+.*)?$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
     Private Shared ReadOnly RX_TVP_DECL As New Regex("@(\w+)\s+(\w+)")
 
     Private ReadOnly m_out As cls_tds_WRITER
@@ -79,45 +81,93 @@ Public Class cls_sql_MARIADB
 
     Public Sub Batch(sql As String)
         Try
-            Dim t = sql.Trim().TrimEnd(";"c).Trim()
-            Dim m As Match
-            Dim rows As Long = -1
-            m = RX_USE.Match(t)
-            If m.Success Then
-                UseDatabase(Unquote(m.Groups(1).Value))
-            ElseIf RX_DATABASES.IsMatch(t) Then
-                rows = Results(Cmd("SELECT SCHEMA_NAME AS name, ROW_NUMBER() OVER (ORDER BY SCHEMA_NAME) AS database_id, " &
-                                   "DEFAULT_COLLATION_NAME AS collation_name FROM information_schema.SCHEMATA ORDER BY SCHEMA_NAME"),
-                               cls_tds_WRITER.TOKEN_DONE)
-            ElseIf RX_TRIGGERS.IsMatch(t) Then
-                rows = Results(Cmd("SELECT TRIGGER_NAME AS name, EVENT_OBJECT_TABLE AS parent_table, CREATED AS create_date " &
-                                   "FROM information_schema.TRIGGERS WHERE TRIGGER_SCHEMA = DATABASE() ORDER BY TRIGGER_NAME"),
-                               cls_tds_WRITER.TOKEN_DONE)
-            ElseIf RX_CREATE_DB.IsMatch(t) Then
-                m = RX_CREATE_DB.Match(t)
-                Cmd("CREATE DATABASE " & Q(Unquote(m.Groups(1).Value))).ExecuteNonQuery()
-            ElseIf RX_RECOVERY.IsMatch(t) Then
-                ' MariaDB keeps no recovery model per database (its redo log is the server's): only the name is checked
-                RequireDatabase(Unquote(RX_RECOVERY.Match(t).Groups(1).Value))
-            ElseIf RX_SHRINKFILE.IsMatch(t) Then
-                ' MariaDB has no log file per database: the database's own "<name>_log" and "<name>" files are known
-                Dim file = RX_SHRINKFILE.Match(t).Groups(1).Value.Replace("''", "'")
-                If Not (String.Equals(file, m_conn.Database & "_log", StringComparison.OrdinalIgnoreCase) OrElse
-                        String.Equals(file, m_conn.Database, StringComparison.OrdinalIgnoreCase)) Then
-                    Throw New cls_tds_ERROR(8985, "Could not locate file '" & file & "' for database '" & m_conn.Database & "' in sys.database_files. The file either does not exist, or was dropped.")
-                End If
-            ElseIf RX_BACKUP.IsMatch(t) Then
-                m = RX_BACKUP.Match(t)
-                Backup(Unquote(m.Groups(1).Value), m.Groups(2).Value.Replace("''", "'"))
-            Else
-                rows = Results(Cmd(sql), cls_tds_WRITER.TOKEN_DONE)
-            End If
+            Dim rows = RunText(sql, Nothing, cls_tds_WRITER.TOKEN_DONE)
             m_out.Done(cls_tds_WRITER.TOKEN_DONE, If(rows >= 0, cls_tds_WRITER.DONE_COUNT, 0), 0, Math.Max(rows, 0))
         Catch ex As Exception
             SendError(ex, cls_tds_WRITER.TOKEN_DONE, "")
         End Try
         m_out.Flush(4)
     End Sub
+
+    ''' <summary>sp_executesql: the text (first parameter) and its declarations (second), then the values by name.
+    ''' The text runs like a batch; the values go to MariaDB as command parameters, never pasted into the text, and
+    ''' in BACKUP DATABASE @db TO DISK = @path they are the name and the path.</summary>
+    Public Sub ExecuteSql(params As List(Of cls_tds_PARAM))
+        Try
+            If params.Count = 0 OrElse TypeOf params(0).Value IsNot String Then
+                Throw New cls_tds_ERROR(214, "Procedure expects parameter '@statement' of type 'ntext/nchar/nvarchar'.")
+            End If
+            Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+            For i = 2 To params.Count - 1
+                If params(i).IsOutput Then
+                    Throw New cls_tds_ERROR(8162, "The SQL Server stand-in returns no output parameters of parameterized text (" & params(i).Name & ").")
+                End If
+                values(params(i).Name) = params(i).Value
+            Next
+            Dim rows = RunText(CStr(params(0).Value), values, cls_tds_WRITER.TOKEN_DONEINPROC)
+            m_out.ReturnStatus(0)
+            m_out.Done(cls_tds_WRITER.TOKEN_DONEPROC, If(rows >= 0, cls_tds_WRITER.DONE_COUNT, 0), 0, Math.Max(rows, 0))
+        Catch ex As Exception
+            SendError(ex, cls_tds_WRITER.TOKEN_DONEPROC, "")
+        End Try
+        m_out.Flush(4)
+    End Sub
+
+    ''' <summary>Runs one batch text (values: the parameters of sp_executesql, else Nothing); sends its result sets
+    ''' and returns MariaDB's affected-rows count, or -1.</summary>
+    Private Function RunText(sql As String, values As Dictionary(Of String, Object), doneToken As Byte) As Long
+        Dim t = sql.Trim().TrimEnd(";"c).Trim()
+        Dim m As Match
+        Dim rows As Long = -1
+        m = RX_USE.Match(t)
+        If m.Success Then
+            UseDatabase(Unquote(m.Groups(1).Value))
+        ElseIf RX_DATABASES.IsMatch(t) Then
+            rows = Results(Cmd("SELECT SCHEMA_NAME AS name, ROW_NUMBER() OVER (ORDER BY SCHEMA_NAME) AS database_id, " &
+                               "DEFAULT_COLLATION_NAME AS collation_name FROM information_schema.SCHEMATA ORDER BY SCHEMA_NAME"),
+                           doneToken)
+        ElseIf RX_TRIGGERS.IsMatch(t) Then
+            rows = Results(Cmd("SELECT TRIGGER_NAME AS name, EVENT_OBJECT_TABLE AS parent_table, CREATED AS create_date " &
+                               "FROM information_schema.TRIGGERS WHERE TRIGGER_SCHEMA = DATABASE() ORDER BY TRIGGER_NAME"),
+                           doneToken)
+        ElseIf RX_CREATE_DB.IsMatch(t) Then
+            m = RX_CREATE_DB.Match(t)
+            Cmd("CREATE DATABASE " & Q(Unquote(m.Groups(1).Value))).ExecuteNonQuery()
+        ElseIf RX_RECOVERY.IsMatch(t) Then
+            ' MariaDB keeps no recovery model per database (its redo log is the server's): only the name is checked
+            RequireDatabase(Unquote(RX_RECOVERY.Match(t).Groups(1).Value))
+        ElseIf RX_SHRINKFILE.IsMatch(t) Then
+            ' MariaDB has no log file per database: the database's own "<name>_log" and "<name>" files are known
+            Dim file = RX_SHRINKFILE.Match(t).Groups(1).Value.Replace("''", "'")
+            If Not (String.Equals(file, m_conn.Database & "_log", StringComparison.OrdinalIgnoreCase) OrElse
+                    String.Equals(file, m_conn.Database, StringComparison.OrdinalIgnoreCase)) Then
+                Throw New cls_tds_ERROR(8985, "Could not locate file '" & file & "' for database '" & m_conn.Database & "' in sys.database_files. The file either does not exist, or was dropped.")
+            End If
+        ElseIf RX_BACKUP.IsMatch(t) Then
+            m = RX_BACKUP.Match(t)
+            Dim database = If(m.Groups(1).Success, Unquote(m.Groups(1).Value), VariableValue(m.Groups(2).Value, values))
+            Dim disk = If(m.Groups(3).Success, m.Groups(3).Value.Replace("''", "'"), VariableValue(m.Groups(4).Value, values))
+            Backup(database, disk)
+        Else
+            Dim c = Cmd(sql)
+            If values IsNot Nothing Then
+                For Each v In values
+                    c.Parameters.AddWithValue(v.Key, v.Value)
+                Next
+            End If
+            rows = Results(c, doneToken)
+        End If
+        Return rows
+    End Function
+
+    ''' <summary>The text value of a variable of a parameterized batch (137 when the batch has no such parameter).</summary>
+    Private Shared Function VariableValue(name As String, values As Dictionary(Of String, Object)) As String
+        Dim v As Object = Nothing
+        If values Is Nothing OrElse Not values.TryGetValue(name, v) Then
+            Throw New cls_tds_ERROR(137, "Must declare the scalar variable """ & name & """.")
+        End If
+        Return Convert.ToString(v)
+    End Function
 
     Private Sub UseDatabase(name As String)
         Dim old = m_conn.Database

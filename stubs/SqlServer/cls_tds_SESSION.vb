@@ -1,6 +1,6 @@
 ' Stand-in for Microsoft SQL Server (TDS listener handing on to MariaDB): one client connection. Reads TDS
-' messages (PRELOGIN, LOGIN7, SQL batch, RPC, attention), answers the login itself and hands batches and procedure
-' calls to its own MariaDB connection (cls_sql_MARIADB).
+' messages (PRELOGIN, LOGIN7, SQL batch, RPC, attention), answers the login itself and hands batches, procedure
+' calls and parameterized text (sp_executesql) to its own MariaDB connection (cls_sql_MARIADB).
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Text
@@ -13,6 +13,7 @@ Public Class cls_tds_SESSION
     Private Const PKT_ATTENTION As Byte = &H6
     Private Const PKT_LOGIN7 As Byte = &H10
     Private Const PKT_PRELOGIN As Byte = &H12
+    Private Const PROCID_EXECUTESQL As Integer = 10
 
     Private ReadOnly m_client As TcpClient
     Private ReadOnly m_stream As NetworkStream
@@ -181,9 +182,15 @@ Public Class cls_tds_SESSION
         Try
             Dim nameLen As Integer = r.ReadUInt16()
             If nameLen = &HFFFF Then
-                Throw New cls_tds_ERROR(2812, "The SQL Server stand-in runs stored procedures by name only (procedure id " & r.ReadUInt16() & ").")
+                ' a system procedure by number: SqlClient sends text with parameters as sp_executesql (10)
+                Dim procId As Integer = r.ReadUInt16()
+                If procId <> PROCID_EXECUTESQL Then
+                    Throw New cls_tds_ERROR(2812, "The SQL Server stand-in runs stored procedures by name, and sp_executesql (procedure id " & procId & ").")
+                End If
+                procName = "sp_executesql"
+            Else
+                procName = Encoding.Unicode.GetString(r.ReadBytes(nameLen * 2))
             End If
-            procName = Encoding.Unicode.GetString(r.ReadBytes(nameLen * 2))
             r.ReadUInt16()
             Do While r.BaseStream.Position < r.BaseStream.Length
                 Dim p As New cls_tds_PARAM
@@ -200,7 +207,11 @@ Public Class cls_tds_SESSION
             m_out.Flush(PKT_REPLY)
             Return
         End Try
-        m_db.Rpc(procName, params)
+        If String.Equals(procName, "sp_executesql", StringComparison.OrdinalIgnoreCase) Then
+            m_db.ExecuteSql(params)
+        Else
+            m_db.Rpc(procName, params)
+        End If
     End Sub
 
 End Class

@@ -1,7 +1,8 @@
 ' Stand-in for Microsoft SQL Server (TDS listener handing on to MariaDB): one TDS column/parameter type
 ' (TYPE_INFO) - reads it and its values from a client's RPC, writes it and its values in results and output
 ' parameters. Only the types the program sends or reads: int/bigint, bit, decimal, float, datetime, time,
-' nvarchar (also max), varbinary (also max), and the table-valued parameter.
+' nvarchar (also max), varbinary (also max), the table-valued parameter, and ntext (the text of a long
+' parameterized statement).
 Imports System.IO
 Imports System.Numerics
 Imports System.Text
@@ -20,6 +21,7 @@ Public Class cls_tds_TYPE
     Public Const NCHAR As Byte = &HEF
     Public Const BIGVARBIN As Byte = &HA5
     Public Const TVP As Byte = &HF3
+    Public Const NTEXT As Byte = &H63
 
     Public Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
@@ -65,6 +67,9 @@ Public Class cls_tds_TYPE
                 r.ReadBytes(5)
             Case BIGVARBIN
                 t.MaxLen = r.ReadUInt16()
+            Case NTEXT
+                t.MaxLen = r.ReadInt32()
+                r.ReadBytes(5)
             Case TVP
                 ReadBVarChar(r) : ReadBVarChar(r) : t.Name = ReadBVarChar(r)
                 t.Columns = New List(Of cls_tds_TYPE)
@@ -145,6 +150,10 @@ Public Class cls_tds_TYPE
                 Dim b = If(IsPlp, ReadPlp(r), ReadShortBytes(r))
                 If b Is Nothing Then Return DBNull.Value
                 Return b
+            Case NTEXT
+                Dim len = r.ReadInt32()
+                If len = -1 Then Return DBNull.Value
+                Return Encoding.Unicode.GetString(r.ReadBytes(len))
             Case TVP
                 Dim rows As New List(Of Object())
                 Do While r.ReadByte() = 1
