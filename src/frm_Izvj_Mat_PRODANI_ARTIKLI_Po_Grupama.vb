@@ -1,0 +1,455 @@
+''' <summary>
+''' Prodani artikli po grupama (dnevno ili periodicno): grupe artikala s totalima i, ispod svake
+''' grupe, njeni artikli (Artikli_DataSource_DSet s vezom ga_id_pk - ar_grupa_fk), graf prometa po
+''' grupama, redoslijed artikala i totali izvjesca.
+''' </summary>
+Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama
+
+    Public var_CurrentObj As cls_izvj_Mat_PRODANI_ARTIKLI_Po_Grupama
+    Private enum_FrmListView As Enum_FormListView
+    Private enum_ChartDisplay As Enum_ChartView
+
+    Public Sub New()
+        Try
+            InitializeComponent()
+            Call Display_GUI()
+            Call SetAllStaticStrings()
+            Call DisplayGraphAndList()
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
+                Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+            Else
+                Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            End If
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730000" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        Try
+            Select Case e.KeyCode
+                Case Keys.F1
+                    Call StartOption_Graf()
+                Case Keys.F2
+                    Call StartOption_REDOSLIJED()
+                Case Keys.F5
+                    Call StartOption_Graf_TEXT()
+                Case Keys.F6
+                    Call StartOption_Graf_ALL()
+                Case Keys.Oemplus
+                    Call StartOption_Graf_PLUS()
+                Case Keys.OemMinus
+                    Call StartOption_Graf_MINUS()
+                Case Keys.A
+                    Call mod_ultra_grid_ExpandAll(UltraGrid_Main)
+                Case Keys.N
+                    Call mod_ultra_grid_CollapseAll(UltraGrid_Main)
+                Case Keys.F8
+                    Call StartOption_Graf_LEFT_ALL()
+                Case Keys.F9
+                    Call StartOption_Graf_RIGHT_ALL()
+                Case Keys.F7
+                    Call StartOption_TISAK()
+                Case Keys.F10
+                    Call memFrm_Calculator.ShowDialog()
+                Case Keys.F11
+                    Call memFrm_Calendar.ShowDialog()
+                Case Keys.Left
+                    Call StartOption_Graf_LEFT()
+                    e.Handled = True
+                Case Keys.Right
+                    Call StartOption_Graf_RIGHT()
+                    e.Handled = True
+                Case Keys.Escape
+                    Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            End Select
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730001" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraChart_Main_InvalidDataReceived(ByVal sender As Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs) Handles UltraChart_Main.InvalidDataReceived
+        Try
+            e.Text = frmReport_ProdArtikli_Chart_Empty
+            e.LabelStyle.FontColor = ObjSkin_FORMS.Form_ForeColor_Headline
+            e.LabelStyle.Font = New System.Drawing.Font("Tahoma", 18)
+            e.LabelStyle.FontSizeBestFit = True
+            e.LabelStyle.HorizontalAlign = StringAlignment.Center
+            e.LabelStyle.VerticalAlign = StringAlignment.Center
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730002" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub SetData(ByVal inObj As cls_izvj_Mat_PRODANI_ARTIKLI_Po_Grupama)
+        Try
+            var_CurrentObj = inObj
+            Select Case inObj.enum_PeriodType
+                Case Enum_Period_Type.DNEVNO
+                    Me.Text = frmReport_ProdArtikli_PoGrupi_DAY_PRODANI_ARTIKLI
+                    lbl_main.Text = frmReport_ProdArtikli_PoGrupi_DAY_PRODANI_ARTIKLI
+                    lbl_period.Text = str_ZA_DAN & " " & inObj.SelDate.ToString("dd.MM.yyyy")
+                Case Else
+                    Me.Text = frmReport_ProdArtikli_PoGrupi_PERIOD_PRODANI_ARTIKLI
+                    lbl_main.Text = frmReport_ProdArtikli_PoGrupi_PERIOD_PRODANI_ARTIKLI
+                    lbl_period.Text = str_ZA_PERIOD & " " & inObj.SelDate_Start.ToString("dd.MM.yyyy") & " - " & inObj.SelDate_End.ToString("dd.MM.yyyy")
+            End Select
+            UltraGrid_Main.DataSource = inObj.Artikli_DataSource_DSet
+            inObj.SortBy_Index = 2
+            Call Apply_SortByCurrentIndex()
+            lbl_POVRATNA_NAKNADA.Text = inObj.v__T_O_T_A_L__POV_NAK.ToString("####,##0.00")
+            lbl_osnovica.Text = inObj.v__T_O_T_A_L__OSNOVICA.ToString("####,##0.00")
+            lbl_PDV.Text = inObj.v__T_O_T_A_L__PDV.ToString("####,##0.00")
+            lbl_TOTAL.Text = inObj.v__T_O_T_A_L.ToString("####,##0.00")
+            UltraGrid_Main.Text = frmItemNr_GridCaption & ":  " & inObj.Orig_Artikli_DTable.Rows.Count
+            Dim dtGrupe As DataTable = inObj.Artikli_DataSource_DSet.Tables(0)
+            Call SET_GUI_FORMS_ULTRACHART_COLUMN(UltraChart_Main, dtGrupe, dtGrupe.DefaultView, "ga_name", "TOT_UKUPNO", "<DATA_VALUE:###,0.00>")
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730003" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub SetAllStaticStrings()
+        Try
+            lab_F_options_1.Text = frmReport_ProdArtikli_F_option_1
+            lab_F_options_2.Text = frmReport_ProdArtikli_F_option_2
+            lbl_Stat5.Text = str_PT_POV_NAK
+            lbl_Stat4.Text = str_PT_OSNOVICA
+            lbl_Stat2.Text = str_PT_PDV
+            lbl_Stat3.Text = str_PT_UKUPNO
+            UltraButton_Redoslijed.Text = str_Btn_REDOSLIJED
+            UltraButton_Graf.Text = str_Btn_Graf
+            UltraButton_Graf_Text.Text = str_Btn_Graf_Text
+            UltraButton_Graf_All.Text = str_Btn_Graf_All
+            UltraButton_Graf_Plus.Text = str_Btn_Graf_Plus
+            UltraButton_Graf_Minus.Text = str_Btn_Graf_Minus
+            UltraButton_Graf_LeftAll.Text = str_Btn_Graf_LeftAll
+            UltraButton_Graf_Left.Text = str_Btn_Graf_Left
+            UltraButton_Graf_Right.Text = str_Btn_Graf_Right
+            UltraButton_Graf_RightAll.Text = str_Btn_Graf_RightAll
+            UltraButton_Tisak.Text = str_Btn_ISPIS
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730004" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub DisplayGraphAndList()
+        Try
+            Select Case enum_FrmListView
+                Case Enum_FormListView.LIST_FULL_SCREEN
+                    Me.SplitContainerMain.SplitterDistance = 0
+                Case Enum_FormListView.LIST_AND_GRAPH
+                    Me.SplitContainerMain.SplitterDistance = CInt(Me.SplitContainerMain.Height / 3)
+                Case Enum_FormListView.GRAPH_FULL_SCREEN
+                    Me.SplitContainerMain.SplitterDistance = Me.SplitContainerMain.Height
+            End Select
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730005" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub Display_GUI()
+        Try
+            Me.BackColor = ObjSkin_FORMS.Form_BackColor
+            Call SET_GUI_FORMS_LABEL_HEADLINE(lbl_main)
+            Call SET_GUI_FORMS_LABEL_COUNT(lbl_period)
+            Call SET_GUI_FORMS_LABEL_COUNT(lbl_SortBy)
+            Call SET_GUI_FORMS_LABEL_STATIC(lbl_Stat5)
+            Call SET_GUI_FORMS_LABEL_MAIN(lbl_POVRATNA_NAKNADA)
+            Call SET_GUI_FORMS_LABEL_STATIC(lbl_Stat4)
+            Call SET_GUI_FORMS_LABEL_MAIN(lbl_osnovica)
+            Call SET_GUI_FORMS_LABEL_STATIC(lbl_Stat2)
+            Call SET_GUI_FORMS_LABEL_MAIN(lbl_PDV)
+            Call SET_GUI_FORMS_LABEL_STATIC(lbl_Stat3)
+            Call SET_GUI_FORMS_LABEL_MAIN(lbl_TOTAL)
+            Call SET_GUI_FORMS_LABEL_F_OPTIONS(lab_F_options_1)
+            Call SET_GUI_FORMS_LABEL_F_OPTIONS(lab_F_options_2)
+            Call SET_GUI_FORMS_ULTRA_GRID(UltraGrid_Main)
+            For Each btn As Infragistics.Win.Misc.UltraButton In New Infragistics.Win.Misc.UltraButton() {UltraButton_Redoslijed, UltraButton_Graf, UltraButton_Graf_Text, UltraButton_Graf_All, UltraButton_Graf_Plus, UltraButton_Graf_Minus, UltraButton_Graf_LeftAll, UltraButton_Graf_Left, UltraButton_Graf_Right, UltraButton_Graf_RightAll, UltraButton_Tisak, UltraButton_Cancel, UltraButton_page_up, UltraButton_up, UltraButton_down, UltraButton_page_down}
+                Call SET_GUI_FORMS_ULTRA_BUTTON(btn)
+            Next
+
+            ' PC izdanje: samo lista s F tipkama; ostala izdanja: gumbi na dnu i strelice
+            Dim isPC As Boolean = (varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC)
+            If isPC Then UltraGrid_Main.Dock = DockStyle.Fill
+            Panel_Buttons_UpDown.Visible = Not isPC
+            Panel_Bottom_Buttons.Visible = Not isPC
+            lab_F_options_1.Visible = isPC
+            lab_F_options_2.Visible = isPC
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730006" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Function GetOrderDatatable() As DataTable
+        Dim DT As New DataTable
+        DT.Columns.Add("SortIndex", Type.GetType("System.Int32"))
+        DT.Columns.Add("SortByName", Type.GetType("System.String"))
+        DT.Rows.Add(New Object() {1, str_SortBy_SIFRA_ARTIKLA})
+        DT.Rows.Add(New Object() {2, str_SortBy_NAZIV_ARTIKLA})
+        DT.Rows.Add(New Object() {4, str_SortBy_KOLICINA})
+        DT.Rows.Add(New Object() {5, str_SortBy_CIJENA})
+        DT.Rows.Add(New Object() {6, str_SortBy_IZNOS})
+        Return DT
+    End Function
+
+    Public Sub Apply_SortByCurrentIndex()
+        Try
+            Select Case var_CurrentObj.SortBy_Index
+                Case 1
+                    var_CurrentObj.Orig_Artikli_DView.Sort = "ar_sifra"
+                    var_CurrentObj.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_SIFRA_ARTIKLA
+                    var_CurrentObj.SortBy_ColumnName = "ar_sifra"
+                Case 2
+                    var_CurrentObj.Orig_Artikli_DView.Sort = "ar_naziv"
+                    var_CurrentObj.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_NAZIV_ARTIKLA
+                    var_CurrentObj.SortBy_ColumnName = "ar_naziv"
+                Case 4
+                    var_CurrentObj.Orig_Artikli_DView.Sort = "Kolicina"
+                    var_CurrentObj.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_KOLICINA
+                    var_CurrentObj.SortBy_ColumnName = "Kolicina"
+                Case 5
+                    var_CurrentObj.Orig_Artikli_DView.Sort = "rs_cijena"
+                    var_CurrentObj.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_CIJENA
+                    var_CurrentObj.SortBy_ColumnName = "rs_cijena"
+                Case 6
+                    var_CurrentObj.Orig_Artikli_DView.Sort = "TOTAL"
+                    var_CurrentObj.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_IZNOS
+                    var_CurrentObj.SortBy_ColumnName = "TOTAL"
+            End Select
+            lbl_SortBy.Text = var_CurrentObj.SortBy_Description
+            ' artikli unutar grupa u mrezi slijede isti redoslijed
+            var_CurrentObj.Artikli_DataSource_DSet.Tables(1).DefaultView.Sort = var_CurrentObj.SortBy_ColumnName
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730007" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub StartOption_REDOSLIJED()
+        Try
+            Dim frm_ListSelect As New frm_Pub_LIST_SELECT_SORTBY
+            Call frm_ListSelect.SetData(GetOrderDatatable)
+            frm_ListSelect.ShowDialog()
+            If frm_ListSelect.DialogResult = Windows.Forms.DialogResult.OK Then
+                var_CurrentObj.SortBy_Index = CType(frm_ListSelect.sel_SortByRow.Cells("SortIndex").Value, Integer)
+                Call Apply_SortByCurrentIndex()
+            End If
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730008" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraGrid_Main_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Main.AfterRowActivate
+        Try
+            UltraGrid_Main.ActiveRow.Selected = True
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730009" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraGrid_Main_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid_Main.InitializeLayout
+        Try
+            Call mod_ultra_grid_SetAllColumns_Unvisible_NoEdit(UltraGrid_Main)
+            UltraGrid_Main.DisplayLayout.Bands(0).HeaderVisible = False
+            UltraGrid_Main.DisplayLayout.Bands(0).ColHeadersVisible = True
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "ga_name", str_GridHeader_GRUPA_ARTIKALA, "", 250, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 0)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "TOT_COUNT", str_GridHeader_BROJ_STAVKI_1, "", 80, , , 1)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "TOT_POV_NAK", str_GridHeader_POV_NAK, "N2", 100, , , 2)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "TOT_OSNOVICA", str_GridHeader_OSNOVICA, "N2", 130, , , 3)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "TOT_PDV", str_GridHeader_PDV, "N2", 110, , , 4)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "TOT_UKUPNO", str_GridHeader_UKUPNO, "N2", 130, , , 5)
+            ' artikli grupe (druga razina mreze)
+            With UltraGrid_Main.DisplayLayout.Bands(1)
+                If .Columns.Count <> 0 Then
+                    For Each c As Infragistics.Win.UltraWinGrid.UltraGridColumn In .Columns
+                        c.Hidden = True
+                    Next
+                    For Each k As String() In New String()() {New String() {"ar_sifra", str_GridHeader_SIFRA, ""}, New String() {"ar_naziv", str_GridHeader_NAZIV_ARTIKLA, ""}, New String() {"rs_cijena", str_GridHeader_CIJENA, "N2"}, New String() {"Kolicina", str_GridHeader_KOLICINA, "N2"}, New String() {"TOTAL", str_GridHeader_IZNOS, "N2"}}
+                        .Columns(k(0)).Hidden = False
+                        .Columns(k(0)).Header.Caption = k(1)
+                        .Columns(k(0)).Format = k(2)
+                    Next
+                End If
+            End With
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730010" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraButton_NAVIGATION_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_page_up.Click, UltraButton_up.Click, UltraButton_down.Click, UltraButton_page_down.Click
+        Try
+            Call mod_ultra_grid_NavigateBtnPresseed(UltraGrid_Main, CType(sender, Infragistics.Win.Misc.UltraButton).Name)
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730011" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraButton_Options_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_Redoslijed.Click, UltraButton_Graf.Click, UltraButton_Graf_Text.Click, UltraButton_Graf_All.Click, UltraButton_Graf_Plus.Click, UltraButton_Graf_Minus.Click, UltraButton_Graf_LeftAll.Click, UltraButton_Graf_Left.Click, UltraButton_Graf_Right.Click, UltraButton_Graf_RightAll.Click, UltraButton_Tisak.Click
+        Try
+            Select Case CType(sender, Infragistics.Win.Misc.UltraButton).Name
+                Case "UltraButton_Redoslijed"
+                    Call StartOption_REDOSLIJED()
+                Case "UltraButton_Graf"
+                    Call StartOption_Graf()
+                Case "UltraButton_Graf_Text"
+                    Call StartOption_Graf_TEXT()
+                Case "UltraButton_Graf_All"
+                    Call StartOption_Graf_ALL()
+                Case "UltraButton_Graf_Plus"
+                    Call StartOption_Graf_PLUS()
+                Case "UltraButton_Graf_Minus"
+                    Call StartOption_Graf_MINUS()
+                Case "UltraButton_Graf_LeftAll"
+                    Call StartOption_Graf_LEFT_ALL()
+                Case "UltraButton_Graf_Left"
+                    Call StartOption_Graf_LEFT()
+                Case "UltraButton_Graf_Right"
+                    Call StartOption_Graf_RIGHT()
+                Case "UltraButton_Graf_RightAll"
+                    Call StartOption_Graf_RIGHT_ALL()
+                Case "UltraButton_Tisak"
+                    Call StartOption_TISAK()
+            End Select
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730012" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub UltraButton_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_Cancel.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+    End Sub
+
+    Private Sub Panel_Buttons_UpDown_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel_Buttons_UpDown.Resize
+        Try
+            Dim buttons() As Infragistics.Win.Misc.UltraButton = {UltraButton_page_up, UltraButton_up, UltraButton_down, UltraButton_page_down}
+            Dim h As Integer = CInt((Panel_Buttons_UpDown.Height - ((buttons.Length - 1) * var_RazmakIzmedjuBotuna)) / buttons.Length)
+            For i As Integer = 0 To buttons.Length - 1
+                buttons(i).Height = h
+                buttons(i).Location = New System.Drawing.Point(buttons(i).Location.X, i * (h + var_RazmakIzmedjuBotuna))
+            Next
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730013" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub Panel_Bottom_Buttons_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel_Bottom_Buttons.Resize
+        Try
+            Dim buttons() As Infragistics.Win.Misc.UltraButton = {UltraButton_Redoslijed, UltraButton_Graf, UltraButton_Graf_Text, UltraButton_Graf_All, UltraButton_Graf_Plus, UltraButton_Graf_Minus, UltraButton_Graf_LeftAll, UltraButton_Graf_Left, UltraButton_Graf_Right, UltraButton_Graf_RightAll, UltraButton_Tisak, UltraButton_Cancel}
+            Dim wd As Integer = CInt((Panel_Bottom_Buttons.Width - ((buttons.Length - 1) * var_RazmakIzmedjuBotuna)) / buttons.Length)
+            For i As Integer = 0 To buttons.Length - 1
+                buttons(i).Width = wd
+                buttons(i).Location = New System.Drawing.Point(i * (wd + var_RazmakIzmedjuBotuna), buttons(i).Location.Y)
+            Next
+            UltraButton_Cancel.Width = Panel_Bottom_Buttons.Width - UltraButton_Cancel.Location.X
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730014" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    '----------------------------------------------------------------------------------------------
+    ' GRAF: lista / lista i graf / graf, tekst grafa, zoom i pomak po osi X
+    '----------------------------------------------------------------------------------------------
+    Public Sub StartOption_Graf()
+        If enum_FrmListView = Enum_FormListView.LIST_FULL_SCREEN Then
+            enum_FrmListView = Enum_FormListView.LIST_AND_GRAPH
+        ElseIf enum_FrmListView = Enum_FormListView.LIST_AND_GRAPH Then
+            enum_FrmListView = Enum_FormListView.GRAPH_FULL_SCREEN
+        Else
+            enum_FrmListView = Enum_FormListView.LIST_FULL_SCREEN
+        End If
+        Call DisplayGraphAndList()
+    End Sub
+
+    Public Sub StartOption_Graf_TEXT()
+        Try
+            If enum_ChartDisplay = Enum_ChartView.NO_LABEL Then
+                enum_ChartDisplay = Enum_ChartView.CHART_TEXT
+            ElseIf enum_ChartDisplay = Enum_ChartView.CHART_TEXT Then
+                enum_ChartDisplay = Enum_ChartView.CHART_AND_ASIX_TEXT
+            ElseIf enum_ChartDisplay = Enum_ChartView.CHART_AND_ASIX_TEXT Then
+                enum_ChartDisplay = Enum_ChartView.ASIX_TEXT
+            Else
+                enum_ChartDisplay = Enum_ChartView.NO_LABEL
+            End If
+            Call SET_GUI_FORMS_ULTRACHART_COLUMN_VIEW(UltraChart_Main, enum_ChartDisplay)
+        Catch ex As Exception
+            Call mod_log_ErrorFileWrite("333730015" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Public Sub StartOption_Graf_ALL()
+        UltraChart_Main.Axis.X.ScrollScale.Scale = 1
+        UltraChart_Main.Axis.X.ScrollScale.Scroll = 0
+        UltraChart_Main.Axis.Y.ScrollScale.Scale = 1
+        UltraChart_Main.Axis.Y.ScrollScale.Scroll = 0
+    End Sub
+
+    Public Sub StartOption_Graf_PLUS()
+        UltraChart_Main.Axis.X.ScrollScale.Scale = Math.Max(0.0001, UltraChart_Main.Axis.X.ScrollScale.Scale - UltraChart_Main.Axis.X.ScrollScale.Scale / 10)
+    End Sub
+
+    Public Sub StartOption_Graf_MINUS()
+        UltraChart_Main.Axis.X.ScrollScale.Scale = Math.Min(1, UltraChart_Main.Axis.X.ScrollScale.Scale + UltraChart_Main.Axis.X.ScrollScale.Scale / 10)
+    End Sub
+
+    Public Sub StartOption_Graf_LEFT()
+        UltraChart_Main.Axis.X.ScrollScale.Scroll = Math.Max(0.0001, UltraChart_Main.Axis.X.ScrollScale.Scroll - UltraChart_Main.Axis.X.ScrollScale.Scale / 3)
+    End Sub
+
+    Public Sub StartOption_Graf_RIGHT()
+        UltraChart_Main.Axis.X.ScrollScale.Scroll = Math.Min(1, UltraChart_Main.Axis.X.ScrollScale.Scroll + UltraChart_Main.Axis.X.ScrollScale.Scale / 3)
+    End Sub
+
+    Public Sub StartOption_Graf_LEFT_ALL()
+        UltraChart_Main.Axis.X.ScrollScale.Scroll = 0
+    End Sub
+
+    Public Sub StartOption_Graf_RIGHT_ALL()
+        UltraChart_Main.Axis.X.ScrollScale.Scroll = 1
+    End Sub
+
+    '----------------------------------------------------------------------------------------------
+    ' TISAK: POS pisac, A4, PDF, Excel (iz mreze), e-mail
+    '----------------------------------------------------------------------------------------------
+    Private Function Get_FileName() As String
+        Dim var_FileName As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " "
+        If var_CurrentObj.enum_PeriodType = Enum_Period_Type.DNEVNO Then
+            var_FileName &= str_Report_Title_MATERIJALNO_PRODANI_ARTIKLI_PO_GRUPAMA & " " & var_CurrentObj.SelDate.ToString("dd.MM.yyyy")
+        Else
+            var_FileName &= str_Report_Title_MATERIJALNO_PRODANI_ARTIKLI_PO_GRUPAMA & " " & var_CurrentObj.SelDate_Start.ToString("dd.MM.yyyy") & "-" & var_CurrentObj.SelDate_End.ToString("dd.MM.yyyy")
+        End If
+        Return var_FileName
+    End Function
+
+    Public Sub StartOption_TISAK()
+        Try
+            If var_CurrentObj.Orig_Artikli_DTable Is Nothing Then Exit Sub
+            If var_CurrentObj.Orig_Artikli_DTable.Rows.Count = 0 Then Exit Sub
+            Dim frm_SelPrint As New frm_Pub_PRINT_SELECT
+            frm_SelPrint.ShowDialog()
+            Me.Refresh()
+            Application.DoEvents()
+            Select Case frm_SelPrint.v_Selected_Index
+                Case Enum_PrintSelect.PRINT_POS
+                    Dim frm_PosPrint As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_CurrentObj.v__T_O_T_A_L)
+                    frm_PosPrint.SetPrintObjectAndIndex(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPAMA)
+                    frm_PosPrint.ShowDialog()
+                Case Enum_PrintSelect.PRINT_A4
+                    Dim frm_A4Print As New frm_Pub_PRINT_A4()
+                    frm_A4Print.StartPrint(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPAMA)
+                    frm_A4Print.ShowDialog()
+                Case Enum_PrintSelect.PRINT_PDF
+                    Call mod_print_pdf_CREATE_PDF(Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPAMA, Get_FileName(), var_CurrentObj)
+                Case Enum_PrintSelect.PRINT_EXCEL_FILE
+                    Call mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPAMA, Get_FileName(), var_CurrentObj, UltraGrid_Main)
+                Case Enum_PrintSelect.PRINT_EMAIL
+                    Call mod_print_email_EMAIL_SEND(Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPAMA, Get_FileName(), var_CurrentObj)
+            End Select
+        Catch ex As Exception
+            Dim frm_msgBox As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            frm_msgBox.ShowDialog()
+            Call mod_log_ErrorFileWrite("333730016" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+End Class

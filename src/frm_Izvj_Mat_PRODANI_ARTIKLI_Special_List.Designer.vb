@@ -1,0 +1,477 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.lbl_main = New System.Windows.Forms.Label()
+        Me.lbl_period = New System.Windows.Forms.Label()
+        Me.lbl_SortBy = New System.Windows.Forms.Label()
+        Me.lbl_filter = New System.Windows.Forms.Label()
+        Me.SplitContainerMain = New System.Windows.Forms.SplitContainer()
+        Me.UltraChart_Main = New Infragistics.Win.UltraWinChart.UltraChart()
+        Me.PanelGrid = New System.Windows.Forms.Panel()
+        Me.UltraGrid_Main = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        Me.Panel_Buttons_UpDown = New System.Windows.Forms.Panel()
+        Me.UltraButton_page_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_page_down = New Infragistics.Win.Misc.UltraButton()
+        Me.lbl_Stat3 = New System.Windows.Forms.Label()
+        Me.lbl_TOTAL = New System.Windows.Forms.Label()
+        Me.Panel_Bottom_Buttons = New System.Windows.Forms.Panel()
+        Me.UltraButton_Redoslijed = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_Text = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_All = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_Plus = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_Minus = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_LeftAll = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_Left = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_Right = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Graf_RightAll = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Tisak = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Cancel = New Infragistics.Win.Misc.UltraButton()
+        Me.lab_F_options_1 = New System.Windows.Forms.Label()
+        Me.lab_F_options_2 = New System.Windows.Forms.Label()
+        CType(Me.SplitContainerMain, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainerMain.Panel1.SuspendLayout()
+        Me.SplitContainerMain.Panel2.SuspendLayout()
+        Me.SplitContainerMain.SuspendLayout()
+        CType(Me.UltraChart_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelGrid.SuspendLayout()
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel_Buttons_UpDown.SuspendLayout()
+        Me.Panel_Bottom_Buttons.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lbl_main
+        '
+        Me.lbl_main.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_main.Font = New System.Drawing.Font("Tahoma", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_main.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_main.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_main.Location = New System.Drawing.Point(2, 2)
+        Me.lbl_main.Name = "lbl_main"
+        Me.lbl_main.Size = New System.Drawing.Size(994, 40)
+        Me.lbl_main.TabIndex = 0
+        Me.lbl_main.Text = "x IZVJESCE"
+        '
+        'lbl_period
+        '
+        Me.lbl_period.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_period.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_period.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lbl_period.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_period.Location = New System.Drawing.Point(2, 43)
+        Me.lbl_period.Name = "lbl_period"
+        Me.lbl_period.Size = New System.Drawing.Size(994, 28)
+        Me.lbl_period.TabIndex = 1
+        Me.lbl_period.Text = "x ZA PERIOD OD 01.01.2024 DO 31.01.2024"
+        '
+        'lbl_SortBy
+        '
+        Me.lbl_SortBy.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_SortBy.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_SortBy.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lbl_SortBy.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_SortBy.Location = New System.Drawing.Point(3, 73)
+        Me.lbl_SortBy.Name = "lbl_SortBy"
+        Me.lbl_SortBy.Size = New System.Drawing.Size(995, 18)
+        Me.lbl_SortBy.TabIndex = 2
+        Me.lbl_SortBy.Text = "x Slozeno prema:"
+        '
+        'lbl_filter
+        '
+        Me.lbl_filter.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_filter.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_filter.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lbl_filter.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_filter.Location = New System.Drawing.Point(3, 93)
+        Me.lbl_filter.Name = "lbl_filter"
+        Me.lbl_filter.Size = New System.Drawing.Size(995, 20)
+        Me.lbl_filter.TabIndex = 3
+        Me.lbl_filter.Text = "x Filter"
+        '
+        'SplitContainerMain
+        '
+        Me.SplitContainerMain.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SplitContainerMain.IsSplitterFixed = True
+        Me.SplitContainerMain.Orientation = System.Windows.Forms.Orientation.Horizontal
+        Me.SplitContainerMain.Panel1MinSize = 0
+        Me.SplitContainerMain.Panel2MinSize = 0
+        Me.SplitContainerMain.SplitterWidth = 2
+        Me.SplitContainerMain.TabStop = False
+        Me.SplitContainerMain.Panel1.Controls.Add(Me.UltraChart_Main)
+        Me.SplitContainerMain.Panel2.Controls.Add(Me.PanelGrid)
+        Me.SplitContainerMain.Location = New System.Drawing.Point(4, 115)
+        Me.SplitContainerMain.Name = "SplitContainerMain"
+        Me.SplitContainerMain.Size = New System.Drawing.Size(988, 447)
+        Me.SplitContainerMain.SplitterDistance = 138
+        Me.SplitContainerMain.TabIndex = 4
+        '
+        'UltraChart_Main
+        '
+        Me.UltraChart_Main.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.UltraChart_Main.ChartType = Infragistics.UltraChart.Shared.Styles.ChartType.ColumnChart
+        Me.UltraChart_Main.BackColor = System.Drawing.Color.Black
+        Me.UltraChart_Main.Border.Thickness = 0
+        Me.UltraChart_Main.Tooltips.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.8!)
+        Me.UltraChart_Main.Location = New System.Drawing.Point(0, 0)
+        Me.UltraChart_Main.Name = "UltraChart_Main"
+        Me.UltraChart_Main.Size = New System.Drawing.Size(988, 138)
+        Me.UltraChart_Main.TabIndex = 5
+        '
+        'PanelGrid
+        '
+        Me.PanelGrid.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelGrid.Controls.Add(Me.UltraGrid_Main)
+        Me.PanelGrid.Controls.Add(Me.Panel_Buttons_UpDown)
+        Me.PanelGrid.Location = New System.Drawing.Point(0, 0)
+        Me.PanelGrid.Name = "PanelGrid"
+        Me.PanelGrid.Size = New System.Drawing.Size(988, 307)
+        Me.PanelGrid.TabIndex = 6
+        '
+        'UltraGrid_Main
+        '
+        Me.UltraGrid_Main.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.UltraGrid_Main.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColMoving = Infragistics.Win.UltraWinGrid.AllowColMoving.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.[Single]
+        Me.UltraGrid_Main.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraGrid_Main.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid_Main.Name = "UltraGrid_Main"
+        Me.UltraGrid_Main.Size = New System.Drawing.Size(891, 307)
+        Me.UltraGrid_Main.TabIndex = 7
+        '
+        'Panel_Buttons_UpDown
+        '
+        Me.Panel_Buttons_UpDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel_Buttons_UpDown.Controls.Add(Me.UltraButton_page_up)
+        Me.Panel_Buttons_UpDown.Controls.Add(Me.UltraButton_up)
+        Me.Panel_Buttons_UpDown.Controls.Add(Me.UltraButton_down)
+        Me.Panel_Buttons_UpDown.Controls.Add(Me.UltraButton_page_down)
+        Me.Panel_Buttons_UpDown.Location = New System.Drawing.Point(895, 0)
+        Me.Panel_Buttons_UpDown.Name = "Panel_Buttons_UpDown"
+        Me.Panel_Buttons_UpDown.Size = New System.Drawing.Size(93, 307)
+        Me.Panel_Buttons_UpDown.TabIndex = 8
+        '
+        'UltraButton_page_up
+        '
+        Me.UltraButton_page_up.AcceptsFocus = False
+        Me.UltraButton_page_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_page_up.Location = New System.Drawing.Point(0, 0)
+        Me.UltraButton_page_up.Name = "UltraButton_page_up"
+        Me.UltraButton_page_up.Size = New System.Drawing.Size(93, 72)
+        Me.UltraButton_page_up.TabIndex = 9
+        Me.UltraButton_page_up.Text = "PgUp"
+        '
+        'UltraButton_up
+        '
+        Me.UltraButton_up.AcceptsFocus = False
+        Me.UltraButton_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_up.Location = New System.Drawing.Point(0, 76)
+        Me.UltraButton_up.Name = "UltraButton_up"
+        Me.UltraButton_up.Size = New System.Drawing.Size(93, 72)
+        Me.UltraButton_up.TabIndex = 10
+        Me.UltraButton_up.Text = "Gore"
+        '
+        'UltraButton_down
+        '
+        Me.UltraButton_down.AcceptsFocus = False
+        Me.UltraButton_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_down.Location = New System.Drawing.Point(0, 152)
+        Me.UltraButton_down.Name = "UltraButton_down"
+        Me.UltraButton_down.Size = New System.Drawing.Size(93, 72)
+        Me.UltraButton_down.TabIndex = 11
+        Me.UltraButton_down.Text = "Dolje"
+        '
+        'UltraButton_page_down
+        '
+        Me.UltraButton_page_down.AcceptsFocus = False
+        Me.UltraButton_page_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_page_down.Location = New System.Drawing.Point(0, 228)
+        Me.UltraButton_page_down.Name = "UltraButton_page_down"
+        Me.UltraButton_page_down.Size = New System.Drawing.Size(93, 72)
+        Me.UltraButton_page_down.TabIndex = 12
+        Me.UltraButton_page_down.Text = "PgDn"
+        '
+        'lbl_Stat3
+        '
+        Me.lbl_Stat3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_Stat3.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_Stat3.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lbl_Stat3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl_Stat3.Location = New System.Drawing.Point(4, 574)
+        Me.lbl_Stat3.Name = "lbl_Stat3"
+        Me.lbl_Stat3.Size = New System.Drawing.Size(748, 30)
+        Me.lbl_Stat3.TabIndex = 13
+        Me.lbl_Stat3.Text = "x Ukupno:"
+        '
+        'lbl_TOTAL
+        '
+        Me.lbl_TOTAL.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_TOTAL.AutoEllipsis = True
+        Me.lbl_TOTAL.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_TOTAL.ForeColor = System.Drawing.Color.White
+        Me.lbl_TOTAL.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lbl_TOTAL.Location = New System.Drawing.Point(752, 574)
+        Me.lbl_TOTAL.Name = "lbl_TOTAL"
+        Me.lbl_TOTAL.Size = New System.Drawing.Size(240, 30)
+        Me.lbl_TOTAL.TabIndex = 14
+        Me.lbl_TOTAL.Text = "x 0,00"
+        '
+        'Panel_Bottom_Buttons
+        '
+        Me.Panel_Bottom_Buttons.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Redoslijed)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_Text)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_All)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_Plus)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_Minus)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_LeftAll)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_Left)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_Right)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Graf_RightAll)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Tisak)
+        Me.Panel_Bottom_Buttons.Controls.Add(Me.UltraButton_Cancel)
+        Me.Panel_Bottom_Buttons.Location = New System.Drawing.Point(9, 638)
+        Me.Panel_Bottom_Buttons.Name = "Panel_Bottom_Buttons"
+        Me.Panel_Bottom_Buttons.Size = New System.Drawing.Size(982, 82)
+        Me.Panel_Bottom_Buttons.TabIndex = 15
+        '
+        'UltraButton_Redoslijed
+        '
+        Me.UltraButton_Redoslijed.AcceptsFocus = False
+        Me.UltraButton_Redoslijed.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Redoslijed.Location = New System.Drawing.Point(0, 3)
+        Me.UltraButton_Redoslijed.Name = "UltraButton_Redoslijed"
+        Me.UltraButton_Redoslijed.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Redoslijed.TabIndex = 16
+        Me.UltraButton_Redoslijed.Text = "x"
+        '
+        'UltraButton_Graf
+        '
+        Me.UltraButton_Graf.AcceptsFocus = False
+        Me.UltraButton_Graf.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf.Location = New System.Drawing.Point(82, 3)
+        Me.UltraButton_Graf.Name = "UltraButton_Graf"
+        Me.UltraButton_Graf.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf.TabIndex = 17
+        Me.UltraButton_Graf.Text = "x"
+        '
+        'UltraButton_Graf_Text
+        '
+        Me.UltraButton_Graf_Text.AcceptsFocus = False
+        Me.UltraButton_Graf_Text.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_Text.Location = New System.Drawing.Point(164, 3)
+        Me.UltraButton_Graf_Text.Name = "UltraButton_Graf_Text"
+        Me.UltraButton_Graf_Text.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_Text.TabIndex = 18
+        Me.UltraButton_Graf_Text.Text = "x"
+        '
+        'UltraButton_Graf_All
+        '
+        Me.UltraButton_Graf_All.AcceptsFocus = False
+        Me.UltraButton_Graf_All.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_All.Location = New System.Drawing.Point(246, 3)
+        Me.UltraButton_Graf_All.Name = "UltraButton_Graf_All"
+        Me.UltraButton_Graf_All.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_All.TabIndex = 19
+        Me.UltraButton_Graf_All.Text = "x"
+        '
+        'UltraButton_Graf_Plus
+        '
+        Me.UltraButton_Graf_Plus.AcceptsFocus = False
+        Me.UltraButton_Graf_Plus.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_Plus.Location = New System.Drawing.Point(328, 3)
+        Me.UltraButton_Graf_Plus.Name = "UltraButton_Graf_Plus"
+        Me.UltraButton_Graf_Plus.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_Plus.TabIndex = 20
+        Me.UltraButton_Graf_Plus.Text = "x"
+        '
+        'UltraButton_Graf_Minus
+        '
+        Me.UltraButton_Graf_Minus.AcceptsFocus = False
+        Me.UltraButton_Graf_Minus.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_Minus.Location = New System.Drawing.Point(410, 3)
+        Me.UltraButton_Graf_Minus.Name = "UltraButton_Graf_Minus"
+        Me.UltraButton_Graf_Minus.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_Minus.TabIndex = 21
+        Me.UltraButton_Graf_Minus.Text = "x"
+        '
+        'UltraButton_Graf_LeftAll
+        '
+        Me.UltraButton_Graf_LeftAll.AcceptsFocus = False
+        Me.UltraButton_Graf_LeftAll.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_LeftAll.Location = New System.Drawing.Point(492, 3)
+        Me.UltraButton_Graf_LeftAll.Name = "UltraButton_Graf_LeftAll"
+        Me.UltraButton_Graf_LeftAll.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_LeftAll.TabIndex = 22
+        Me.UltraButton_Graf_LeftAll.Text = "x"
+        '
+        'UltraButton_Graf_Left
+        '
+        Me.UltraButton_Graf_Left.AcceptsFocus = False
+        Me.UltraButton_Graf_Left.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_Left.Location = New System.Drawing.Point(574, 3)
+        Me.UltraButton_Graf_Left.Name = "UltraButton_Graf_Left"
+        Me.UltraButton_Graf_Left.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_Left.TabIndex = 23
+        Me.UltraButton_Graf_Left.Text = "x"
+        '
+        'UltraButton_Graf_Right
+        '
+        Me.UltraButton_Graf_Right.AcceptsFocus = False
+        Me.UltraButton_Graf_Right.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_Right.Location = New System.Drawing.Point(656, 3)
+        Me.UltraButton_Graf_Right.Name = "UltraButton_Graf_Right"
+        Me.UltraButton_Graf_Right.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_Right.TabIndex = 24
+        Me.UltraButton_Graf_Right.Text = "x"
+        '
+        'UltraButton_Graf_RightAll
+        '
+        Me.UltraButton_Graf_RightAll.AcceptsFocus = False
+        Me.UltraButton_Graf_RightAll.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Graf_RightAll.Location = New System.Drawing.Point(738, 3)
+        Me.UltraButton_Graf_RightAll.Name = "UltraButton_Graf_RightAll"
+        Me.UltraButton_Graf_RightAll.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Graf_RightAll.TabIndex = 25
+        Me.UltraButton_Graf_RightAll.Text = "x"
+        '
+        'UltraButton_Tisak
+        '
+        Me.UltraButton_Tisak.AcceptsFocus = False
+        Me.UltraButton_Tisak.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Tisak.Location = New System.Drawing.Point(820, 3)
+        Me.UltraButton_Tisak.Name = "UltraButton_Tisak"
+        Me.UltraButton_Tisak.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Tisak.TabIndex = 26
+        Me.UltraButton_Tisak.Text = "x"
+        '
+        'UltraButton_Cancel
+        '
+        Me.UltraButton_Cancel.AcceptsFocus = False
+        Me.UltraButton_Cancel.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraButton_Cancel.Location = New System.Drawing.Point(902, 3)
+        Me.UltraButton_Cancel.Name = "UltraButton_Cancel"
+        Me.UltraButton_Cancel.Size = New System.Drawing.Size(78, 72)
+        Me.UltraButton_Cancel.TabIndex = 27
+        Me.UltraButton_Cancel.Text = "Izlaz"
+        '
+        'lab_F_options_1
+        '
+        Me.lab_F_options_1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lab_F_options_1.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lab_F_options_1.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lab_F_options_1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lab_F_options_1.Location = New System.Drawing.Point(0, 668)
+        Me.lab_F_options_1.Name = "lab_F_options_1"
+        Me.lab_F_options_1.Size = New System.Drawing.Size(1000, 26)
+        Me.lab_F_options_1.TabIndex = 28
+        Me.lab_F_options_1.Text = "x F opcije"
+        '
+        'lab_F_options_2
+        '
+        Me.lab_F_options_2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lab_F_options_2.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lab_F_options_2.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lab_F_options_2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lab_F_options_2.Location = New System.Drawing.Point(0, 694)
+        Me.lab_F_options_2.Name = "lab_F_options_2"
+        Me.lab_F_options_2.Size = New System.Drawing.Size(1000, 26)
+        Me.lab_F_options_2.TabIndex = 29
+        Me.lab_F_options_2.Text = "x F opcije"
+        '
+        'frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Black
+        Me.ClientSize = New System.Drawing.Size(1000, 720)
+        Me.Controls.Add(Me.lbl_main)
+        Me.Controls.Add(Me.lbl_period)
+        Me.Controls.Add(Me.lbl_SortBy)
+        Me.Controls.Add(Me.lbl_filter)
+        Me.Controls.Add(Me.SplitContainerMain)
+        Me.Controls.Add(Me.lbl_Stat3)
+        Me.Controls.Add(Me.lbl_TOTAL)
+        Me.Controls.Add(Me.Panel_Bottom_Buttons)
+        Me.Controls.Add(Me.lab_F_options_1)
+        Me.Controls.Add(Me.lab_F_options_2)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List"
+        Me.Panel_Bottom_Buttons.ResumeLayout(False)
+        Me.Panel_Buttons_UpDown.ResumeLayout(False)
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelGrid.ResumeLayout(False)
+        CType(Me.UltraChart_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainerMain.Panel1.ResumeLayout(False)
+        Me.SplitContainerMain.Panel2.ResumeLayout(False)
+        CType(Me.SplitContainerMain, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainerMain.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents lbl_main As System.Windows.Forms.Label
+    Friend WithEvents lbl_period As System.Windows.Forms.Label
+    Friend WithEvents lbl_SortBy As System.Windows.Forms.Label
+    Friend WithEvents lbl_filter As System.Windows.Forms.Label
+    Friend WithEvents SplitContainerMain As System.Windows.Forms.SplitContainer
+    Friend WithEvents UltraChart_Main As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents PanelGrid As System.Windows.Forms.Panel
+    Friend WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Panel_Buttons_UpDown As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_Stat3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_TOTAL As System.Windows.Forms.Label
+    Friend WithEvents Panel_Bottom_Buttons As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_Redoslijed As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_Text As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_All As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_Plus As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_Minus As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_LeftAll As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_Left As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_Right As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Graf_RightAll As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Tisak As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lab_F_options_1 As System.Windows.Forms.Label
+    Friend WithEvents lab_F_options_2 As System.Windows.Forms.Label
+End Class
