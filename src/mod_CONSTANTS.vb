@@ -369,6 +369,7 @@ Public Module mod_CONSTANTS
     ''' each other.
     ''' </summary>
     Public Enum Enum_Lic_Type
+        NOT_SET = -1
         NEREGISTRIRANO = 0
         TRAJNO = 1
         SEZONSKI = 2

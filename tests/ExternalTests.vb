@@ -39,7 +39,7 @@ Public Class ExternalTests
     End Function
 
     Private Shared Sub Devices(script As String, ParamArray env As String())
-        Dim repo = Path.GetDirectoryName(Path.GetDirectoryName(Path.GetDirectoryName(ThisFile())))
+        Dim repo = Path.GetDirectoryName(Path.GetDirectoryName(ThisFile()))
         Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(repo, "stubs", "Devices", script) & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         For Each e In env

@@ -14,7 +14,7 @@ Public Class ManagementTests
     Private Shared ReadOnly StartLock As New Object
     Private Shared Started As Boolean
     Private Shared ReadOnly Port As String = If(Environment.GetEnvironmentVariable("SQLSTANDIN_PORT"), "1433")
-    Private Shared ReadOnly Root As String = Path.GetDirectoryName(Path.GetDirectoryName(Path.GetDirectoryName(ThisFile())))
+    Private Shared ReadOnly Root As String = Path.GetDirectoryName(Path.GetDirectoryName(ThisFile()))
     Private Shared ReadOnly Dan As New Date(2024, 3, 5)
     Private Const Oib As String = "12345678903"
 
