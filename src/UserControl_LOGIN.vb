@@ -264,6 +264,8 @@ Public Class UserControl_LOGIN
         v_Current_RACUN.Djelatnik_OIB = mod_convert_data_DB_To_APP_Get_TEXT(DjelatnikRow("dj_oib"))
         v_Current_RACUN.Djelatnik_Oznaka = mod_convert_data_DB_To_APP_Get_TEXT(DjelatnikRow("dj_oznaka"))
         v_Current_RACUN.Djelatnik_Status = mod_convert_data_DB_To_APP_Get_TEXT(DjelatnikRow("dj_status"))
+        ' prava rada na blagajni: voditelj (status V) ili djelatnik
+        varConfig_DJELATNIK_VODITELJ_USED = If(v_Current_RACUN.Djelatnik_Status = str_frmDjelatnik_Status_VODITELJ.Substring(0, 1), varConfig_VODITELJSKI_DIO, varConfig_DJELATNIK_DIO)
 
         var_parentForm.UC_BPOS_START___DJELATNIK(v_Current_RACUN)
     End Sub
@@ -272,6 +274,7 @@ Public Class UserControl_LOGIN
     ''' var_ExitOK dopušta frm_MAIN da se zatvori; Sub main zatim završava program.
     ''' </summary>
     Private Sub StartOption_IZLAZ()
+        mod_backup_restore_csv_ON_EXIT()
         var_ExitOK = True
         var_parentForm.Close()
     End Sub

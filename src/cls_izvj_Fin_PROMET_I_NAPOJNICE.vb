@@ -467,7 +467,7 @@ Public Class cls_izvj_Fin_PROMET_I_NAPOJNICE
         resObj.DJELATNIK_ID = in_Djelatnik_ID
         resObj.DJELATNIK_NAME = in_Djelatnik_NAME
 
-        For Each Table As DataTable In Me.Promet_PO_DJELATNICIMA_PLACANJIMA_DETAILS_DSet.Tables
+        For Each Table As DataTable In Me.Promet_I_Napojnice_PO_DJELATNICIMA_PLACANJIMA_DETAILS_DSet.Tables
             If Table.TableName = in_Djelatnik_NAME Then
 
                 ' Returned tables are copies, so changes by the caller do not touch this object's
@@ -479,7 +479,7 @@ Public Class cls_izvj_Fin_PROMET_I_NAPOJNICE
                 Exit For
             End If
         Next
-        For Each Table As DataTable In Me.Promet_PO_DJELATNICIMA_PLACANJIMA_SYSTEM_DSet.Tables
+        For Each Table As DataTable In Me.Promet_I_Napojnice_PO_DJELATNICIMA_PLACANJIMA_SYSTEM_DSet.Tables
             If Table.TableName = in_Djelatnik_NAME Then
 
                 resObj.PROMET_I_NAPOJNICE_PO_VRSTAMA_PLACANJA_SYS_DTable = Table.Copy

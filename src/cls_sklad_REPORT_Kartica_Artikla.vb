@@ -492,10 +492,10 @@ Public Class cls_sklad_REPORT_Kartica_Artikla
             v_tmp_NewRow.Item("Saldo") = DBNull.Value
 
             v_tmp_NewRow.Item("ADD_doc_kol") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_kol_razlika")
-            v_tmp_NewRow.Item("ADD_doc_VPC") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_zat_osnovica")
-            v_tmp_NewRow.Item("ADD_doc_PDV") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_zat_pdv")
-            v_tmp_NewRow.Item("ADD_doc_MPC") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_zat_ukupno")
-            v_tmp_NewRow.Item("ADD_doc_POV_NAK") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_zat_pov_naknada")
+            v_tmp_NewRow.Item("ADD_doc_VPC") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_tot_osnovica")
+            v_tmp_NewRow.Item("ADD_doc_PDV") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_tot_pdv")
+            v_tmp_NewRow.Item("ADD_doc_MPC") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_tot_ukupno")
+            v_tmp_NewRow.Item("ADD_doc_POV_NAK") = res_DTable_Raw_INVENTURE.Rows(v_tmp_i).Item("is_tot_pov_naknada")
 
             tbl_DTable_Result_FULL.Rows.Add(v_tmp_NewRow)
         Next

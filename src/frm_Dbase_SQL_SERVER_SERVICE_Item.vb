@@ -130,7 +130,8 @@ Public Class frm_Dbase_SQL_SERVER_SERVICE_Item
                 Dim objWindowsServices As New cls_rest_WINDOWS_SERVICES
                 var_DTable = objWindowsServices.Get_Services_DTable()
             Catch ex As Exception
-                mod_LOG_ERRORS.mod_log_ErrorFileWrite("71211020" & vbCrLf & ex.ToString)
+                ' Racunalo bez Windows servisa (NotImplementedException) nije greska: lista je prazna.
+                If Not TypeOf ex Is NotImplementedException Then mod_LOG_ERRORS.mod_log_ErrorFileWrite("71211020" & vbCrLf & ex.ToString)
                 var_DTable = New DataTable
                 var_DTable.Columns.Add("service_name", Type.GetType("System.String"))
                 var_DTable.Columns.Add("service_display_name", Type.GetType("System.String"))

@@ -665,6 +665,10 @@ Public Class frm_Skladiste_ZPC_Item
             Current_Obj.Proknjizeno = True
             Call Save_ZPC()
 
+            ' Nove cijene artiklima upisuje knjiženje (kao primka i cjenik), jednom po stavci.
+            Dim frm3 As New frm_Pub_WAIT_BW_PROGRESS(Enum_DB_Wait_With_Progress.ARTIKLI_IZMJENA_CIJENA, var_DatabaseObject, frm_Primka_DBWAIT_IZMJENA_CIJENA, Current_Obj.Result_DView.ToTable)
+            frm3.ShowDialog()
+
             NeedToSaveOnExit = False
             NeedMsgBoxOnExit = False
             Me.DialogResult = Windows.Forms.DialogResult.OK

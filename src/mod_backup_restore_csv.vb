@@ -6,7 +6,7 @@ Imports System.Text
 ''' CSV arhiva baze podataka: svaka tablica trenutne baze izvozi se u svoju CSV datoteku, datoteke
 ''' se pakiraju u ZIP u mapi arhiva programa (app_directory\BluePOSM_Backup\), a svaka izradena arhiva
 ''' upisuje se u popis arhiva backup_csv.xml u istoj mapi. Izvoz radi frm_Dbase_BACKUP_CSV_PROGRESS
-''' (automatski iz TimerBackup_CSV glavne forme ili rucno iz postavki CSV arhive).
+''' (automatski iz TimerBackup_CSV glavne forme, rucno iz postavki CSV arhive ili kod izlaza iz programa).
 ''' </summary>
 Public Module mod_backup_restore_csv
 
@@ -116,6 +116,26 @@ Public Module mod_backup_restore_csv
 
         modFile_DirectoryCreate(mod_backup_restore_csv_Get_BACKUP_FOLDER())
         DS.WriteXml(xmlPath, XmlWriteMode.WriteSchema)
+    End Sub
+
+    ''' <summary>
+    ''' Arhiva kod izlaza iz programa (postavka "Arhiva kod izlaza", CSV_Backup_ON_EXIT): isti izvoz kao rucna
+    ''' arhiva, uz prikaz napretka, prije zatvaranja glavne forme.
+    ''' </summary>
+    Public Sub mod_backup_restore_csv_ON_EXIT()
+        Try
+            If varConfig_CSV_BACKUP.CSV_Backup_ON_EXIT = False Then Exit Sub
+            mod_PUBLIC_VARIABLES_START.var_BackRest_Cur_BluePOS_TYPE = mod_LANGUAGE.str_MALOPRODAJA
+            Dim FrmWaitComp As New frm_Dbase_BACKUP_CSV_PROGRESS(Enum_DB_Wait_With_Progress.STANJE_SKLADISTA_ZA_ZPC, "KREIRANJE ZIP DATOTEKE U TIJEKU...", var_Config_DBASE)
+            FrmWaitComp.ShowDialog()
+            If FrmWaitComp.Var_ErrorDescription = "" Then
+                mod_backup_restore_csv_SAVE_XML_BACKUP(CStr(FrmWaitComp.v_ResultObj))
+                varConfig_WORK_VARIABLES.var_Work_LAST_CSV_ARCHIVE = Now
+                modFile_SaveObject_Serialized(varConfig_WORK_VARIABLES, app_directory & "\" & str_CONFIG_FILE_NAME_WorkVariables)
+            End If
+        Catch ex As Exception
+            mod_log_ErrorFileWrite("71115030" & vbCrLf & ex.ToString)
+        End Try
     End Sub
 
 End Module

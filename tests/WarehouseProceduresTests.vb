@@ -477,23 +477,22 @@ Public Class WarehouseProceduresTests
     End Function
 
     <Fact>
-    Public Sub Posting_a_price_change_sets_the_retail_price_and_records_its_value_difference()
+    Public Sub Posting_a_price_change_records_its_value_difference_and_leaves_the_price_to_its_caller()
         Db = Fx.NewDatabase("zpc")
         PostedPrimka(Day1)
         Dim nr As Integer
         Init("Skladiste_Get_INIT_PROMJENA_CIJENE", nr)
         Assert.Equal(1, nr)
-        ' saved unposted: the price stays; posted through the update: 12.50 -> 15.00 on 10 pcs = +25.00
+        ' saved unposted, then posted through the update: 12.50 -> 15.00 on 10 pcs = +25.00; the article's price is set
+        ' once, by the posting window (frm_Skladiste_ZPC_Item, primka, cjenik), not again by the procedure
         Dim id = SaveZpc(-1, -1, Day1.AddDays(1), False, KAVA, 10, 12.5, 15.0)
-        Assert.Equal(12.5, RetailPrice(KAVA))
         SaveZpc(id, 1, Day1.AddDays(1), True, KAVA, 10, 12.5, 15.0)
-        Assert.Equal(15.0, RetailPrice(KAVA))
-        ' a later change (from the price list, numbered by the procedure) wins; re-saving the older posted one (renumbering) changes no price
+        Assert.Equal(12.5, RetailPrice(KAVA))
+        ' a later change (from the price list, numbered by the procedure); the older posted one renumbered
         Dim later = SaveZpc(-1, -1, Day1.AddDays(2), True, KAVA, 10, 15.0, 14.0)
-        Assert.Equal(14.0, RetailPrice(KAVA))
         Assert.Equal(2, CInt(Fill("Skladiste_Get_PROMJENA_CIJENE_BY_ID", "@pcz_id_pk", SqlDbType.Int, 10, IntDb(later)).Tables(0).Rows(0)("pcz_broj")))
         SaveZpc(id, 5, Day1.AddDays(1), True, KAVA, 10, 12.5, 15.0)
-        Assert.Equal(14.0, RetailPrice(KAVA))
+        Assert.Equal(12.5, RetailPrice(KAVA))
         ' the card and the list show the value difference; the list recaps old and new retail value by VAT group
         Dim zpc = Kartica(KAVA, YearEnd).Tables(6)
         Assert.Equal({25.0, -10.0}, zpc.Rows.Cast(Of DataRow).Select(Function(x) D(x("pcs_ar_zaduzenje_mpc"))).ToArray())

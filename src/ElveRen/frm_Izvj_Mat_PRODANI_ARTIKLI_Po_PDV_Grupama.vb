@@ -14,6 +14,9 @@ Partial Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
             Display_GUI()
             SetAllStaticStrings()
             DisplayGraphAndList()
+            'raspored gumba po panelima (nakon skaliranja forme u InitializeComponent)
+            Panel_Buttons_UpDown_Resize(Nothing, Nothing)
+            Panel_Bottom_Buttons_Resize(Nothing, Nothing)
             ' With the toolbar setting on, the form gets a fixed single border; otherwise it has
             ' no border at all.
             If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then

@@ -626,6 +626,7 @@ GO
 
 -- PRIMKE
 -- Skladiste_sub_PRIMKA_DOKUMENT: zaglavlje primke (0 ili 1 redak) i njene stavke (uvijek drugi skup).
+-- ps_calc_marza je marza u postotku pod imenom pod kojim je cita CALVATEC prozor primke.
 CREATE OR REPLACE PROCEDURE Skladiste_sub_PRIMKA_DOKUMENT(IN p_pr_id_pk INT)
 BEGIN
   SELECT p.pr_id_pk, p.pr_sys_broj, p.pr_broj, p.pr_status, p.pr_dobavljac_id_fk, d.do_name, d.do_adresa, d.do_mjesto,
@@ -642,7 +643,8 @@ BEGIN
   SELECT st.ps_id_pk, st.ps_pr_id_fk, st.ps_ar_id_fk, st.ps_ar_kolicina, st.ps_ar_cijena_vpc_osn, st.ps_ar_rabat,
          st.ps_ar_cijena_vpc, st.ps_ar_pdv_id_fk, st.ps_ar_cijena_mpc, st.ps_ar_zavisni_trosak_vpc, st.ps_tot_osnovica,
          st.ps_tot_pdv, st.ps_tot_ukupno, st.ps_old_vpc, st.ps_old_pdv_id_fk, st.ps_old_mpc, st.ps_calc_marza_JMJ,
-         st.ps_calc_marza_percent, st.ps_calc_marza_ukupno, st.ps_calc_vpc, st.ps_calc_pdv_id_fk, st.ps_calc_mpc,
+         st.ps_calc_marza_percent, st.ps_calc_marza_percent AS ps_calc_marza, st.ps_calc_marza_ukupno, st.ps_calc_vpc,
+         st.ps_calc_pdv_id_fk, st.ps_calc_mpc,
          st.ps_zaduzenje_vpc, st.ps_zaduzenje_pdv, st.ps_zaduzenje_mpc, st.ps_pov_naknada, st.ps_tot_pov_naknada,
          a.ar_id_pk, a.ar_sifra, a.ar_naziv, a.ar_jmj, a.ar_barcode, a.ar_grupa_fk, ga.ga_name, a.ar_cijena_vpc,
          a.ar_cijena_mpc_1, a.ar_cijena_mpc_2, a.ar_cijena_mpc_3, a.ar_min_kol, a.ar_pdv_fk, a.ar_povratna_naknada,
@@ -1213,24 +1215,6 @@ BEGIN
   FROM Stavke_DTable;
 END
 GO
--- Skladiste_sub_PROMJENA_CIJENE_KNJIZENJE: proknjizeni ZPC artiklima daje nove cijene (VPC, grupa PDV-a, MPC 1), osim
--- artiklima kojima je cijenu kasnije promijenio neki drugi proknjizeni ZPC.
-CREATE OR REPLACE PROCEDURE Skladiste_sub_PROMJENA_CIJENE_KNJIZENJE(IN p_pcz_id_pk INT)
-BEGIN
-  UPDATE ARTIKLI a
-    JOIN PROMJENA_CIJENE_STAVKE st ON st.pcs_ar_id_fk = a.ar_id_pk AND st.pcs_pcz_id_fk = p_pcz_id_pk
-    JOIN PROMJENA_CIJENE_ZAGLAVLJE z ON z.pcz_id_pk = st.pcs_pcz_id_fk
-  SET a.ar_cijena_vpc = IFNULL(st.pcs_ar_new_price_vpc, a.ar_cijena_vpc),
-      a.ar_pdv_fk = IFNULL(st.pcs_ar_new_pdv_id, a.ar_pdv_fk),
-      a.ar_cijena_mpc_1 = IFNULL(st.pcs_ar_new_price_mpc, a.ar_cijena_mpc_1)
-  WHERE z.pcz_proknjizeno = 1
-    AND NOT EXISTS (SELECT 1 FROM PROMJENA_CIJENE_STAVKE st2
-                      JOIN PROMJENA_CIJENE_ZAGLAVLJE z2 ON z2.pcz_id_pk = st2.pcs_pcz_id_fk
-                    WHERE st2.pcs_ar_id_fk = a.ar_id_pk AND z2.pcz_proknjizeno = 1 AND z2.pcz_id_pk <> z.pcz_id_pk
-                      AND (z2.pcz_nadnevak > z.pcz_nadnevak
-                           OR (z2.pcz_nadnevak = z.pcz_nadnevak AND z2.pcz_id_pk > z.pcz_id_pk)));
-END
-GO
 -- Skladiste_Insert_PROMJENA_CIJENE_ALL: bez @pcz_broj ZPC dobiva sljedeci broj; @RetVal_ID i @RetVal_BROJ.
 CREATE OR REPLACE PROCEDURE Skladiste_Insert_PROMJENA_CIJENE_ALL(INOUT p_RetVal_ID INT, INOUT p_RetVal_BROJ INT,
     IN p_pcz_broj INT, IN p_pcz_pr_id_fk INT, IN p_pcz_nadnevak DATETIME, IN p_pcz_description VARCHAR(50),
@@ -1247,34 +1231,26 @@ BEGIN
       p_pcz_zaduzenje_pdv, p_pcz_zaduzenje_mpc, IFNULL(p_pcz_proknjizeno, 0));
   SET p_RetVal_ID = LAST_INSERT_ID();
   CALL Skladiste_sub_PROMJENA_CIJENE_STAVKE(p_RetVal_ID);
-  IF IFNULL(p_pcz_proknjizeno, 0) = 1 THEN
-    CALL Skladiste_sub_PROMJENA_CIJENE_KNJIZENJE(p_RetVal_ID);
-  END IF;
   COMMIT;
 END
 GO
--- Skladiste_Update_PROMJENA_CIJENE_ALL: cijene artikala mijenja samo knjizenje ZPC-a koji je bio u upisu (izmjena
--- vec proknjizenog, npr. prenumeracija, cijene ne dira).
+-- Skladiste_Update_PROMJENA_CIJENE_ALL / Insert: ZPC biljezi stare i nove cijene i razliku vrijednosti zalihe; cijene
+-- artikala ne mijenja (mijenja ih pozivatelj, kao primka i cjenik, jednom).
 CREATE OR REPLACE PROCEDURE Skladiste_Update_PROMJENA_CIJENE_ALL(IN p_pcz_id_pk INT, IN p_pcz_broj INT,
     IN p_pcz_pr_id_fk INT, IN p_pcz_nadnevak DATETIME, IN p_pcz_description VARCHAR(50),
     IN p_pcz_zaduzenje_vpc DECIMAL(18,2), IN p_pcz_zaduzenje_pdv DECIMAL(18,2), IN p_pcz_zaduzenje_mpc DECIMAL(18,2),
     IN p_pcz_proknjizeno BOOLEAN)
 COMMENT '@Stavke_DTable udt_PROMJENA_CIJENE_STAVKE'
 BEGIN
-  DECLARE v_bio_proknjizen BOOLEAN DEFAULT NULL;
   DECLARE EXIT HANDLER FOR SQLEXCEPTION BEGIN ROLLBACK; RESIGNAL; END;
   START TRANSACTION;
-  SET v_bio_proknjizen = (SELECT IFNULL(pcz_proknjizeno, 0) FROM PROMJENA_CIJENE_ZAGLAVLJE WHERE pcz_id_pk = p_pcz_id_pk);
-  IF v_bio_proknjizen IS NOT NULL THEN
+  IF EXISTS (SELECT 1 FROM PROMJENA_CIJENE_ZAGLAVLJE WHERE pcz_id_pk = p_pcz_id_pk) THEN
     UPDATE PROMJENA_CIJENE_ZAGLAVLJE SET pcz_broj = IFNULL(p_pcz_broj, pcz_broj), pcz_pr_id_fk = p_pcz_pr_id_fk,
         pcz_nadnevak = IFNULL(p_pcz_nadnevak, pcz_nadnevak), pcz_description = p_pcz_description,
         pcz_zaduzenje_vpc = p_pcz_zaduzenje_vpc, pcz_zaduzenje_pdv = p_pcz_zaduzenje_pdv,
         pcz_zaduzenje_mpc = p_pcz_zaduzenje_mpc, pcz_proknjizeno = IFNULL(p_pcz_proknjizeno, 0)
     WHERE pcz_id_pk = p_pcz_id_pk;
     CALL Skladiste_sub_PROMJENA_CIJENE_STAVKE(p_pcz_id_pk);
-    IF IFNULL(p_pcz_proknjizeno, 0) = 1 AND v_bio_proknjizen = 0 THEN
-      CALL Skladiste_sub_PROMJENA_CIJENE_KNJIZENJE(p_pcz_id_pk);
-    END IF;
   END IF;
   COMMIT;
 END
@@ -1962,7 +1938,7 @@ BEGIN
   ORDER BY z.rz_vrijeme, z.rz_id_pk;
 
   SELECT z.rz_id_pk, z.rz_broj, z.rz_broj_full, z.rz_vrijeme,
-         s.rs_id_pk, s.rs_racun_id_fk, s.rs_artikal_id_fk, IFNULL(a.ar_sifra, a.ar_barcode) AS ar_sifra_barcode,
+         s.rs_id_pk, s.rs_racun_id_fk, s.rs_artikal_id_fk, a.ar_id_pk, IFNULL(a.ar_sifra, a.ar_barcode) AS ar_sifra_barcode,
          a.ar_sifra, a.ar_kpd_sifra, a.ar_barcode, a.ar_naziv, a.ar_description, s.rs_description, a.ar_jmj,
          s.rs_kolicina, s.rs_gpdv_id_fk, g.gpdv_postotak, g.gpdv_name, g.gpdv_type, g.gpdv_text_porezne_obveze,
          s.rs_cijena_bez_popusta, s.rs_popust, s.rs_cijena, s.rs_pov_naknada, s.rs_tot_pov_naknada,
@@ -2249,7 +2225,8 @@ BEGIN
     ORDER BY d.dj_name, pl.rz_djelatnik_id_fk, MAX(np.np_sort), pl.np_id;
 
   ELSEIF IFNULL(p_use_po_vrstama_placanja, 0) = 1 THEN
-    SELECT np.np_id_pk, np.np_name, np.np_kar_provizija, np.np_category_fk, s.sypl_name_long, SUM(z.rz_iznos) AS TOTAL
+    SELECT np.np_id_pk, np.np_name, np.np_kar_provizija, np.np_category_fk, s.sypl_name_long, MAX(np.np_sort) AS np_sort,
+           SUM(z.rz_iznos) AS TOTAL
     FROM RACUN_ZAGLAVLJE z
       LEFT JOIN NACINI_PLACANJA np ON np.np_id_pk = z.rz_placanje_id_fk
       LEFT JOIN SYS_PLACANJA s ON s.sypl_id_pk = np.np_category_fk
@@ -2666,7 +2643,8 @@ BEGIN
   SET v_d2 = DATE(IFNULL(p_day_end, p_day_start)) + INTERVAL 1 DAY;
   SELECT s.rs_artikal_id_fk AS ar_id_pk, a.ar_sifra, a.ar_naziv, a.ar_jmj, a.ar_grupa_fk, ga.ga_name, s.rs_cijena,
          s.rs_gpdv_id_fk, g.gpdv_name, g.gpdv_postotak, SUM(s.rs_kolicina) AS Kolicina, SUM(s.rs_iznos) AS TOTAL,
-         SUM(s.rs_pdv) AS PDV, SUM(s.rs_tot_pov_naknada) AS POV_NAK
+         SUM(s.rs_pdv) AS PDV, SUM(s.rs_tot_pov_naknada) AS POV_NAK,
+         SUM(s.rs_tot_pov_naknada) AS PovNaknada
   FROM RACUN_STAVKE s
     JOIN RACUN_ZAGLAVLJE z ON z.rz_id_pk = s.rs_racun_id_fk
     JOIN ARTIKLI a ON a.ar_id_pk = s.rs_artikal_id_fk

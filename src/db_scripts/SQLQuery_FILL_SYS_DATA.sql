@@ -25,14 +25,14 @@ INSERT IGNORE INTO SYS_PLACANJA (sypl_id_pk, sypl_name_long, sypl_name_short, sy
   (5, 'Èek', 'C', 5);
 
 -- POS pisaci: znakova u retku (normalno, podebljano 1, podebljano 2) i upravljacki nizovi (ESC/POS) u obliku
--- koji program cita: Chr(n) + Chr(n) ...
+-- koji program cita: decimalni kodovi znakova odvojeni zarezom (n,n,...)
 INSERT IGNORE INTO SYS_PRINTERI (sypr_id_pk, sypr_name, sypr_N, sypr_B1, sypr_B2, sypr_cntr_text_normal, sypr_cntr_text_bold_1,
     sypr_cntr_text_bold_2, sypr_cntr_ladica, sypr_cntr_rezac) VALUES
   (1, 'Windows pisaè', 40, 40, 20, '', '', '', '', ''),
-  (2, 'ESC/POS 80 mm', 42, 42, 21, 'Chr(27) + Chr(33) + Chr(0)', 'Chr(27) + Chr(33) + Chr(16)', 'Chr(27) + Chr(33) + Chr(48)',
-      'Chr(27) + Chr(112) + Chr(0) + Chr(25) + Chr(250)', 'Chr(29) + Chr(86) + Chr(66) + Chr(0)'),
-  (3, 'ESC/POS 58 mm', 32, 32, 16, 'Chr(27) + Chr(33) + Chr(0)', 'Chr(27) + Chr(33) + Chr(16)', 'Chr(27) + Chr(33) + Chr(48)',
-      'Chr(27) + Chr(112) + Chr(0) + Chr(25) + Chr(250)', 'Chr(29) + Chr(86) + Chr(66) + Chr(0)');
+  (2, 'ESC/POS 80 mm', 42, 42, 21, '27,33,0', '27,33,16', '27,33,48',
+      '27,112,0,25,250', '29,86,66,0'),
+  (3, 'ESC/POS 58 mm', 32, 32, 16, '27,33,0', '27,33,16', '27,33,48',
+      '27,112,0,25,250', '29,86,66,0');
 
 -- Administrator za prvu prijavu (prijava usporeduje upisanu sifru s adm_password ili adm_rf_id, modDjelatnik_Get_ADMINISTRATOR_Row).
 -- Sifru mijenja administrator u servisu.

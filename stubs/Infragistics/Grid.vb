@@ -189,7 +189,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return _pos
             End Get
             Set(value As Integer)
-                _pos = value : Column.Band?.Grid?.ApplyPositions()
+                _pos = value
+                Column.Band?.Moved(Column)
+                Column.Band?.Grid?.ApplyPositions()
             End Set
         End Property
     End Class
@@ -366,6 +368,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If c IsNot Nothing AndAlso Find(c.Key) Is Nothing Then
                     c.Band = _band
                     List.Add(c)
+                    If c.Header.VisiblePosition >= 0 Then _band.Moved(c)
                 End If
             Next
         End Sub
@@ -440,6 +443,13 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return _columns
             End Get
         End Property
+        ''' <summary>The columns placed by Header.VisiblePosition, in the order they were placed (a column placed again moves
+        ''' to the end): each in turn takes its position among the band's columns, the others moving aside.</summary>
+        Friend ReadOnly Moves As New List(Of UltraGridColumn)
+        Friend Sub Moved(c As UltraGridColumn)
+            Moves.Remove(c)
+            Moves.Add(c)
+        End Sub
         Public ReadOnly Property Override As New UltraGridOverride()
         Public Property ColHeaderLines As Integer = 1
         Public Property ColHeadersVisible As Boolean
@@ -766,14 +776,20 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Deletes the row from its data source (or from the grid when it is not bound).</summary>
         Public Sub Delete(displayPrompt As Boolean)
             Dim g As UltraGrid = Grid
-            If g Is Nothing OrElse R.IsNewRow Then Return
-            Dim drv As DataRowView = TryCast(R.DataBoundItem, DataRowView)
-            If drv IsNot Nothing Then
-                If drv.IsEdit OrElse drv.IsNew Then drv.CancelEdit()
-                If drv.Row.RowState <> DataRowState.Detached AndAlso drv.Row.RowState <> DataRowState.Deleted Then drv.Delete()
-            Else
-                g.Rows0.Remove(R)
-            End If
+            If g Is Nothing OrElse R.IsNewRow OrElse g.Removing Then Return
+            ' the current cell leaving the row being removed raises no BeforeCellDeactivate (whose handler may delete again)
+            g.Removing = True
+            Try
+                Dim drv As DataRowView = TryCast(R.DataBoundItem, DataRowView)
+                If drv IsNot Nothing Then
+                    If drv.IsEdit OrElse drv.IsNew Then drv.CancelEdit()
+                    If drv.Row.RowState <> DataRowState.Detached AndAlso drv.Row.RowState <> DataRowState.Deleted Then drv.Delete()
+                Else
+                    g.Rows0.Remove(R)
+                End If
+            Finally
+                g.Removing = False
+            End Try
         End Sub
         Public Function GetSibling(which As SiblingRow) As UltraGridRow
             Dim g As UltraGrid = Grid
@@ -883,6 +899,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _dirtyRow As DataGridViewRow
         Private _syncing, _fitting As Boolean
         Friend EditCell As DataGridViewCell
+        ''' <summary>True while rows are removed or swapped: the current cell's moves then raise no activation events.</summary>
+        Friend Removing As Boolean
+        Private _inDataError As Boolean
+        Private _list As IBindingList
+        Private _pendingCell As DataGridViewCell
+        Private _trimming As Boolean
+
 
         Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
         Public Event InitializeRow As EventHandler(Of InitializeRowEventArgs)
@@ -940,7 +963,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        ''' <summary>Binds the data (a DataSet shows its first table), then raises InitializeLayout and InitializeRow per row.</summary>
+        ''' <summary>Binds the data (a DataSet or DataViewManager shows its first table), then raises InitializeLayout and InitializeRow per row.</summary>
         Public Shadows Property DataSource As Object
             Get
                 Return _dataSource
@@ -951,11 +974,14 @@ Namespace Infragistics.Win.UltraWinGrid
                 Try
                     If BindingContext Is Nothing Then BindingContext = New BindingContext()
                     Dim ds As DataSet = TryCast(value, DataSet)
+                    If TypeOf value Is DataViewManager Then ds = DirectCast(value, DataViewManager).DataSet
                     MyBase.DataSource = Nothing
                     MyBase.DataMember = If(ds IsNot Nothing AndAlso ds.Tables.Count > 0, ds.Tables(0).TableName, "")
                     ApplyLayout()
                     MyBase.DataSource = value
                     SyncColumns()
+                    HookList()
+
                 Finally
                     _binding = False
                 End Try
@@ -967,6 +993,38 @@ Namespace Infragistics.Win.UltraWinGrid
                 InitializeRows(0, MyBase.Rows.Count)
             End Set
         End Property
+
+        ''' <summary>Mono's DataGridView adds a second row for an item added to a bound list once the item is committed; that
+        ''' row holds no item (it lies past the end of the list) and is removed after each change of the list.</summary>
+        Private Sub HookList()
+            If _list IsNot Nothing Then RemoveHandler _list.ListChanged, AddressOf TrimSurplusRows
+            _list = Nothing
+            If MyBase.DataSource Is Nothing OrElse BindingContext Is Nothing Then Return
+            Dim cm As CurrencyManager = TryCast(BindingContext(MyBase.DataSource, MyBase.DataMember), CurrencyManager)
+            _list = TryCast(cm?.List, IBindingList)
+            If _list IsNot Nothing Then AddHandler _list.ListChanged, AddressOf TrimSurplusRows
+        End Sub
+
+        Private Sub TrimSurplusRows(sender As Object, e As ListChangedEventArgs)
+            If _trimming OrElse _list Is Nothing Then Return
+            _trimming = True
+            Removing = True
+            Try
+                Dim last As Integer = MyBase.Rows.Count - If(AllowUserToAddRows, 2, 1)
+                For i As Integer = last To _list.Count Step -1
+                    MyBase.Rows.RemoveAt(i)
+                Next
+                ' the template row too is gone once the list has emptied: it is put back
+                If AllowUserToAddRows AndAlso NewRowIndex < 0 Then
+                    MyBase.AllowUserToAddRows = False
+                    MyBase.AllowUserToAddRows = True
+                End If
+            Catch ex As InvalidOperationException
+            Finally
+                Removing = False
+                _trimming = False
+            End Try
+        End Sub
 
         Friend Shared Function ColumnOf(c As DataGridViewColumn) As UltraGridColumn
             Return If(c Is Nothing, Nothing, TryCast(c.Tag, UltraGridColumn))
@@ -1010,6 +1068,20 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
             ApplyPositions()
             FitColumns()
+            ' a DataSet's child tables (the first relation of each level) give the keys of bands 1, 2 ...; their
+            ' rows are not shown here, but the callers' layout settings for them find their columns
+            Dim ds As DataSet = TryCast(_dataSource, DataSet)
+            If TypeOf _dataSource Is DataViewManager Then ds = DirectCast(_dataSource, DataViewManager).DataSet
+            If ds IsNot Nothing AndAlso ds.Tables.Count > 0 Then
+                Dim t As DataTable = ds.Tables(0)
+                For level As Integer = 1 To 4
+                    If t.ChildRelations.Count = 0 Then Exit For
+                    t = t.ChildRelations(0).ChildTable
+                    For Each dc As DataColumn In t.Columns
+                        _layout.Bands(level).Columns.GetOrAdd(dc.ColumnName)
+                    Next
+                Next
+            End If
         End Sub
 
         ''' <summary>The visible columns in display order.</summary>
@@ -1056,13 +1128,24 @@ Namespace Infragistics.Win.UltraWinGrid
             FitColumns()
         End Sub
 
+        ''' <summary>Orders the columns as UltraGrid does: the data's order, then each VisiblePosition placement in turn moves its
+        ''' column to that position. Every column then gets its place as DisplayIndex, from the first.</summary>
         Friend Sub ApplyPositions()
-            Dim placed = (From c As DataGridViewColumn In Columns.Cast(Of DataGridViewColumn)()
-                          Let uc = ColumnOf(c) Where uc IsNot Nothing AndAlso uc.Header.VisiblePosition >= 0
-                          Order By uc.Header.VisiblePosition Select c, pos = uc.Header.VisiblePosition).ToList()
-            For Each p In placed
+            Dim order As List(Of DataGridViewColumn) = Columns.Cast(Of DataGridViewColumn)().OrderBy(Function(c) c.Index).ToList()
+            For Each uc As UltraGridColumn In Layout0Band.Moves
+                Dim dc As DataGridViewColumn = order.FirstOrDefault(Function(c) ColumnOf(c) Is uc)
+                If dc Is Nothing Then Continue For
+                order.Remove(dc)
+                order.Insert(Math.Max(0, Math.Min(uc.Header.VisiblePosition, order.Count)), dc)
+            Next
+            If Enumerable.Range(0, order.Count).All(Function(i) order(i).DisplayIndex = i) Then Return
+            For i As Integer = 0 To order.Count - 1
                 Try
-                    p.c.DisplayIndex = Math.Min(p.pos, Columns.Count - 1)
+                    ' each column in turn is put past all the others: Mono's DataGridView renumbers the columns after
+                    ' each change and orders equal numbers at random, so only a number no other column holds is safe
+                    order(i).DisplayIndex = order.Count + i
+                Catch ex As ArgumentOutOfRangeException
+                    order(i).DisplayIndex = i
                 Catch ex As InvalidOperationException
                 End Try
             Next
@@ -1179,6 +1262,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 Try
                     CurrentCell = If(value Is Nothing, Nothing, value.C)
                 Catch ex As InvalidOperationException
+                Catch ex As ArgumentOutOfRangeException When value.C.OwningRow.IsNewRow AndAlso NewRowIndex >= 0
+                    ' leaving the current cell removed a line (a handler deletes empty ones), so the template row moved up
+                    CurrentCell = MyBase.Rows(NewRowIndex).Cells(value.C.ColumnIndex)
                 End Try
             End Set
         End Property
@@ -1217,6 +1303,55 @@ Namespace Infragistics.Win.UltraWinGrid
                     End If
             End Select
         End Sub
+
+        ''' <summary>Entering the template add row of a bound grid adds nothing to the data source: the row is added when an
+        ''' edit of it is committed (CommitTemplateEdit), as UltraGrid does.</summary>
+        Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+            If _dataSource Is Nothing Then MyBase.OnUserAddedRow(e)
+        End Sub
+
+        ''' <summary>Ends the edit of the current cell. The edit of a template add row cell of a bound grid becomes a new row of the
+        ''' data source holding the typed value; that row's cell becomes current and AfterCellUpdate is raised for it as for a
+        ''' cell in edit mode. The new row is committed when the row is left or the data updated.</summary>
+        Public Shadows Function EndEdit() As Boolean
+            If CommitTemplateEdit() Then Return True
+            Return MyBase.EndEdit()
+        End Function
+
+        Private Function CommitTemplateEdit() As Boolean
+            Dim c As DataGridViewCell = CurrentCell
+            If c Is Nothing OrElse _dataSource Is Nothing OrElse Not IsCurrentCellInEditMode OrElse Not c.OwningRow.IsNewRow Then Return False
+            Dim prop As String = c.OwningColumn.DataPropertyName
+            Dim cm As CurrencyManager = TryCast(BindingContext(MyBase.DataSource, MyBase.DataMember), CurrencyManager)
+            If prop = "" OrElse cm Is Nothing Then Return False
+            Dim typed As String = Convert.ToString(c.EditedFormattedValue)
+            Dim colIndex As Integer = c.ColumnIndex
+            ' the placeholder's edit is dropped and the data row added without raising the grid's events for the rows
+            ' Mono's DataGridView swaps in between
+            Removing = True
+            Try
+                MyBase.CancelEdit()
+                MyBase.EndEdit()
+                cm.AddNew()
+            Finally
+                Removing = False
+            End Try
+            Dim drv As DataRowView = TryCast(cm.Current, DataRowView)
+            If drv Is Nothing Then Return True
+            Dim t As Type = drv.Row.Table.Columns(prop).DataType
+            drv(prop) = If(typed = "", CObj(DBNull.Value), Convert.ChangeType(typed, t, Globalization.CultureInfo.CurrentCulture))
+            Dim r As DataGridViewRow = MyBase.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(x) x.DataBoundItem Is drv)
+            If r Is Nothing Then Return True
+            CurrentCell = r.Cells(colIndex)
+            _dirtyRow = r
+            EditCell = r.Cells(colIndex)
+            Try
+                RaiseEvent AfterCellUpdate(Me, New CellEventArgs(CellOf(r.Cells(colIndex))))
+            Finally
+                EditCell = Nothing
+            End Try
+            Return True
+        End Function
 
         ''' <summary>Commits the cell being edited and the current row to the data source.</summary>
         Public Sub UpdateData()
@@ -1283,7 +1418,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
-            If CurrentCell Is Nothing OrElse _binding Then Return
+            If CurrentCell Is Nothing OrElse _binding OrElse Removing Then Return
             ReportActivation(CurrentCell)
         End Sub
 
@@ -1307,12 +1442,29 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
         End Sub
 
+        Protected Overrides Sub OnCellEnter(e As DataGridViewCellEventArgs)
+            Try
+                MyBase.OnCellEnter(e)
+            Catch ex As ArgumentOutOfRangeException
+            End Try
+        End Sub
+
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
             If Not e.Cancel Then EditCell = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
+            Dim pending As DataGridViewCell = _pendingCell
+            _pendingCell = Nothing
+            If pending IsNot Nothing AndAlso pending.DataGridView Is Me AndAlso pending.RowIndex >= 0 Then
+                EditCell = pending
+                Try
+                    RaiseEvent AfterCellUpdate(Me, New CellEventArgs(CellOf(pending)))
+                Finally
+                    EditCell = Nothing
+                End Try
+            End If
             EditCell = Nothing
             MyBase.OnCellEndEdit(e)
         End Sub
@@ -1322,6 +1474,12 @@ Namespace Infragistics.Win.UltraWinGrid
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse _binding Then Return
             Dim r As DataGridViewRow = MyBase.Rows(e.RowIndex)
             _dirtyRow = r
+            ' a value the user typed is reported once the edit has ended (OnCellEndEdit), the cell still counting as in
+            ' edit mode; the handler may then move the current cell or update the data without committing it again
+            If EditCell IsNot Nothing AndAlso EditCell Is r.Cells(e.ColumnIndex) Then
+                _pendingCell = EditCell
+                Return
+            End If
             RaiseEvent AfterCellUpdate(Me, New CellEventArgs(CellOf(r.Cells(e.ColumnIndex))))
         End Sub
 
@@ -1334,12 +1492,32 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Protected Overrides Sub OnCellLeave(e As DataGridViewCellEventArgs)
-            MyBase.OnCellLeave(e)
-            If _binding OrElse e.RowIndex < 0 Then Return
+            ' Mono's DataGridView looks the cell up by the indexes it held before rows moved, which may no longer exist
+            Try
+                MyBase.OnCellLeave(e)
+            Catch ex As ArgumentOutOfRangeException
+            End Try
+            If _binding OrElse Removing OrElse e.RowIndex < 0 Then Return
+            ' a cell of a row Mono has already replaced is gone: there is nothing to deactivate
+            If CurrentCell Is Nothing OrElse CurrentCell.OwningRow.DataGridView IsNot Me Then Return
             RaiseEvent BeforeCellDeactivate(Me, New CancelEventArgs())
         End Sub
 
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
+            ' a handler that leaves edit mode commits again: that second failure is only dropped
+            If _inDataError Then
+                e.ThrowException = False
+                Return
+            End If
+            _inDataError = True
+            Try
+                RaiseDataError(e)
+            Finally
+                _inDataError = False
+            End Try
+        End Sub
+
+        Private Sub RaiseDataError(e As DataGridViewDataErrorEventArgs)
             Dim a As New CellDataErrorEventArgs()
             RaiseEvent CellDataError(Me, a)
             e.ThrowException = False

@@ -78,7 +78,7 @@ Public Class cls_mer_SEND
             If File.Exists(index) Then
                 For Each l In File.ReadAllLines(index)
                     Dim c = l.Split(ControlChars.Tab)
-                    If c.Length > 3 AndAlso c(2) = supplier AndAlso c(3) = docNr Then Return Err(400, "invoice " & docNr & " was already sent (ElectronicId " & c(0) & ")")
+                    If c.Length > 3 AndAlso c(2) = supplier AndAlso c(3) = docNr Then Return Err(400, "invoice " & docNr & " was already sent (document " & c(0) & ")")
                 Next
             End If
             Dim counter = Path.Combine(Settings.Dir, "next_id.txt")

@@ -1,11 +1,14 @@
-' Stand-in for the moj-eRačun e-invoice intermediary (demo send service demo.moj-eracun.hr/apis/v2/send).
-' A plain HTTP/1.1 server on 127.0.0.1:Port. The program reaches it as its HTTP proxy (http_proxy setting of this
-' machine): a request for http://demo.moj-eracun.hr/... is answered here (cls_mer_SEND); requests for other hosts go
-' to the upstream proxy named in the settings, if any, else get 502. CONNECT (HTTPS) is refused: this stand-in
-' serves only the demo (HTTP) address.
+' Stand-in for the moj-eRačun e-invoice intermediary (send service /apis/v2/send of www.moj-eracun.hr and of its demo
+' host demo.moj-eracun.hr). An HTTP/1.1 server on 127.0.0.1:Port that the program reaches as its HTTP proxy (http_proxy
+' setting of this machine): a request for http://demo.moj-eracun.hr/... is answered here (cls_mer_SEND); a CONNECT to
+' one of the TLS hosts (the program's production address is https) is answered over TLS with the stand-in's own
+' certificate for that host (made and made trusted by ./start); requests for other hosts go to the upstream proxy
+' named in the settings, if any, else get 502.
 Imports System.IO
 Imports System.Net
+Imports System.Net.Security
 Imports System.Net.Sockets
+Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
 Imports System.Threading
 
@@ -35,8 +38,11 @@ Public Module mod_MOJERACUN_MAIN
                 Dim req = cls_http_REQUEST.Read(stream)
                 If req Is Nothing Then Return
                 Dim resp As cls_http_RESPONSE
-                If req.Method = "CONNECT" Then
-                    resp = cls_http_RESPONSE.Json(403, "{""Error"":""HTTPS is not served by this stand-in""}")
+                If req.Method = "CONNECT" AndAlso Settings.TlsHosts.Contains(req.HostName) AndAlso Settings.TlsPfx <> "" Then
+                    ServeTls(req.HostName, stream)
+                    Return
+                ElseIf req.Method = "CONNECT" Then
+                    resp = cls_http_RESPONSE.Json(403, "{""Error"":""HTTPS to " & req.HostName & " is not served by this stand-in""}")
                 ElseIf String.Equals(req.HostName, Settings.Host, StringComparison.OrdinalIgnoreCase) OrElse req.HostName = "127.0.0.1" OrElse req.HostName = "localhost" Then
                     resp = cls_mer_SEND.Handle(req)
                 ElseIf Settings.UpstreamProxy <> "" Then
@@ -51,6 +57,20 @@ Public Module mod_MOJERACUN_MAIN
         Catch ex As Exception
             Console.WriteLine(Now.ToString("s") & " error: " & ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>A CONNECT tunnel to a TLS host: the tunnel is granted and its request answered over TLS.</summary>
+    Private Sub ServeTls(host As String, stream As NetworkStream)
+        Dim ok = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+        stream.Write(ok, 0, ok.Length)
+        Using tls As New SslStream(stream, False)
+            tls.AuthenticateAsServer(X509CertificateLoader.LoadPkcs12FromFile(Settings.TlsPfx, ""), False, False)
+            Dim req = cls_http_REQUEST.Read(tls)
+            If req Is Nothing Then Return
+            Dim resp = cls_mer_SEND.Handle(req)
+            resp.Write(tls)
+            Console.WriteLine(Now.ToString("s") & " " & req.Method & " https://" & host & req.Target & " -> " & resp.Status)
+        End Using
     End Sub
 
     ''' <summary>Hands a request for another host to the upstream proxy and copies its answer back.</summary>
@@ -79,6 +99,9 @@ Public Class cls_mer_SETTINGS
     Public Host As String = "demo.moj-eracun.hr"
     Public Dir As String = "mojeracun"
     Public UpstreamProxy As String = ""
+    ''' <summary>Hosts served over TLS through CONNECT, with the certificate (PKCS#12, no password) made for them.</summary>
+    Public TlsHosts As New List(Of String)
+    Public TlsPfx As String = ""
 
     Public Sub Load(file As String)
         For Each line In IO.File.ReadAllLines(file)
@@ -90,6 +113,8 @@ Public Class cls_mer_SETTINGS
                 Case "Host" : Host = v
                 Case "Dir" : Dir = v
                 Case "UpstreamProxy" : UpstreamProxy = v
+                Case "TlsHosts" : TlsHosts = v.ToLowerInvariant.Split(","c, StringSplitOptions.RemoveEmptyEntries).ToList
+                Case "TlsPfx" : TlsPfx = v
             End Select
         Next
     End Sub

@@ -19,13 +19,13 @@ Public Class frm_pub_MAIN
         Me.StartPosition = FormStartPosition.CenterScreen
         Me.ClientSize = New Size(640, 420)
 
-        lbl_main = New Label With {.Text = "PEKARA - CENTRALA", .Dock = DockStyle.Top, .Height = 40,
+        lbl_main = New Label With {.Name = "lbl_main", .Text = "PEKARA - CENTRALA", .Dock = DockStyle.Top, .Height = 40,
             .TextAlign = ContentAlignment.MiddleCenter, .Font = New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)}
-        txt_Info = New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill,
+        txt_Info = New TextBox With {.Name = "txt_Info", .Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill,
             .Font = New Font(FontFamily.GenericMonospace, 10)}
-        Dim pnl_Buttons As New Panel With {.Dock = DockStyle.Bottom, .Height = 50}
-        btn_ProvjeraVeze = New Button With {.Text = "Provjera veze", .Size = New Size(150, 36), .Location = New Point(10, 7)}
-        btn_Izlaz = New Button With {.Text = "Izlaz", .Size = New Size(150, 36), .Location = New Point(480, 7),
+        Dim pnl_Buttons As New Panel With {.Dock = DockStyle.Bottom, .Height = 50, .Width = 640}
+        btn_ProvjeraVeze = New Button With {.Name = "btn_ProvjeraVeze", .Text = "Provjera veze", .Size = New Size(150, 36), .Location = New Point(10, 7)}
+        btn_Izlaz = New Button With {.Name = "btn_Izlaz", .Text = "Izlaz", .Size = New Size(150, 36), .Location = New Point(480, 7),
             .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .DialogResult = DialogResult.Cancel}
         pnl_Buttons.Controls.Add(btn_ProvjeraVeze)
         pnl_Buttons.Controls.Add(btn_Izlaz)

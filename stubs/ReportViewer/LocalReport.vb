@@ -109,6 +109,11 @@ Namespace Microsoft.Reporting.WinForms
             Return ms.ToArray()
         End Function
 
+        ''' <summary>The laid-out pages, for the viewer's printing.</summary>
+        Friend Function RenderPages() As List(Of RenderedPage)
+            Return Paginate(Nothing)
+        End Function
+
         Private Sub WriteDocument(ByVal format As String, ByVal pages As List(Of RenderedPage), ByVal st As Stream)
             Select Case format.ToUpperInvariant()
                 Case "PDF"

@@ -19,18 +19,23 @@ Namespace Microsoft.Reporting.WinForms
                 g.Clear(Color.White)
                 g.ScaleTransform(dpi / 72.0F, dpi / 72.0F)
                 g.TextRenderingHint = Text.TextRenderingHint.AntiAliasGridFit
-                For Each d As DrawText In page.Items
-                    If d.Border Then g.DrawRectangle(Pens.Gray, d.X, d.Y, d.W, d.H)
-                    g.SetClip(New RectangleF(d.X, d.Y, d.W, d.H))
-                    Dim font As Font = ReportEngine.GetFont(d.Size, d.Bold)
-                    For i As Integer = 0 To d.Lines.Count - 1
-                        g.DrawString(d.Lines(i), font, Brushes.Black, LineX(d, i), d.Y + 2 + i * ReportEngine.LineHeight(d.Size), StringFormat.GenericTypographic)
-                    Next
-                    g.ResetClip()
-                Next
+                DrawPage(g, page)
             End Using
             Return bmp
         End Function
+
+        ''' <summary>Draws the page's text boxes on g, whose unit is the point (a bitmap's or a printer's page).</summary>
+        Public Sub DrawPage(ByVal g As Graphics, ByVal page As RenderedPage)
+            For Each d As DrawText In page.Items
+                If d.Border Then g.DrawRectangle(Pens.Gray, d.X, d.Y, d.W, d.H)
+                g.SetClip(New RectangleF(d.X, d.Y, d.W, d.H))
+                Dim font As Font = ReportEngine.GetFont(d.Size, d.Bold)
+                For i As Integer = 0 To d.Lines.Count - 1
+                    g.DrawString(d.Lines(i), font, Brushes.Black, LineX(d, i), d.Y + 2 + i * ReportEngine.LineHeight(d.Size), StringFormat.GenericTypographic)
+                Next
+                g.ResetClip()
+            Next
+        End Sub
 
         Friend Function LineX(ByVal d As DrawText, ByVal i As Integer) As Single
             If d.Align = 0 Then Return d.X + 2
@@ -70,14 +75,26 @@ Namespace Microsoft.Reporting.WinForms
         End Function
     End Class
 
+    ''' <summary>
+    ''' PDFsharp keeps its font caches and their locks in global state, and under Mono its lock pairs fail with a
+    ''' SynchronizationLockException when threads meet inside them; so the font resolver is set once and every
+    ''' document is drawn under one lock of this module: no two threads are ever inside PDFsharp at once.
+    ''' </summary>
     Friend Module ReportPdf
+        Private ReadOnly PdfLock As New Object
         Private _fontsSet As Boolean
 
         Public Sub Write(ByVal pages As List(Of RenderedPage), ByVal title As String, ByVal st As Stream)
-            SyncLock GetType(ReportPdf)
-                If Not _fontsSet AndAlso GlobalFontSettings.FontResolver Is Nothing Then GlobalFontSettings.FontResolver = New DejaVuFontResolver()
-                _fontsSet = True
+            SyncLock PdfLock
+                If Not _fontsSet Then
+                    If GlobalFontSettings.FontResolver Is Nothing Then GlobalFontSettings.FontResolver = New DejaVuFontResolver()
+                    _fontsSet = True
+                End If
+                WriteDocument(pages, title, st)
             End SyncLock
+        End Sub
+
+        Private Sub WriteDocument(ByVal pages As List(Of RenderedPage), ByVal title As String, ByVal st As Stream)
             Using doc As New PdfDocument()
                 doc.Info.Title = If(title, "")
                 For Each p As RenderedPage In pages

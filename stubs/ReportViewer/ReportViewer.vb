@@ -43,18 +43,24 @@ Namespace Microsoft.Reporting.WinForms
             Next
         End Sub
 
-        ''' <summary>Shows the print dialog and prints the shown pages on the chosen printer.</summary>
+        ''' <summary>
+        ''' Shows the print dialog and prints the report's pages on the chosen printer, their text drawn as text
+        ''' (in points, from the page's top left corner), so that a PDF printer keeps it.
+        ''' </summary>
         Public Function PrintDialog() As DialogResult
             Using dlg As New System.Windows.Forms.PrintDialog(), doc As New PrintDocument()
                 dlg.Document = doc
                 dlg.UseEXDialog = True
                 Dim res As DialogResult = dlg.ShowDialog(Me)
-                If res = DialogResult.OK AndAlso _pages.Count > 0 Then
+                Dim pages As List(Of RenderedPage) = If(res = DialogResult.OK, LocalReport.RenderPages(), Nothing)
+                If pages IsNot Nothing AndAlso pages.Count > 0 Then
+                    doc.DocumentName = LocalReport.DisplayName
                     _printIndex = 0
                     AddHandler doc.PrintPage, Sub(s, e)
-                                                  e.Graphics.DrawImage(_pages(_printIndex), e.PageBounds)
+                                                  e.Graphics.PageUnit = GraphicsUnit.Point
+                                                  ReportImage.DrawPage(e.Graphics, pages(_printIndex))
                                                   _printIndex += 1
-                                                  e.HasMorePages = _printIndex < _pages.Count
+                                                  e.HasMorePages = _printIndex < pages.Count
                                               End Sub
                     doc.Print()
                 End If

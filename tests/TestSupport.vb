@@ -1,0 +1,157 @@
+' The one shared test helper: the checkout root, the stand-ins (stubs/<name>/start), the SQL Server stand-in's connection
+' settings, and the program started behind the licence check (shared/PLAN.md §5): the splash's own start-up steps in the
+' order of frm_Pub_SPLASHSCREEN_MAIN.Timer_START_Tick, the licence step reduced to its non-dialog tail (no licence file
+' is written, no activation code made), so that the program itself creates its year database and leaves frm_MAIN built.
+Imports System.IO
+Imports System.Runtime.CompilerServices
+Imports System.Threading
+
+Friend Module TestSupport
+
+    Private ReadOnly Started As New HashSet(Of String)
+    Private ReadOnly Databases As New List(Of String)
+
+    ''' <summary>The checkout root: the first folder up from the calling source file that holds .ci.</summary>
+    Public Function Root(<CallerFilePath> Optional file As String = "") As String
+        Dim d = Path.GetDirectoryName(file)
+        Do Until Directory.Exists(Path.Combine(d, ".ci"))
+            d = Path.GetDirectoryName(d)
+        Loop
+        Return d
+    End Function
+
+    ''' <summary>Runs stubs/&lt;name&gt;/start once per test process (the stand-ins' environment variables pass through).</summary>
+    Public Sub StartStandIn(name As String)
+        SyncLock Started
+            If Started.Contains(name) Then Return
+            Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(Root(), "stubs", name, "start") & """") With {
+                .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            Using p = Process.Start(psi)
+                Dim err = p.StandardError.ReadToEndAsync()
+                Dim output = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Assert.True(p.ExitCode = 0, "stubs/" & name & "/start failed: " & output & err.Result)
+            End Using
+            Started.Add(name)
+        End SyncLock
+    End Sub
+
+    Private Function Env(name As String, value As String) As String
+        Return If(Environment.GetEnvironmentVariable(name), value)
+    End Function
+
+    ''' <summary>Connection settings of a database on the SQL Server stand-in.</summary>
+    Public Function DbSettings(database As String, year As Integer) As cls_settings_dbase
+        Return New cls_settings_dbase("127.0.0.1," & Env("SQLSTANDIN_PORT", "1433"), database, Env("SQLSTANDIN_USER", "sa"),
+                                      Env("SQLSTANDIN_PASSWORD", "standin"), year)
+    End Function
+
+    ''' <summary>
+    ''' Hands each open modal window to handle (looked for every 100 ms, handled from the UI thread's message loop) until
+    ''' the timer is disposed; a window is not handed on again while handle is still busy with it (e.g. its closing asks a
+    ''' question, which is handed on in turn).
+    ''' </summary>
+    Public Function OnDialogs(handle As Action(Of Form)) As System.Windows.Forms.Timer
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim busy As New HashSet(Of Form)
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.Modal AndAlso f.IsHandleCreated AndAlso busy.Add(f) Then
+                                       f.BeginInvoke(Sub()
+                                                         Try
+                                                             If Not f.IsDisposed Then handle(f)
+                                                         Finally
+                                                             busy.Remove(f)
+                                                         End Try
+                                                     End Sub)
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>
+    ''' Prepares the program folder (app_directory: the database settings with a new prefix, the fiscal settings at
+    ''' stubs/Fiskalizacija) and runs the splash's start-up steps; the program's messages are confirmed as a user would
+    ''' (OK, terms accepted) and returned. memfrm_frmMain is built, var_DatabaseObject is the new year database; the
+    ''' calling thread gets the WinForms synchronization context, so BackgroundWorkers complete on it (pump with DoEvents).
+    ''' </summary>
+    Public Function StartProgramBehindLicence(Optional prefix As String = Nothing) As List(Of String)
+        app_directory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) ' not xunit's shadow copy
+        ' background workers report back on this thread, as under the program's message loop
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+        StartStandIn("SqlServer")
+        StartStandIn("Fiskalizacija")
+        Dim point As New ProcessStartInfo("bash", """" & Path.Combine(Root(), "stubs", "Fiskalizacija", "point-program") & """ """ & app_directory & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Using p = Process.Start(point)
+            Dim err = p.StandardError.ReadToEndAsync()
+            Dim output = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Assert.True(p.ExitCode = 0, "stubs/Fiskalizacija/point-program failed: " & output & err.Result)
+        End Using
+        ' letters only, so the year never appears inside the prefix
+        If prefix Is Nothing Then prefix = "BPT_" & New String(Guid.NewGuid().ToString("N").Take(8).Select(Function(c) ChrW(AscW("g"c) + Convert.ToInt32(c.ToString, 16))).ToArray) & "_"
+        SyncLock Databases
+            Databases.Add(prefix & Now.Year)
+            If Databases.Count = 1 Then AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf DropDatabases
+        End SyncLock
+        modFile_SaveObject_Serialized(DbSettings(prefix & Now.Year, Now.Year), app_directory & "\" & str_CONFIG_FILE_NAME_DataBaseSettings)
+        File.WriteAllText(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix, prefix)
+
+        Dim messages As New List(Of String)
+        Dim answer = OnDialogs(Sub(f)
+                                   If Not (f.GetType.Name.StartsWith("frm_Pub_MESSAGEBOX") Or TypeOf f Is frm_Service_Info_UVJETI_KORISTENJA) Then Return
+                                   Dim l = f.Controls.Find("lbl_message", True)
+                                   messages.Add(f.GetType.Name & ": " & If(l.Length > 0, l(0).Text, f.Text))
+                                   f.DialogResult = DialogResult.OK
+                               End Sub)
+        Try
+            Using s As New frm_Pub_SPLASHSCREEN_MAIN
+                s.mod_startup_Init_RESURSI()
+                s.mod_startup_Init_HW_INFO()
+                s.mod_startup_Init_MASTER_ALL()
+                s.mod_startup_Init_AZURIRANJE()
+                s.mod_startup_Init_REMOTE_USERS()
+                s.mod_startup_Init_TEST_DATABASE()
+                ' mod_startup_Init_CHECK_HWID_LICENCE: only its tail, the licence stays as the program found it
+                varConfig_LICENCE_WORK = mod_lic_Get_LICENCE_Clone(varConfig_LICENCE_MAIN)
+                s.mod_startup_Init_MEMORY_OBJECTS()
+                s.mod_startup_Init_DATABASE()
+                s.mod_startup_Init_INSERT_START_LOG()
+                s.mod_startup_Init_PROVJERA_AUTO_ZADATAKA()
+                s.mod_startup_Init_CERTIFIKAT()
+                s.mod_startup_Init_CUSTOM_OPTIONS()
+                s.mod_startup_Init_MAIN_FORM()
+                If varConfig_LICENCE_MAIN.var_PROGRAM_KORISNIK_TYPE_ENUM = Enum_KORISNIK_INDEX.BLAGAJNA Then mod_database_DATABASE_CHECK_ALL_TRIGGERS_EXISTS()
+                s.mod_startup_Init_FISKALIZACIJA_CONNECTION_TEST()
+                s.mod_startup_Init_FISKALIZACIJA_NEFISK_RACUNI_PREDHODNA_GODINA()
+                s.mod_startup_Init_FISKALIZACIJA_NEFISK_RACUNI_TRENUTNA_GODINA()
+                s.mod_startup_Init_FISKALIZACIJA_DISPLAY_INFO()
+                mod_master_MASTER_OBJECT_APPLY_PING()
+                s.mod_startup_Init_UVJETI_KORISTENJA_INFO()
+                Set_FISKALIZACIJA2_Active()
+                Set_NAPOJNICA_Active()
+                Set_POV_NAK_Active()
+            End Using
+        Finally
+            answer.Dispose()
+        End Try
+        Return messages
+    End Function
+
+    Private Sub DropDatabases(sender As Object, e As EventArgs)
+        For Each d In Databases
+            Try
+                Dim a As New cls_db_DATABASE_API(DbSettings("master", 0).v_CONNECTION_STRING)
+                a.SQL = "DROP DATABASE IF EXISTS " & d
+                a.InitializeCommand_SQLscript()
+                a.ExecuteStoredProcedure()
+                a.Dispose()
+            Catch
+            End Try
+        Next
+    End Sub
+
+End Module
