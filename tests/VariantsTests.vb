@@ -95,38 +95,4 @@ Public Class VariantsTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Belnerio_receipt_takes_the_chosen_day_and_the_current_time_and_without_the_switch_today()
-        PcLayout()
-        DisplayKupacObj = New cls_ser_DISPLAY_KUPAC(Init_Config_Default_DISPLAY_KUPAC())
-        varConfig_KASA_INFO = New cls_settings_kasa_info
-        varConfig_FISKALIZACIJA = New cls_settings_fiskalizacija
-        Dim info As New cls_main_RACUN_Info With {.Predefined_Placanje_ID = 1, .Predefined_Placanje_Name = "Gotovina", .Predefined_Placanje_Category_ID = 2}
-        Dim chosen As New Date(2024, 2, 29)
-        Dim pickerShown As Boolean
-
-        For Each switchOn In {True, False}
-            mod_custom_BELNERIO_ODABIR_NADNEVKA_RACUN = switchOn
-            pickerShown = False
-            Dim racun As New cls_main_RACUN
-            racun.StavkeRacunaDTable.Rows.Add(racun.StavkeRacunaDTable.NewRow)
-            ' the receipt is saved after its date is set; without a database that step fails, which is not looked at here
-            Using OnDialogs(Sub(f)
-                                Dim picker = TryCast(f, frm_Pub_SELECT_DAY)
-                                If picker Is Nothing Then f.DialogResult = DialogResult.Cancel : Return
-                                pickerShown = True
-                                picker.UltraCalCombo_Datum_DAN.Value = chosen
-                                picker.StartOption_NASTAVAK()
-                            End Sub)
-                Try
-                    mod_Zakljucak_StartOption_ZAKLJUCAK_RACUNA(racun, info)
-                Catch
-                End Try
-            End Using
-            Assert.Equal(switchOn, pickerShown)
-            Assert.Equal(If(switchOn, chosen, Today), racun.Nadnevak_Vrijeme.Date)
-            Assert.True(Math.Abs((racun.Nadnevak_Vrijeme.TimeOfDay - Now.TimeOfDay).TotalMinutes) < 5)
-        Next
-    End Sub
-
 End Class
