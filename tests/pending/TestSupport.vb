@@ -78,6 +78,7 @@ Friend Module TestSupport
     ''' calling thread gets the WinForms synchronization context, so BackgroundWorkers complete on it (pump with DoEvents).
     ''' </summary>
     Public Function StartProgramBehindLicence(Optional prefix As String = Nothing) As List(Of String)
+        StopProgramBehindLicence()
         app_directory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) ' not xunit's shadow copy
         ' background workers report back on this thread, as under the program's message loop
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
@@ -140,6 +141,18 @@ Friend Module TestSupport
         End Try
         Return messages
     End Function
+
+    ''' <summary>
+    ''' Disposes the main and master windows the last start built, so their timers (update, registration, licence, master
+    ''' ping...) can no longer act in later tests; for a test class's Dispose.
+    ''' </summary>
+    Public Sub StopProgramBehindLicence()
+        For Each f As Form In New Form() {memfrm_frmMain, memFrm_Master}
+            If f IsNot Nothing AndAlso Not f.IsDisposed Then f.Dispose()
+        Next
+        memfrm_frmMain = Nothing
+        memFrm_Master = Nothing
+    End Sub
 
     Private Sub DropDatabases(sender As Object, e As EventArgs)
         For Each d In Databases
