@@ -19,6 +19,15 @@ Partial Module mod_QRCODE
     End Function
 
     Private Function mod_qrcode_print_Get_Image(ByVal inText As String, ByVal inSize As Integer) As System.Drawing.Image
+        ' A receipt without a fiscal QR link (e-invoice, not signed) still gets its image, a blank one: the receipt
+        ' print builds the image before it knows whether it prints it.
+        If String.IsNullOrEmpty(inText) Then
+            Dim blank As New System.Drawing.Bitmap(inSize, inSize)
+            Using g = System.Drawing.Graphics.FromImage(blank)
+                g.Clear(System.Drawing.Color.White)
+            End Using
+            Return blank
+        End If
         Dim qrEncoder_OPTIONS = New ZXing.QrCode.QrCodeEncodingOptions
         qrEncoder_OPTIONS.CharacterSet = "UTF-8"
         qrEncoder_OPTIONS.DisableECI = True
@@ -30,7 +39,7 @@ Partial Module mod_QRCODE
         Dim writer = New ZXing.BarcodeWriter
         writer.Options = qrEncoder_OPTIONS
         writer.Format = ZXing.BarcodeFormat.QR_CODE
-        Return writer.Write(If(inText, ""))
+        Return writer.Write(inText)
     End Function
 
 End Module
