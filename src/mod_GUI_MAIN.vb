@@ -405,6 +405,7 @@ Public Module mod_GUI_MAIN
             'DODAJU SE TEXTOVI
             '==========================================================================================
             inChart.LineChart.ChartText.Clear()
+            inChart.SplineChart.ChartText.Clear()
 
             Dim CountIndex_C As Int32
             Dim ChartTextAppearance_temp As Infragistics.UltraChart.Resources.Appearance.ChartTextAppearance

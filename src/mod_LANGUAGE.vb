@@ -2708,7 +2708,7 @@
     Public frm_MatKartica_gbox_valjanost_kartice As String = "Valjanost kartice"
     Public frm_MatKartica_List_Chart_Empty As String = "Nema podataka za prikaz grafa"
     Public frm_MatKartica_List_Foptions_1 As String = "F1 - Graf    F5 - Tekst grafa    F6 - Cijeli graf    + / - Zoom    ENTER - Detalji dokumenta"
-    Public frm_MatKartica_List_Foptions_2 As String = "F6 - Izmjena dokumenta    F7 - Tisak    F10 - Kalkulator    F11 - Kalendar    ESC - Izlaz"
+    Public frm_MatKartica_List_Foptions_2 As String = "F12 - Izmjena dokumenta    F7 - Tisak    F10 - Kalkulator    F11 - Kalendar    ESC - Izlaz"
     Public frm_MatKartica_List_Grid_Count As String = "Broj stavki kartice:"
     Public frm_MatKartica_List_MainDesc As String = "KARTICA ARTIKLA"
 

@@ -66,4 +66,33 @@ Public Class InfragisticsStandInTests
             Assert.Equal("tool_a_b_x", clicked)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Header_VisiblePosition_moves_the_column_there_and_the_others_aside_in_the_order_set()
+        Dim dt As New DataTable
+        For Each n In {"a", "b", "c", "d", "e"}
+            dt.Columns.Add(n, GetType(String))
+        Next
+        dt.Rows.Add("A", "B", "C", "D", "E")
+        Using f As New Form With {.Width = 600}, grid As New UltraGrid With {.Dock = DockStyle.Fill}
+            f.Controls.Add(grid)
+            ' a designer places b first; the layout code then places d, c and a (later placements win)
+            Dim b As New UltraGridColumn("b")
+            b.Header.VisiblePosition = 0
+            grid.DisplayLayout.Bands(0).Columns.AddRange(New Object() {b})
+            AddHandler grid.InitializeLayout, Sub(s, e)
+                                                  Dim cols = grid.DisplayLayout.Bands(0).Columns
+                                                  cols("d").Header.VisiblePosition = 0
+                                                  cols("c").Header.VisiblePosition = 1
+                                                  cols("a").Header.VisiblePosition = 4
+                                              End Sub
+            f.Show()
+            grid.DataSource = dt
+            Application.DoEvents()
+            Dim dgv As DataGridView = grid
+            Dim shown = dgv.Columns.Cast(Of DataGridViewColumn)().OrderBy(Function(c) dgv.GetColumnDisplayRectangle(c.Index, False).X).Select(Function(c) c.Name)
+            Assert.Equal({"d", "c", "b", "e", "a"}, shown.ToArray())
+        End Using
+    End Sub
+
 End Class

@@ -11,7 +11,8 @@ Public Class MasterServerFixture
 
     Public ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "MasterServer_" & Guid.NewGuid().ToString("N"))
     Public ReadOnly VersionDir As String = Path.Combine(Dir, "version")
-    Public Const Port As Integer = 18091
+    ''' <summary>A port of 127.0.0.1 that nothing listens on, so parallel runs do not meet.</summary>
+    Public ReadOnly Port As Integer = FreePort()
     Public Const Readme As String = "bpos_version_MAL_readme.txt"
 
     Public Sub New()
@@ -40,6 +41,14 @@ Public Class MasterServerFixture
             Assert.True(p.ExitCode = 0, "stubs/MasterServer/" & script & " failed: " & output)
         End Using
     End Sub
+
+    Private Shared Function FreePort() As Integer
+        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim p = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return p
+    End Function
 
     Private Shared Function ThisFile(<CallerFilePath> Optional file As String = "") As String
         Return file

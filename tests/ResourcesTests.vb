@@ -58,4 +58,58 @@ Public Class ResourcesTests
         Next
     End Sub
 
+    ''' <summary>True when the type's InitializeComponent builds a ComponentResourceManager, i.e. its designer reads resources.</summary>
+    Private Shared Function ReadsResources(t As Type) As Boolean
+        Dim ic = t.GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+        Dim il = If(ic?.GetMethodBody()?.GetILAsByteArray(), New Byte() {})
+        For i = 0 To il.Length - 5
+            If il(i) <> &H73 Then Continue For ' newobj
+            Try
+                If t.Module.ResolveMethod(BitConverter.ToInt32(il, i + 1)).DeclaringType Is GetType(System.ComponentModel.ComponentResourceManager) Then Return True
+            Catch ex As ArgumentException
+            End Try
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub Every_form_whose_designer_reads_resources_is_built_behind_the_licence_check_without_an_error()
+        StartProgramBehindLicence()
+        Dim log = Path.Combine(app_directory, "log", "bcerr_v_5_3_1.txt")
+        Directory.CreateDirectory(Path.GetDirectoryName(log))
+        Dim current = "", failures As New List(Of String), built = 0
+        ' a window that a constructor opens (a message of its error) is noted and closed
+        Using OnDialogs(Sub(f)
+                            Dim l = f.Controls.Find("lbl_message", True)
+                            failures.Add(current & " opened " & f.GetType().Name & ": " & If(l.Length > 0, l(0).Text, f.Text))
+                            f.DialogResult = DialogResult.Cancel
+                        End Sub)
+            For Each t In Program.GetTypes().Where(Function(x) GetType(Control).IsAssignableFrom(x) AndAlso Not x.IsAbstract AndAlso ReadsResources(x))
+                current = t.Name
+                ' the constructor with the fewest parameters, given plain values of their types
+                Dim c = t.GetConstructors().OrderBy(Function(x) x.GetParameters().Length).First()
+                Dim args = c.GetParameters().Select(Function(p) As Object
+                                                        Dim pt = p.ParameterType
+                                                        If pt Is GetType(String) Then Return ""
+                                                        If pt Is GetType(Date) Then Return Today
+                                                        If pt.IsEnum OrElse pt Is GetType(Boolean) Then Return Activator.CreateInstance(pt)
+                                                        If pt.IsPrimitive OrElse pt Is GetType(Decimal) Then Return Convert.ChangeType(10, pt)
+                                                        Return If(pt.GetConstructor(Type.EmptyTypes) IsNot Nothing, Activator.CreateInstance(pt), Nothing)
+                                                    End Function).ToArray()
+                Dim logged = If(File.Exists(log), New FileInfo(log).Length, 0)
+                Try
+                    CType(c.Invoke(args), Control).Dispose()
+                    built += 1
+                Catch ex As TargetInvocationException
+                    failures.Add(t.Name & ": " & ex.InnerException.Message)
+                End Try
+                If File.Exists(log) AndAlso New FileInfo(log).Length > logged Then
+                    failures.Add(t.Name & " logged: " & File.ReadAllText(log).Substring(CInt(logged)).Trim().Split(CChar(vbLf)).Skip(2).FirstOrDefault())
+                End If
+            Next
+        End Using
+        Assert.Empty(failures)
+        Assert.True(built >= 136, built & " forms built")
+    End Sub
+
 End Class

@@ -1,5 +1,5 @@
 ' The customer variants: the switches in custom\cust.txt, CALVATEC's receipt items by article group, the bakery
-' module (SOLSATO) opened with the program's settings, and BELNERIO's choice of the receipt date.
+' module (SOLSATO) opened with the program's settings and its timed system discount.
 Imports System.IO
 Imports System.Runtime.Serialization
 
@@ -11,18 +11,6 @@ Public Class VariantsTests
         varConfig_LICENCE_MAIN = New cls_settings_licence With {.var_PROGRAM_KORISNIK_TYPE_ENUM = Enum_KORISNIK_INDEX.BLAGAJNA}
         varConfig_RAD_OSNOVNO = Init_Config_Default_MAIN()
     End Sub
-
-    ''' <summary>Hands every modal window that opens while the code under test waits to handle, until disposed.</summary>
-    Private Shared Function OnDialogs(handle As Action(Of Form)) As System.Windows.Forms.Timer
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal Then handle(f)
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
 
     <Fact>
     Public Sub Switches_are_read_from_cust_txt_and_a_new_program_starts_with_all_off()
@@ -93,6 +81,34 @@ Public Class VariantsTests
             admin.StartOption_SERVIS_PODESAVANJE_EXTERNI_SUSTAVI_SOLSATO()
             Assert.Equal("OBJ9", BluePOSM_Pekara_Solsato.mod_public.PubVar_settings_PROGRAM_ID)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bakery_system_discount_is_off_inside_the_hour_window_and_on_outside_it_and_saved()
+        Dim before As String = app_directory
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "VariantsTests_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(dir, "cnfg"))
+        app_directory = dir
+        Try
+            mod_custom_SOLSATO_IS_USED = True : mod_custom_SOLSATO_TIMER_ON_POPUST = True
+            For Each inside In {True, False}
+                mod_custom_SOLSATO_TIMER_Interval_Hour_START = If(inside, 0, Now.Hour + 1)
+                mod_custom_SOLSATO_TIMER_Interval_Hour_END = If(inside, 24, Now.Hour + 1)
+                varConfig_DISCOUNT = New cls_settings_popust With {.PopustActive = inside, .PopustType = 1, .PopustPostotak = 15}
+                mod_pekara_solsato_INIT_ALL()
+                Solsato_SISTEMSKI_POPUST_Timer.Dispose()
+                Dim saved = CType(modFile_GetObject_Deserialized(dir & "\" & str_CONFIG_FILE_NAME_Discount), cls_settings_popust)
+                For Each d In {varConfig_DISCOUNT, saved}
+                    Assert.Equal(Not inside, d.PopustActive)
+                    Assert.Equal(If(inside, 0, 2), d.PopustType)
+                    Assert.Equal(0.0, d.PopustPostotak)
+                Next
+            Next
+        Finally
+            app_directory = before
+            mod_custom_SOLSATO_IS_USED = False : mod_custom_SOLSATO_TIMER_ON_POPUST = False
+            Directory.Delete(dir, True)
+        End Try
     End Sub
 
 End Class

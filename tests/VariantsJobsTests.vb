@@ -115,8 +115,8 @@ Public Class VariantsJobsTests
     Private Shared Function MenuItems() As Dictionary(Of String, Point)
         Dim items As New Dictionary(Of String, Point)
         Dim strips = CType(GetType(ToolStripManager).GetField("toolstrips", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), List(Of WeakReference))
-        For Each w In strips.ToList()
-            Dim d = TryCast(w.Target, ToolStripDropDown)
+        For Each strip In strips.ToList()
+            Dim d = TryCast(strip.Target, ToolStripDropDown)
             If d Is Nothing OrElse Not d.Visible Then Continue For
             For Each it As ToolStripItem In d.Items
                 If it.Visible Then items(it.Text) = d.PointToScreen(New Point(it.Bounds.X + it.Bounds.Width \ 2, it.Bounds.Y + it.Bounds.Height \ 2))
