@@ -95,4 +95,56 @@ Public Class InfragisticsStandInTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub A_transparent_grid_paints_its_cells_text_in_a_column_font_larger_than_its_own_over_what_lies_beneath()
+        ' the keyboard cashier's bill grid: transparent over its panel, 14 pt rows, 18 pt article names, light text
+        Dim dt As New DataTable
+        dt.Columns.Add("naziv", GetType(String))
+        dt.Rows.Add("Kava")
+        Using f As New Form With {.ClientSize = New Size(300, 150)}, p As New Panel With {.Dock = DockStyle.Fill, .BackColor = Color.Navy},
+              grid As New UltraGrid With {.Dock = DockStyle.Fill}
+            p.Controls.Add(grid)
+            f.Controls.Add(p)
+            grid.DisplayLayout.Appearance.BackColor = Color.Transparent
+            grid.DisplayLayout.Override.RowAppearance.BackColor = Color.Transparent
+            grid.DisplayLayout.Override.RowAppearance.ForeColor = Color.White
+            grid.DisplayLayout.Override.RowSizing = RowSizing.AutoFree
+            AddHandler grid.InitializeLayout, Sub(s, e)
+                                                  grid.DisplayLayout.Appearance.FontData.SizeInPoints = 14
+                                                  grid.DisplayLayout.Bands(0).Columns("naziv").CellAppearance.FontData.SizeInPoints = 18
+                                              End Sub
+            f.Show()
+            grid.DataSource = dt
+            Application.DoEvents()
+            Dim dgv As DataGridView = grid
+            dgv.ClearSelection()
+            Dim cell As Rectangle = dgv.GetCellDisplayRectangle(0, 0, False)
+            Using bmp As New Bitmap(grid.Width, grid.Height)
+                grid.DrawToBitmap(bmp, New Rectangle(0, 0, grid.Width, grid.Height))
+                Dim px = From x In Enumerable.Range(cell.Left, cell.Width) From y In Enumerable.Range(cell.Top + 2, cell.Height - 4) Select bmp.GetPixel(x, y)
+                Assert.Contains(px, Function(c) c.R > 200 AndAlso c.G > 200 AndAlso c.B > 200)
+                Assert.Equal(Color.Navy.ToArgb(), bmp.GetPixel(cell.Right - 3, cell.Top + 3).ToArgb())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Controls_a_designer_anchors_in_a_panels_client_area_keep_their_distances_to_its_edges()
+        Using f As New Form With {.ClientSize = New Size(400, 300)}, p As New Infragistics.Win.Misc.UltraPanel, grid As New UltraGrid
+            ' the designer's order: layout suspended, the panel sized, then its client area's controls placed
+            p.ClientArea.SuspendLayout() : p.SuspendLayout() : f.SuspendLayout()
+            p.ClientArea.Controls.Add(grid)
+            p.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
+            p.SetBounds(10, 10, 380, 280)
+            grid.Anchor = p.Anchor
+            grid.SetBounds(5, 5, 370, 270)
+            f.Controls.Add(p)
+            p.ClientArea.ResumeLayout(False) : p.ResumeLayout(False) : f.ResumeLayout(False)
+            f.Show()
+            f.ClientSize = New Size(500, 300)
+            Application.DoEvents()
+            Assert.Equal(New Rectangle(5, 5, 470, 270), grid.Bounds)
+        End Using
+    End Sub
+
 End Class

@@ -22,20 +22,7 @@ Public Class MasterDataJobsFixture
     ''' printing needs an installed printer, as on Windows.</summary>
     Private ReadOnly Cups As Process
 
-    ''' <summary>The KPD code list as installed beside the program (cnfg\kpd_sifrarnik.bps, read by Load_KPD at start).</summary>
-    Private ReadOnly Kpd As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cnfg", "kpd_sifrarnik.bps")
-
     Public Sub New()
-        Dim t As New DataTable("KPD")
-        For Each c In {"A_SIFRA", "A_NAZIV", "col_00_SIFRA", "col_00_NAZIV", "col_00x0_SIFRA", "col_00x0_NAZIV", "col_00x00_SIFRA", "col_00x00_NAZIV",
-                       "col_00x00x0_SIFRA", "col_00x00x0_NAZIV", "col_00x00x00_SIFRA", "col_00x00x00_NAZIV"}
-            t.Columns.Add(c, GetType(String))
-        Next
-        t.Rows.Add("C", "Prerađivačka industrija", "10", "Prehrambeni proizvodi", "10.8", "Ostali prehrambeni proizvodi", "10.83", "Prerada čaja i kave",
-                   "10.83.1", "Kava i čaj", "10.83.11", "Kava, nepržena")
-        t.Rows.Add("C", "Prerađivačka industrija", "11", "Pića", "11.0", "Pića", "11.07", "Bezalkoholna pića", "11.07.1", "Bezalkoholna pića",
-                   "11.07.19", "Ostala bezalkoholna pića")
-        modFile_SaveObject_Serialized(t, Kpd)
         If Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 AndAlso File.Exists("/usr/sbin/cupsd") Then
             Cups = Process.Start(New ProcessStartInfo("/usr/sbin/cupsd", "-f") With {.UseShellExecute = False})
             Dim until = Now.AddSeconds(15)
@@ -65,7 +52,6 @@ Public Class MasterDataJobsFixture
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        File.Delete(Kpd)
         If Cups IsNot Nothing AndAlso Not Cups.HasExited Then Cups.Kill()
     End Sub
 End Class
@@ -812,24 +798,36 @@ Public Class MasterDataJobsTests
     <Fact>
     Public Sub MD05_KPD_codes_are_given_to_articles_in_the_KPD_register_and_printed()
         NewArticle("K1", "KPD kava", 1, 3)
-        Dim withCode As String() = Nothing, report As String = Nothing
+        Dim withCode As String() = Nothing, narrowed As String() = Nothing, report As String = Nothing
         Tool("tool_osn_artikli_kpd_sifrarnik",
             Sub(d)
                 d.Expect(Of frm_Osnovno_ARTIKLI_KPD_List)(
                     Sub(k)
                         SelectRow(k, "ar_naziv", "KPD kava")
-                        Picks(Of frm_Rest_KPD_SIFRARNIK)(d, "col_00x00x00_SIFRA", "10.83.11")
+                        ' the code list the program ships (cnfg\kpd_sifrarnik.bps), narrowed level by level (F2), then one code picked
+                        d.Expect(Of frm_Rest_KPD_SIFRARNIK)(
+                            Sub(s)
+                                For Each level In {"A|C", "col_00|10", "col_00x0|10.8", "col_00x00|10.83", "col_00x00x0|10.83.1"}
+                                    Picks(Of frm_Pub_LIST_SELECT_MEDIUM)(d, level.Split("|"c)(0) & "_SIFRA", level.Split("|"c)(1))
+                                Next
+                                Key(s, Keys.F2)
+                                narrowed = Cells(s, "col_00x00x00_SIFRA")
+                                SelectRow(s, "col_00x00x00_SIFRA", "10.83.11")
+                                Key(s, Keys.Enter)
+                            End Sub)
                         Key(k, Keys.F6)
                         withCode = Cells(k, "ar_kpd_sifra")
                         report = PrintA4(d, k)
                         Key(k, Keys.Escape)
                     End Sub)
             End Sub)
+        Assert.Equal({"10.83.11", "10.83.13"}, narrowed)
         Assert.Contains("10.83.11", withCode)
         Assert.Equal("10.83.11", Article("KPD kava")("ar_kpd_sifra"))
         Assert.Contains("10.83.11", report)
-        ' the report wraps long names inside their cells
-        Assert.Contains("Prerađivač", report)
+        ' the code's section and group come from the code list (the report wraps long names inside their cells)
+        Assert.Contains(">10.8<", report)
+        Assert.Contains("PRERAĐIVA", report)
     End Sub
 
     <Fact>

@@ -18,6 +18,8 @@ Public Class MasterServerTests
     ''' <summary>Runs a test with app_directory in a fresh temporary folder, the program's web requests going through
     ''' the given proxy, and fresh licence and master settings.</summary>
     Private Shared Sub InProgram(proxy As IWebProxy, work As Action(Of String))
+        ' no main window of an earlier test may take the finished update's restart order
+        StopProgramBehindLicence()
         Dim beforeDir As String = app_directory
         Dim beforeProxy As IWebProxy = WebRequest.DefaultWebProxy
         Dim dir As String = Path.Combine(Path.GetTempPath(), "MasterServerTests_" & Guid.NewGuid().ToString("N"))

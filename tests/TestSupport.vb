@@ -3,11 +3,32 @@
 ' order of frm_Pub_SPLASHSCREEN_MAIN.Timer_START_Tick, the licence step reduced to its non-dialog tail (no licence file
 ' is written, no activation code made), so that the program itself creates its year database and leaves frm_MAIN built.
 Imports System.IO
+Imports System.Reflection
 Imports System.Runtime.CompilerServices
 Imports System.Threading
 
+<Assembly: SettleFonts>
+
+''' <summary>
+''' After each test, the finalizers (of the windows' fonts above all) run while no window draws: libgdiplus (with
+''' fontconfig, pango and GLib) may crash when a font is finalized on the finalizer thread while the windows' thread draws.
+''' (The finalizer thread cannot be held during a test: Mono also reaps child processes on it.)
+''' </summary>
+<AttributeUsage(AttributeTargets.Assembly)>
+Public NotInheritable Class SettleFontsAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub After(methodUnderTest As MethodInfo)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        LastTestEnd = Date.UtcNow
+    End Sub
+End Class
+
 Friend Module TestSupport
 
+    ''' <summary>When the last test ended: what the installation's folders hold from before was left by earlier tests.</summary>
+    Public LastTestEnd As Date = Process.GetCurrentProcess().StartTime.ToUniversalTime()
     Private ReadOnly Started As New HashSet(Of String)
     Private ReadOnly Databases As New List(Of String)
 
@@ -82,6 +103,15 @@ Friend Module TestSupport
         app_directory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) ' not xunit's shadow copy
         ' background workers report back on this thread, as under the program's message loop
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+        ' each start is a fresh installation: the settings, customer options and tasks earlier tests saved are removed
+        ' (what the program ships and what this test wrote before the start stay), so no test depends on those before it
+        For Each d In {"cnfg", "custom", "tasks"}
+            If Not Directory.Exists(Path.Combine(app_directory, d)) Then Continue For
+            For Each f In Directory.GetFiles(Path.Combine(app_directory, d))
+                If File.GetLastWriteTimeUtc(f) <= LastTestEnd AndAlso
+                    Not {"kpd_sifrarnik.bps", "cust_orig.bps", "readme.txt"}.Contains(Path.GetFileName(f)) Then File.Delete(f)
+            Next
+        Next
         StartStandIn("SqlServer")
         StartStandIn("Fiskalizacija")
         Dim point As New ProcessStartInfo("bash", """" & Path.Combine(Root(), "stubs", "Fiskalizacija", "point-program") & """ """ & app_directory & """") With {

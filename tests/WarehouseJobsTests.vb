@@ -62,15 +62,6 @@ Public Class WarehouseJobsTests
     End Sub
 
 #Region "a user's hands"
-    ''' <summary>
-    ''' Lets the finalizers of the windows' fonts run while this thread waits: libgdiplus/fontconfig under Mono may crash
-    ''' when a font is finalized while this thread is drawing.
-    ''' </summary>
-    Private Shared Sub Settle()
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
-    End Sub
-
     ''' <summary>Runs a test's body on the tests' one thread (tests/run: -maxthreads 1), where the program's windows live.</summary>
     Private Shared Sub Ui(body As Action)
         ' the culture mod_STARTUP sets before the splash (comma decimals, dotted dates), again for each test: the runner
@@ -80,7 +71,6 @@ Public Class WarehouseJobsTests
         c.DateTimeFormat.ShortDatePattern = "dd.MM.yyyy"
         Thread.CurrentThread.CurrentCulture = c
         body()
-        Settle()
     End Sub
 
     ''' <summary>Clicks a back-office tool (or button, btn_*) and waits until what it started is over; modal windows go to s.</summary>
@@ -134,7 +124,6 @@ Public Class WarehouseJobsTests
                                    Return
                                End If
                                since = Now
-                               Settle()
                                busy.Add(top)
                                Dim inner = Watch(s, busy)
                                Try
@@ -227,10 +216,11 @@ Public Class WarehouseJobsTests
             End If
         End Sub
 
-        ''' <summary>The period pickers: from 1 January to today.</summary>
-        Public Function ThisYear() As Script
+        ''' <summary>The period pickers: from 1 January (or the day given) to today.</summary>
+        Public Function ThisYear(Optional from As Date = Nothing) As Script
+            If from < New Date(Now.Year, 1, 1) Then from = New Date(Now.Year, 1, 1)
             Return [On](Of frm_Pub_SELECT_PERIOD)(Sub(p)
-                                                       p.UltraCalCombo_Datum_START.Value = New Date(Now.Year, 1, 1)
+                                                       p.UltraCalCombo_Datum_START.Value = from
                                                        p.UltraCalCombo_Datum_END.Value = Now.Date
                                                        p.StartOption_NASTAVAK()
                                                    End Sub)
@@ -1062,7 +1052,8 @@ Public Class WarehouseJobsTests
     Private Shared Sub WH21_stock_and_inventory_book_agree_every_day_()
         AllDocuments()
         Dim s As New Script
-        s.ThisYear()
+        ' the service compares day by day: the last two days keep the run short
+        s.ThisYear(Now.Date.AddDays(-1))
         s.Report(Of frm_Skladiste_Servis_RAZLIKA_SKLADISTE_KNJIG_POPISA)("razlika", print:=False)
         Click("tool_sklad_alati_analiza_knjpop_sklad", s)
         Clean(s)

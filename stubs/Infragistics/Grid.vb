@@ -928,7 +928,8 @@ Namespace Infragistics.Win.UltraWinGrid
             AllowUserToResizeRows = False
             RowHeadersVisible = False
             EnableHeadersVisualStyles = False
-            ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
+            ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             ColumnHeadersDefaultCellStyle.WrapMode = DataGridViewTriState.True
             SelectionMode = DataGridViewSelectionMode.FullRowSelect
             MultiSelect = False
@@ -1171,6 +1172,7 @@ Namespace Infragistics.Win.UltraWinGrid
                                  DataGridViewCellBorderStyle.Single)
             Dim back As Color = _layout.Appearance.BackColor
             If Not back.IsEmpty AndAlso back.A = 255 Then BackgroundColor = back
+            If Not back.IsEmpty AndAlso back.A < 255 AndAlso BackColor <> back Then BackColor = back
             Dim gridCol As Color = Pick(o.RowAppearance.BorderColor, o.CellAppearance.BorderColor)
             If Not gridCol.IsEmpty AndAlso gridCol.A = 255 Then GridColor = gridCol
             Dim cellFont As Font = _layout.Appearance.FontData.Resolve(Font)
@@ -1187,12 +1189,17 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim rowsMode As DataGridViewAutoSizeRowsMode = If(multi, DataGridViewAutoSizeRowsMode.AllCells, DataGridViewAutoSizeRowsMode.None)
             If AutoSizeRowsMode <> rowsMode Then AutoSizeRowsMode = rowsMode
             If multi Then DefaultCellStyle.WrapMode = DataGridViewTriState.True
-            Dim h As Integer = cellFont.Height + 8
+            ' Mono draws no line of text that its cell cannot hold whole: headers and rows are as tall as their largest font
+            Dim vis As List(Of DataGridViewColumn) = VisibleColumns()
+            Dim headH As Integer = Math.Max(1, band.ColHeaderLines) * vis.Select(Function(c) If(c.HeaderCell.Style.Font, hs.Font).Height).DefaultIfEmpty(hs.Font.Height).Max() + 8
+            If ColumnHeadersHeight <> headH Then ColumnHeadersHeight = headH
+            Dim h As Integer = vis.Select(Function(c) If(c.DefaultCellStyle.Font, cellFont).Height).DefaultIfEmpty(cellFont.Height).Max() + 8
             If RowTemplate.Height <> h Then
                 RowTemplate.Height = h
-                If Not multi AndAlso Not _binding Then
+                RowTemplate.MinimumHeight = h
+                If Not _binding Then
                     For Each r As DataGridViewRow In MyBase.Rows
-                        r.Height = h
+                        If Not multi OrElse r.Height < h Then r.Height = h
                     Next
                 End If
             End If
@@ -1384,7 +1391,13 @@ Namespace Infragistics.Win.UltraWinGrid
             ApplyLayout()
         End Sub
 
-        ''' <summary>Row and cell colours from the override appearances, the row's and the cell's own.</summary>
+        ''' <summary>A grid whose appearance is transparent shows what lies beneath it, as its parent paints it.</summary>
+        Protected Overrides Sub PaintBackground(graphics As Graphics, clipBounds As Rectangle, gridBounds As Rectangle)
+            If BackColor.A < 255 Then MyBase.OnPaintBackground(New PaintEventArgs(graphics, clipBounds)) Else MyBase.PaintBackground(graphics, clipBounds, gridBounds)
+        End Sub
+
+        ''' <summary>Row and cell colours from the override appearances, the row's and the cell's own; a row no appearance
+        ''' colours is transparent in a transparent grid.</summary>
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
             MyBase.OnCellFormatting(e)
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
@@ -1405,7 +1418,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim arr As Appearance() = layers.ToArray()
             Dim back As Color = Layer(arr, Function(a) a.BackColor, Function(c) Not c.IsEmpty AndAlso c.A = 255, Color.Empty)
             Dim fore As Color = Layer(arr, Function(a) a.ForeColor, Function(c) Not c.IsEmpty, Color.Empty)
-            If Not back.IsEmpty Then e.CellStyle.BackColor = back
+            If Not back.IsEmpty Then e.CellStyle.BackColor = back Else If BackColor.A < 255 Then e.CellStyle.BackColor = BackColor
             If Not fore.IsEmpty Then e.CellStyle.ForeColor = fore
             Dim sel As Appearance() = {o.SelectedRowAppearance, bo.SelectedRowAppearance,
                                        If(SelectionMode = DataGridViewSelectionMode.CellSelect, o.ActiveCellAppearance, Nothing)}
@@ -1414,6 +1427,29 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not sb.IsEmpty Then e.CellStyle.SelectionBackColor = sb
             If Not sf.IsEmpty Then e.CellStyle.SelectionForeColor = sf
             If bo.SelectedRowAppearance.FontData.IsSet AndAlso r.Selected Then e.CellStyle.Font = bo.SelectedRowAppearance.FontData.Resolve(e.CellStyle.Font)
+        End Sub
+
+        ''' <summary>Mono sizes a row to its text alone, too small for the text to be drawn inside the cell's borders: a row
+        ''' keeps at least the height its fonts need (ApplyLayout).</summary>
+        Protected Overrides Sub OnRowHeightChanged(e As DataGridViewRowEventArgs)
+            If e.Row.Index >= 0 AndAlso e.Row.Height < RowTemplate.MinimumHeight Then e.Row.Height = RowTemplate.MinimumHeight : Return
+            MyBase.OnRowHeightChanged(e)
+        End Sub
+
+        ''' <summary>Mono paints every cell white before its own colour: in a transparent grid only a coloured cell paints its
+        ''' background (OnCellPainting).</summary>
+        Protected Overrides Sub OnRowPrePaint(e As DataGridViewRowPrePaintEventArgs)
+            MyBase.OnRowPrePaint(e)
+            If BackColor.A < 255 Then e.PaintParts = e.PaintParts And Not DataGridViewPaintParts.Background
+        End Sub
+
+        Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            If BackColor.A < 255 AndAlso e.RowIndex >= 0 AndAlso e.CellStyle.BackColor.A > 0 Then
+                Using b As New SolidBrush(e.CellStyle.BackColor)
+                    e.Graphics.FillRectangle(b, e.CellBounds)
+                End Using
+            End If
         End Sub
 
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)

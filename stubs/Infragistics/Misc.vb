@@ -289,6 +289,13 @@ Namespace Infragistics.Win.Misc
             MyBase.OnPaintBackground(e)
             PaintGradient(Me, e.Graphics, _app.Peek)
         End Sub
+
+        ''' <summary>The client area takes the panel's size at once, not at the next layout: designers size the panel and
+        ''' then place the client area's anchored controls while layout is suspended, measuring them from its edges.</summary>
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            _client.Bounds = DisplayRectangle
+            MyBase.OnSizeChanged(e)
+        End Sub
     End Class
 
     ''' <summary>Group box with a header text and a border, coloured from its appearances.</summary>
