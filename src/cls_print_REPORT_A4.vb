@@ -31,7 +31,8 @@ Public Class cls_print_REPORT_A4
     If m_streams Is Nothing = True Or m_streams.Count = 0 Then Exit Sub
 
     Dim printDoc As New PrintDocument()
-    printDoc.PrinterSettings.PrinterName = m_PrinterName
+    ' Only a printer the system knows is named: Mono's printing throws for an unknown name.
+    If PrinterSettings.InstalledPrinters.Cast(Of String)().Contains(m_PrinterName) Then printDoc.PrinterSettings.PrinterName = m_PrinterName
     ' CShort throws for counts above 32767.
     printDoc.PrinterSettings.Copies = CShort(m_NumOfCoppy)
     ' An unknown or empty printer name falls back to the system default printer.

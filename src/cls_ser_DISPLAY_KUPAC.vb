@@ -6,7 +6,7 @@
 ''' </summary>
 Public Class cls_ser_DISPLAY_KUPAC
 
-    Public COM_Obj As System.IO.Ports.SerialPort
+    Public COM_Obj As cls_ser_COM_PORT
     Public SettignsObj As cls_settings_display_kupac
 
     Private ComPort As String = ""
@@ -43,7 +43,7 @@ Public Class cls_ser_DISPLAY_KUPAC
         ' routines log and return.
         Try
             SettignsObj = settings_Obj
-            COM_Obj = New System.IO.Ports.SerialPort
+            COM_Obj = New cls_ser_COM_PORT
         Catch ex As Exception
             '###############################################################################################################
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("23420016" & vbNewLine & ex.ToString)

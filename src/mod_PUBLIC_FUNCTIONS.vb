@@ -293,7 +293,10 @@ Module mod_PUBLIC_FUNCTIONS
         Dim myImageFormat As System.Drawing.Imaging.ImageFormat = in_Enum_ImageFormat
         Dim myImageSize As System.Drawing.Size = New System.Drawing.Size(in_Image.Width, in_Image.Height)
         Dim myBitmap As Bitmap = New System.Drawing.Bitmap(in_Image, myImageSize)
-        myBitmap.Save(in_path, myImageFormat)
+        ' kroz FileStream, da i pod Monom putanja s \ vodi u datoteku programa (GDI+ je ne prevodi)
+        Using fs As New System.IO.FileStream(in_path, System.IO.FileMode.Create)
+            myBitmap.Save(fs, myImageFormat)
+        End Using
     End Sub
 
     'ok,18.04.2016

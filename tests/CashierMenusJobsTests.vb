@@ -192,7 +192,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub SA25_a_customer_display_on_a_virtual_serial_port_is_refused_by_Mono_and_the_sale_goes_on()
+    Public Sub SA25_the_customer_display_on_a_virtual_serial_port_gets_the_sale()
         Dim dev = Path.Combine(Dir, "dev")
         BackOffice()
         Drive(Sub() ToolClick("tool_ser_pod_ext_uredaji_display_kupac"),
@@ -201,19 +201,27 @@ Public Class CashierMenusJobsTests
                                                             Click(f, "UltraButton_Izmjena")
                                                             mod_ultra_grid_SelectRow(Grid(f), "Settings_ID", 10205)
                                                             Click(f, "UltraButton_Izmjena")
+                                                            mod_ultra_grid_SelectRow(Grid(f), "Settings_ID", 10200)
+                                                            Click(f, "UltraButton_Izmjena")
                                                             Click(f, "UltraButton_Cancel")
                                                         End Sub),
-              W("frm_Input_DA_NE", Sub(f) Answer(f, DialogResult.Yes)), W("frm_Input_NUMBER_Touch", Typed("5")))
+              W("frm_Input_DA_NE", Sub(f) Answer(f, DialogResult.Yes)), W("frm_Input_NUMBER_Touch", Typed("5")), W("frm_Input_NUMBER_Touch", Typed("20")))
         StandIn("Devices", "start", "DEVICES_DIR=" & dev, "DEVICES_APPDIR=" & app_directory, "DEVICES_SCALE_COM=", "DEVICES_DISPLAY_COM=5", "DEVICES_LPT=")
         Try
             Assert.True(File.Exists(Path.Combine(app_directory, "COM5")))
-            ' leaving the back office opens the display's port: Mono's SerialPort cannot set a pty's modem lines (ENOTTY)
+            ' leaving the back office opens the display's port (cls_ser_COM_PORT: a virtual port Mono cannot set up is
+            ' written as a file); the sale's lines and total go to the display
             Dim said = Drive(Sub() memfrm_frmMain.UC_BPOS_START___KONTROLNI_CENTAR_EXIT(var_Config_DBASE))
-            Assert.Contains("frm_Pub_MESSAGEBOX: " & msgbox_startup_OpneDisplayPortError & " (Inappropriate ioctl for device).", said)
+            Assert.DoesNotContain(said, Function(m) m.Contains(msgbox_startup_OpneDisplayPortError))
             Dim uc = Cashier("3850001", "3850002")
             Assert.Equal(7.0, uc.v_Current_RACUN.Total_Ukupno, 2)
-            Assert.False(mod_DISPLAY_KUPAC.DisplayKupacObj.COM_Port_Opened())
-            Assert.Equal(0L, If(File.Exists(Path.Combine(dev, "display.out")), New FileInfo(Path.Combine(dev, "display.out")).Length, 0L))
+            Assert.True(mod_DISPLAY_KUPAC.DisplayKupacObj.COM_Port_Opened())
+            Dim until = Now.AddSeconds(10)
+            Do While Now < until AndAlso Not (File.Exists(Path.Combine(dev, "display.out")) AndAlso New FileInfo(Path.Combine(dev, "display.out")).Length > 0)
+                Threading.Thread.Sleep(200)
+            Loop
+            Threading.Thread.Sleep(500)
+            Assert.Contains("7,00", File.ReadAllText(Path.Combine(dev, "display.out"), Text.Encoding.GetEncoding(852)))
             Assert.Equal("", ErrorLog())
         Finally
             StandIn("Devices", "stop", "DEVICES_DIR=" & dev)

@@ -25,10 +25,21 @@ Public Class ReportJobsFixture
     ' WinForms and GDI+ used from several threads corrupt their native state.
     Private ReadOnly Ui As Control
 
+    ''' <summary>The machine's print service when this fixture had to start it: CUPS with its PDF printer (cups-pdf, set
+    ''' up by .ci/setup), which writes each job to ~/PDF; the program's A4 printing goes to the default printer.</summary>
+    Private ReadOnly Cups As Process
+
     Public Sub New()
         Ui = New Control
         Ui.CreateControl()
         Dim h = Ui.Handle
+        If Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 AndAlso File.Exists("/usr/sbin/cupsd") Then
+            Cups = Process.Start(New ProcessStartInfo("/usr/sbin/cupsd", "-f") With {.UseShellExecute = False})
+            Dim until = Now.AddSeconds(15)
+            Do Until Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 OrElse Now > until
+                Thread.Sleep(200)
+            Loop
+        End If
         Prepare()
     End Sub
 
@@ -145,6 +156,7 @@ Public Class ReportJobsFixture
     ''' <summary>The windows' thread keeps serving the program's main window, which later tests may still use.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         OnUi(Sub() memfrm_frmMain.Hide())
+        If Cups IsNot Nothing AndAlso Not Cups.HasExited Then Cups.Kill()
     End Sub
 End Class
 
@@ -231,6 +243,29 @@ Public Class ReportJobsTests
         End Using
     End Function
 
+    ''' <summary>Where the CUPS PDF printer (cups-pdf) writes each job.</summary>
+    Private Shared ReadOnly PrinterOut As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    Private Shared Function PrinterFiles() As String()
+        Return If(Directory.Exists(PrinterOut), Directory.GetFiles(PrinterOut, "*.pdf"), New String() {})
+    End Function
+
+    ''' <summary>Whether a file the printer wrote after before was taken holds every value (waits up to 30 s for one).</summary>
+    Private Shared Function PrintedWith(before As String(), ParamArray values As String()) As Boolean
+        Dim sw = Stopwatch.StartNew
+        Do
+            Thread.Sleep(500)
+            For Each printed In PrinterFiles().Except(before)
+                Try
+                    Dim text = PdfText(File.ReadAllBytes(printed))
+                    If values.All(Function(v) text.Contains(v)) Then Return True
+                Catch ex As IOException ' still being written
+                End Try
+            Next
+        Loop Until sw.Elapsed.TotalSeconds > 30
+        Return False
+    End Function
+
     ''' <summary>
     ''' Clicks an admin tool (key) or button (btn_*), answers the dialogs as a user would (day Day1 or the period,
     ''' list pickers: row pick, print choice: A4), and on each report window runs act (default: its print key),
@@ -245,6 +280,10 @@ Public Class ReportJobsTests
     Private Function RunHere(key As String, pick As Integer, periodEnd As Date, act As Action(Of Form, Shown),
                              print As Boolean, start As Action) As Shown
         If periodEnd = Nothing Then periodEnd = Day2
+        ' xunit runs each test under its own synchronization context, which hands a BackgroundWorker's completion (the
+        ' report window the tool opens) to a pool thread; with the WinForms one it comes back to this thread's message
+        ' loop as under the program's, and no window is shown or painted from a second thread.
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
         Dim res As New Shown
         Dim handled As New HashSet(Of Form)
         Dim pickerAt As Date = Date.MinValue
@@ -526,33 +565,55 @@ Public Class ReportJobsTests
         Assert.Contains("BluePOSM.Rep_manag_PokretanjePrograma.rdlc", r.Reports)
     End Sub
 
-    ' The article list (CreateListReport_OSNOVNO_ARTIKLI) from the master data tool: A4 preview, PDF, and Mono's printing
-    ' to the default printer where one is set up: with the CUPS PDF printer (cups-pdf, output in ~/PDF) its file holds
-    ' the articles.
+    ' The article list (CreateListReport_OSNOVNO_ARTIKLI) from the master data tool: A4 preview, PDF, and its print key
+    ' with the print dialog's default printer: the CUPS PDF printer's file holds the articles.
     <Fact>
     Public Sub Article_list_prints_to_A4_PDF_and_the_printer()
-        Dim outDir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(Directory.Exists(outDir), Directory.GetFiles(outDir, "*.pdf"), New String() {})
-        Dim printer = Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0
-        Dim r = Run("tool_osn_artikli_lista", print:=printer)
+        Assert.True(Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0, "no printer: .ci/setup sets up the CUPS PDF printer")
+        Dim before = PrinterFiles()
+        Dim r = Run("tool_osn_artikli_lista", print:=True)
         Assert.Equal("", r.Errors & String.Join(vbLf, r.Messages))
         Assert.Contains("Servis", r.Form)
         Assert.Equal({"BluePOSM.Rep_osn_Artikli_list.rdlc"}, r.Reports)
         For Each a In {"Kava", "Sendvic", "Servis"}
             Assert.Contains(a, r.Pdf)
         Next
-        If Not printer Then Return
         Assert.Single(r.Printed)
+        Assert.True(PrintedWith(before, "Kava", "Sendvic", "Servis"), "the printer wrote no file with the articles")
+    End Sub
+
+    ' The cashier's A4 receipt (mod_ZAKLJUCAK, A4 chosen) prints in frm_Pub_WAIT_BW_MAIN on the A4 printer of the receipt
+    ' settings; the default names a Windows printer this machine lacks, so it goes to the default printer (under Mono
+    ' the unknown name threw and the receipt was silently not printed).
+    <Fact>
+    Public Sub Receipt_on_A4_prints_on_the_default_printer_when_the_set_one_is_missing()
+        Dim installed = Drawing.Printing.PrinterSettings.InstalledPrinters.Cast(Of String).ToList
+        Assert.NotEmpty(installed)
+        Assert.DoesNotContain(varConfig_IZGLED_RACUNA.var_CONFIG_Printer_DEFAULT_A4_PRINTER, installed)
+        Dim before = PrinterFiles()
+        F.OnUi(Sub()
+                   SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+                   Using w As New frm_Pub_WAIT_BW_MAIN With {.enum_IndexDBAction = Enum_DB_Wait.PRINT_RACUN_A4,
+                                                         .ArgumentObj_1 = var_DatabaseObject.DBase_Pregledi_Get_RACUN_BY_ID(2)}
+                       ' time limit: the window closes only when its worker is done
+                       Dim limit As New System.Windows.Forms.Timer With {.Interval = 60000}
+                       AddHandler limit.Tick, Sub()
+                                                  limit.Stop()
+                                                  w.GetType.GetField("FormCloseOK", Flags).SetValue(w, True)
+                                                  w.Close()
+                                              End Sub
+                       limit.Start()
+                       Assert.Equal(DialogResult.OK, w.ShowDialog())
+                       limit.Dispose()
+                       Assert.Equal("", w.m_bw_ErrMess)
+                   End Using
+               End Sub)
+        ' the A4 receipt is printed as page images: the printer's new file has pages, no text
         Dim sw = Stopwatch.StartNew
-        Dim printed As String() = {}
-        Do Until printed.Length > 0 OrElse sw.Elapsed.TotalSeconds > 30
-            Threading.Thread.Sleep(500)
-            If Directory.Exists(outDir) Then printed = Directory.GetFiles(outDir, "*.pdf").Except(before).ToArray
+        Do Until PrinterFiles().Except(before).Any OrElse sw.Elapsed.TotalSeconds > 30
+            Thread.Sleep(500)
         Loop
-        Assert.Single(printed)
-        Threading.Thread.Sleep(1000)
-        Dim text = PdfText(File.ReadAllBytes(printed(0)))
-        Assert.Contains("Sendvic", text)
+        Assert.NotEmpty(PrinterFiles().Except(before))
     End Sub
 
     ' A period that ends before it starts holds no receipt: the reports show nothing for it.

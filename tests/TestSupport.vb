@@ -18,6 +18,14 @@ Imports System.Threading
 Public NotInheritable Class SettleFontsAttribute
     Inherits Xunit.Sdk.BeforeAfterTestAttribute
 
+    ''' <summary>The program's windows and background workers report back on the test's thread, as under its message
+    ''' loop (the runner gives each test its own synchronization context).</summary>
+    Public Overrides Sub Before(methodUnderTest As MethodInfo)
+        If Not TypeOf SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
+            SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        End If
+    End Sub
+
     Public Overrides Sub After(methodUnderTest As MethodInfo)
         GC.Collect()
         GC.WaitForPendingFinalizers()

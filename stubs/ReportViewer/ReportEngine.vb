@@ -1,7 +1,9 @@
 ' Stands in for Microsoft ReportViewer (Microsoft.Reporting.WinForms): reading of a report definition (RDL 2008/2010
 ' XML) and a plain page layout. Text boxes of the body stack in rows by their Top (a row grows with its text), each
 ' Tablix prints its static rows once and its details row once per data row, and pages break between rows.
-' Expressions understood: plain text, "literal", Parameters!X.Value and Fields!X.Value joined with &.
+' Expressions understood: plain text, "literal", Parameters!X.Value and Fields!X.Value joined with &. An Image shows the
+' picture a parameter carries as Base64 (Source Database, =System.Convert.FromBase64String(Parameters!X.Value)), fitted
+' to its box; an item of the page header is drawn at the top of every page.
 Imports System.Data
 Imports System.Drawing
 Imports System.Globalization
@@ -22,6 +24,7 @@ Namespace Microsoft.Reporting.WinForms
         Public IsTablix As Boolean
         Public Top, Left, Width, Height As Single
         Public Text As TextDef
+        Public ImageExpr, HiddenExpr As String
         Public DataSetName As String
         Public Columns As New List(Of Single)
         Public Rows As New List(Of RowDef)
@@ -40,6 +43,8 @@ Namespace Microsoft.Reporting.WinForms
         Public PageWidth As Single = 8.5F * 72, PageHeight As Single = 11 * 72
         Public Margins As Single() = {36, 36, 36, 36} ' left, top, right, bottom
         Public Items As New List(Of ItemDef)
+        Public Header As New List(Of ItemDef)
+        Public HeaderHeight As Single
 
         Private Shared Function El(ByVal x As XElement, ByVal name As String) As XElement
             If x Is Nothing Then Return Nothing
@@ -114,11 +119,22 @@ Namespace Microsoft.Reporting.WinForms
                             item.Rows.Add(row)
                             i += 1
                         Next
+                    Case "Image"
+                        item.ImageExpr = Val(it, "Value")
+                        item.HiddenExpr = Val(El(it, "Visibility"), "Hidden")
                     Case Else
-                        Continue For ' images, lines, charts: not drawn by this stand-in
+                        Continue For ' lines, charts: not drawn by this stand-in
                 End Select
                 d.Items.Add(item)
             Next
+            Dim header As XElement = El(page, "PageHeader")
+            If header IsNot Nothing Then
+                d.HeaderHeight = Size(Val(header, "Height"), 0)
+                For Each it As XElement In Els(El(header, "ReportItems"), "Image")
+                    d.Header.Add(New ItemDef With {.Top = Size(Val(it, "Top"), 0), .Left = Size(Val(it, "Left"), 0), .Width = Size(Val(it, "Width"), 72), .Height = Size(Val(it, "Height"), 14),
+                                                   .ImageExpr = Val(it, "Value"), .HiddenExpr = Val(El(it, "Visibility"), "Hidden")})
+                Next
+            End If
             Return d
         End Function
 
@@ -163,6 +179,7 @@ Namespace Microsoft.Reporting.WinForms
         Public Bold As Boolean
         Public Align As Integer
         Public Border As Boolean
+        Public Image As Byte()
     End Class
 
     Friend Class RenderedPage
@@ -178,6 +195,12 @@ Namespace Microsoft.Reporting.WinForms
 
     Friend Module ReportEngine
         Public Const FontName As String = "DejaVu Sans"
+        ''' <summary>
+        ''' Held for all text work of this renderer through System.Drawing (measuring, drawing pages): under Mono,
+        ''' GDI+ text (libgdiplus over Pango) used from two threads at once corrupts Pango's and GLib's lists ("corrupted
+        ''' double-linked list") and then the process heap, and the fonts below are shared by every render.
+        ''' </summary>
+        Friend ReadOnly GdiLock As New Object
         Private ReadOnly _measureBmp As New Bitmap(1, 1)
         Private ReadOnly _measure As Graphics = CreateMeasure()
         Private ReadOnly _fonts As New Dictionary(Of String, Font)
@@ -196,7 +219,7 @@ Namespace Microsoft.Reporting.WinForms
         End Function
 
         Public Function TextWidth(ByVal s As String, ByVal size As Single, ByVal bold As Boolean) As Single
-            SyncLock _measure
+            SyncLock GdiLock
                 Return _measure.MeasureString(s, GetFont(size, bold), PointF.Empty, StringFormat.GenericTypographic).Width
             End SyncLock
         End Function
@@ -317,6 +340,20 @@ Namespace Microsoft.Reporting.WinForms
             Return New DrawText With {.X = x, .Y = y, .W = w, .H = Math.Max(minH, lines.Count * LineHeight(t.Size) + 4), .Lines = lines, .Size = t.Size, .Bold = t.Bold, .Align = t.Align, .Border = border}
         End Function
 
+        ''' <summary>The picture of an Image item in its box (proportionally fitted), or Nothing when hidden or empty.</summary>
+        Private Function ImageItem(ByVal it As ItemDef, ByVal params As Dictionary(Of String, String), ByVal x As Single, ByVal y As Single) As DrawText
+            If it.HiddenExpr IsNot Nothing AndAlso Evaluate(New TextDef With {.Expr = it.HiddenExpr}, params, Nothing, Nothing).Trim().ToLowerInvariant() = "true" Then Return Nothing
+            Dim m As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(it.ImageExpr, ""), "Parameters!(\w+)\.Value")
+            If Not m.Success Then Return Nothing
+            Dim v As String = Evaluate(New TextDef With {.Expr = "=" & m.Value}, params, Nothing, Nothing)
+            If v = "" Then Return Nothing
+            Dim bytes As Byte() = Convert.FromBase64String(v)
+            Using img As Image = Image.FromStream(New MemoryStream(bytes))
+                Dim f As Single = Math.Min(it.Width / img.Width, it.Height / img.Height)
+                Return New DrawText With {.X = x, .Y = y, .W = img.Width * f, .H = img.Height * f, .Lines = New List(Of String), .Image = bytes}
+            End Using
+        End Function
+
         Public Function Layout(ByVal def As ReportDefinition, ByVal setValues As Dictionary(Of String, String), ByVal sources As ReportDataSourceCollection, ByVal deviceInfo As String) As List(Of RenderedPage)
             Dim params As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
             For Each name As String In def.Parameters.Keys
@@ -348,9 +385,12 @@ Namespace Microsoft.Reporting.WinForms
                     Dim b As New Block With {.SpaceBefore = space}
                     While k < items.Count AndAlso Not items(k).IsTablix AndAlso Math.Abs(items(k).Top - first.Top) < 1
                         Dim it As ItemDef = items(k)
-                        Dim d As DrawText = TextBlockItem(it.Text, Evaluate(it.Text, params, Nothing, Nothing), it.Left, 0, Math.Min(it.Width, contentW - it.Left), it.Height, False)
-                        b.Items.Add(d)
-                        b.Height = Math.Max(b.Height, d.H)
+                        Dim d As DrawText = If(it.ImageExpr IsNot Nothing, ImageItem(it, params, it.Left, 0),
+                                               TextBlockItem(it.Text, Evaluate(it.Text, params, Nothing, Nothing), it.Left, 0, Math.Min(it.Width, contentW - it.Left), it.Height, False))
+                        If d IsNot Nothing Then
+                            b.Items.Add(d)
+                            b.Height = Math.Max(b.Height, d.H)
+                        End If
                         prevBottom = Math.Max(prevBottom, it.Top + it.Height)
                         k += 1
                     End While
@@ -398,7 +438,10 @@ Namespace Microsoft.Reporting.WinForms
             Dim page As New RenderedPage With {.Width = pw, .Height = ph}
             pages.Add(page)
             Dim y As Single = 0
-            Dim contentH As Single = ph - m(1) - m(3)
+            ' the body goes below the page header
+            Dim contentH As Single = ph - m(1) - m(3) - def.HeaderHeight
+            Dim headerItems As List(Of DrawText) = def.Header.Select(Function(it) ImageItem(it, params, it.Left, it.Top)).Where(Function(d) d IsNot Nothing).ToList()
+            m = {m(0), m(1) + def.HeaderHeight, m(2), m(3)}
             For Each b As Block In blocks
                 If page.Items.Count > 0 Then y += b.SpaceBefore
                 If page.Items.Count > 0 AndAlso y + b.Height > contentH Then
@@ -415,12 +458,15 @@ Namespace Microsoft.Reporting.WinForms
                 Place(page, b, m, y)
                 y += b.Height
             Next
+            For Each pg As RenderedPage In pages
+                Place(pg, New Block With {.Items = headerItems}, {m(0), m(1) - def.HeaderHeight}, 0)
+            Next
             Return pages
         End Function
 
         Private Sub Place(ByVal page As RenderedPage, ByVal b As Block, ByVal m As Single(), ByVal y As Single)
             For Each d As DrawText In b.Items
-                page.Items.Add(New DrawText With {.X = m(0) + d.X, .Y = m(1) + y + d.Y, .W = d.W, .H = d.H, .Lines = d.Lines, .Size = d.Size, .Bold = d.Bold, .Align = d.Align, .Border = d.Border})
+                page.Items.Add(New DrawText With {.X = m(0) + d.X, .Y = m(1) + y + d.Y, .W = d.W, .H = d.H, .Lines = d.Lines, .Size = d.Size, .Bold = d.Bold, .Align = d.Align, .Border = d.Border, .Image = d.Image})
             Next
         End Sub
     End Module

@@ -1,6 +1,7 @@
 ' Stands in for Microsoft ReportViewer (Microsoft.Reporting.WinForms): the output of the plain renderer — page
 ' images through System.Drawing (PNG, TIFF, BMP, JPEG; Mono's System.Drawing cannot write EMF), PDF through PDFsharp
-' (fonts from the DejaVu family of the system, /usr/share/fonts), and an Excel 2003 XML workbook of the page text.
+' (fonts from the DejaVu family of the system, /usr/share/fonts), and an Excel 2003 XML workbook of the page text
+' (pictures are drawn on pages and in PDF, left out of the workbook).
 Imports System.Drawing
 Imports System.Drawing.Imaging
 Imports System.IO
@@ -26,15 +27,23 @@ Namespace Microsoft.Reporting.WinForms
 
         ''' <summary>Draws the page's text boxes on g, whose unit is the point (a bitmap's or a printer's page).</summary>
         Public Sub DrawPage(ByVal g As Graphics, ByVal page As RenderedPage)
-            For Each d As DrawText In page.Items
-                If d.Border Then g.DrawRectangle(Pens.Gray, d.X, d.Y, d.W, d.H)
-                g.SetClip(New RectangleF(d.X, d.Y, d.W, d.H))
-                Dim font As Font = ReportEngine.GetFont(d.Size, d.Bold)
-                For i As Integer = 0 To d.Lines.Count - 1
-                    g.DrawString(d.Lines(i), font, Brushes.Black, LineX(d, i), d.Y + 2 + i * ReportEngine.LineHeight(d.Size), StringFormat.GenericTypographic)
+            SyncLock ReportEngine.GdiLock
+                For Each d As DrawText In page.Items
+                    If d.Image IsNot Nothing Then
+                        Using img As Image = Image.FromStream(New MemoryStream(d.Image))
+                            g.DrawImage(img, d.X, d.Y, d.W, d.H)
+                        End Using
+                        Continue For
+                    End If
+                    If d.Border Then g.DrawRectangle(Pens.Gray, d.X, d.Y, d.W, d.H)
+                    g.SetClip(New RectangleF(d.X, d.Y, d.W, d.H))
+                    Dim font As Font = ReportEngine.GetFont(d.Size, d.Bold)
+                    For i As Integer = 0 To d.Lines.Count - 1
+                        g.DrawString(d.Lines(i), font, Brushes.Black, LineX(d, i), d.Y + 2 + i * ReportEngine.LineHeight(d.Size), StringFormat.GenericTypographic)
+                    Next
+                    g.ResetClip()
                 Next
-                g.ResetClip()
-            Next
+            End SyncLock
         End Sub
 
         Friend Function LineX(ByVal d As DrawText, ByVal i As Integer) As Single
@@ -76,9 +85,8 @@ Namespace Microsoft.Reporting.WinForms
     End Class
 
     ''' <summary>
-    ''' PDFsharp keeps its font caches and their locks in global state, and under Mono its lock pairs fail with a
-    ''' SynchronizationLockException when threads meet inside them; so the font resolver is set once and every
-    ''' document is drawn under one lock of this module: no two threads are ever inside PDFsharp at once.
+    ''' PDFsharp keeps its font resolver and font caches process-wide: the resolver is set once, and documents are drawn
+    ''' one at a time under this module's lock (their lines are measured through System.Drawing under ReportEngine.GdiLock).
     ''' </summary>
     Friend Module ReportPdf
         Private ReadOnly PdfLock As New Object
@@ -103,6 +111,12 @@ Namespace Microsoft.Reporting.WinForms
                     pg.Height = XUnit.FromPoint(p.Height)
                     Using g As XGraphics = XGraphics.FromPdfPage(pg)
                         For Each d As DrawText In p.Items
+                            If d.Image IsNot Nothing Then
+                                Using img As XImage = XImage.FromStream(New MemoryStream(d.Image))
+                                    g.DrawImage(img, d.X, d.Y, d.W, d.H)
+                                End Using
+                                Continue For
+                            End If
                             If d.Border Then g.DrawRectangle(XPens.Gray, d.X, d.Y, d.W, d.H)
                             Dim font As New XFont(ReportEngine.FontName, d.Size, If(d.Bold, XFontStyleEx.Bold, XFontStyleEx.Regular))
                             g.Save()
@@ -126,7 +140,7 @@ Namespace Microsoft.Reporting.WinForms
             sb.AppendLine("<?xml version=""1.0"" encoding=""utf-8""?><?mso-application progid=""Excel.Sheet""?>")
             sb.AppendLine("<Workbook xmlns=""urn:schemas-microsoft-com:office:spreadsheet"" xmlns:ss=""urn:schemas-microsoft-com:office:spreadsheet""><Worksheet ss:Name=""Report""><Table>")
             For Each p As RenderedPage In pages
-                For Each line In p.Items.GroupBy(Function(d) Math.Round(d.Y, 1)).OrderBy(Function(gr) gr.Key)
+                For Each line In p.Items.Where(Function(d) d.Image Is Nothing).GroupBy(Function(d) Math.Round(d.Y, 1)).OrderBy(Function(gr) gr.Key)
                     sb.Append("<Row>")
                     For Each d As DrawText In line.OrderBy(Function(x) x.X)
                         sb.Append("<Cell><Data ss:Type=""String"">").Append(SecurityElement.Escape(String.Join(" ", d.Lines))).Append("</Data></Cell>")
