@@ -259,6 +259,8 @@ Public Class ServicesJobsTests
 
     <Fact>
     Public Sub SV17_a_company_logo_chosen_for_printouts_appears_on_the_A4_offer_and_deleting_it_brings_back_the_default()
+        ' Mono's file dialog opens on the desktop folder and stops with a message where the user has none
+        Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Desktop"))
         Dim jpg = Path.Combine(Dir, "logo.jpg")
         Using b As New Bitmap(240, 80)
             Using g = Graphics.FromImage(b)
