@@ -435,7 +435,8 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_fin_dnev_Osnovno", "#18.5;#3.32;#15.18;1-P1-1;2-P1-1", "#18.5;#3.32;#8.5")>
     <InlineData("tool_izv_fin_period_Osnovno", "#24.5;#4.52;3-P1-1", "#24.5;#4.52")>
     Public Sub RP01_Financial_basic(key As String, shows As String, pdf As String)
-        Check(key, "Rep_izvj_fin_Osnovno", shows, pdf)
+        Dim r = Check(key, "Rep_izvj_fin_Osnovno", shows, pdf)
+        AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, Value(pdf.Split(";"c)(0)))
     End Sub
 
     ' RP-02 … RP-09: the same turnover cut by employee, payment, group, category, till (daily and period).

@@ -192,6 +192,12 @@ Friend Module TestSupport
         memFrm_Master = Nothing
     End Sub
 
+    ''' <summary>A4 reports: some line of the PDF's text (pdftotext -layout) holds the caption with its value after it.</summary>
+    Public Sub AssertOnOneLine(pdfText As String, caption As String, value As String)
+        Assert.True(pdfText.Split(ChrW(10)).Any(Function(l) l.Contains(caption) AndAlso l.IndexOf(value, l.IndexOf(caption) + caption.Length) >= 0),
+                    "no line holds """ & caption & """ followed by """ & value & """:" & vbLf & pdfText)
+    End Sub
+
     Private Sub DropDatabases(sender As Object, e As EventArgs)
         For Each d In Databases
             Try
