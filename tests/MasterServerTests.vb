@@ -4,7 +4,72 @@
 ' the HTTP proxy (MasterServerFixture).
 Imports System.IO
 Imports System.Net
+Imports System.Runtime.CompilerServices
 Imports System.Threading
+
+' The master / licence and version server stand-in (stubs/MasterServer) on its own port and folder for the tests,
+' reached as the HTTP proxy as the program reaches it.
+Public Class MasterServerFixture
+    Implements IDisposable
+
+    Public ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "MasterServer_" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly VersionDir As String = Path.Combine(Dir, "version")
+    ''' <summary>A port of 127.0.0.1 that nothing listens on, so parallel runs do not meet.</summary>
+    Public ReadOnly Port As Integer = FreePort()
+    Public Const Readme As String = "bpos_version_MAL_readme.txt"
+
+    Public Sub New()
+        Directory.CreateDirectory(VersionDir)
+        File.WriteAllText(Path.Combine(VersionDir, Readme),
+            "5.3.2<desc>Ispravci ispisa.<main_separator>5.3.1<desc>Prva verzija s eRačunom.<sub_separator>5.3.0<desc>Starija.")
+        Run("start", "MASTERSTANDIN_DIR=" & Dir, "MASTERSTANDIN_PORT=" & Port, "MASTERSTANDIN_VERSION_DIR=" & VersionDir)
+    End Sub
+
+    Public ReadOnly Property Proxy As WebProxy
+        Get
+            Return New WebProxy("http://127.0.0.1:" & Port)
+        End Get
+    End Property
+
+    Public Sub Run(script As String, ParamArray env As String())
+        Dim repo = Path.GetDirectoryName(Path.GetDirectoryName(ThisFile()))
+        Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(repo, "stubs", "MasterServer", script) & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        For Each e In env
+            psi.EnvironmentVariables(e.Substring(0, e.IndexOf("="c))) = e.Substring(e.IndexOf("="c) + 1)
+        Next
+        Using p = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
+            p.WaitForExit()
+            Assert.True(p.ExitCode = 0, "stubs/MasterServer/" & script & " failed: " & output)
+        End Using
+    End Sub
+
+    Private Shared Function FreePort() As Integer
+        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim p = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return p
+    End Function
+
+    Private Shared Function ThisFile(<CallerFilePath> Optional file As String = "") As String
+        Return file
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run("stop", "MASTERSTANDIN_DIR=" & Dir)
+        Try
+            Directory.Delete(Dir, True)
+        Catch
+        End Try
+    End Sub
+End Class
+
+<CollectionDefinition("MasterServer")>
+Public Class MasterServerCollection
+    Implements ICollectionFixture(Of MasterServerFixture)
+End Class
 
 <Collection("MasterServer")>
 Public Class MasterServerTests
