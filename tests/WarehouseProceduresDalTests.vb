@@ -1,6 +1,6 @@
 ' The warehouse procedures through the program's own data layer (cls_db_DATABASE) and report classes, under the SQL
 ' Server stand-in: a receipt with two lines and an issue of one of them, read back as the article card and the basic
-' stock report compute them. Joins the build with the whole program (ProgramComplete).
+' stock report compute them.
 Imports System.Data
 
 Public Class WarehouseProceduresDalTests
