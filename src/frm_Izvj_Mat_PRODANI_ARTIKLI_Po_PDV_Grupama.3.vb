@@ -4,8 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' Grid layout, button layout and the StartOption_* actions of the report "prodani artikli po
 ''' poreznim grupama", which the constructor, KeyDown and the button handlers of the other pieces
-''' call. Written after the sibling reports frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupi (chart, print) and
-''' frm_Izvj_List_DNEVNI_PROMETI_Placanja (two-band grid: porezne grupe, under them the articles).
+''' call: a two-band grid (porezne grupe, under them the articles), its chart and the print choice.
 ''' </summary>
 Partial Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-' The [external] jobs as a user runs them: e-invoices for a company sent from the cashier and from the e-invoice list
+' The external systems' jobs as a user runs them: e-invoices for a company sent from the cashier and from the e-invoice list
 ' to the provider stand-in (stubs/MojERacun, reached through the HTTPS proxy setting as the program's own address
 ' https://www.moj-eracun.hr), a report e-mailed from the print window to the SMTP stand-in (stubs/SmtpServer), a
 ' weight from the scale stand-in (stubs/Devices) taken as a line's quantity, and the settings windows of the

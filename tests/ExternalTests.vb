@@ -1,4 +1,4 @@
-' The [external] part inside the program: settings windows of the devices and the card terminal saved and read
+' The external systems inside the program: settings windows of the devices and the card terminal saved and read
 ' back, the scale reader against the scale stand-in (stubs/Devices), and the UBL 2.1 e-invoice model read from and
 ' written back to XML by mod_ERACUN_UBL21.
 Imports System.IO

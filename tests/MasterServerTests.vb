@@ -1,4 +1,4 @@
-' The [master-server] part inside the program: the hardware id (System.Management stand-in, stubs/SystemManagement),
+' The master-server client inside the program: the hardware id (System.Management stand-in, stubs/SystemManagement),
 ' online registration (refused by the licence server stand-in), the periodic ping with its "no action" answer, the
 ' update check and the background download of the update package, all against stubs/MasterServer reached through
 ' the HTTP proxy (MasterServerFixture).

@@ -1,5 +1,5 @@
 ' Tests of the sales, receipt review, report and management procedures (src/db_scripts/SQLQuery_CREATE_STORED_PROCEDURES.sql,
-' section [db-sales]) under the SQL Server stand-in (stubs/SqlServer), called through cls_db_DATABASE_API the way
+' its sales section) under the SQL Server stand-in (stubs/SqlServer), called through cls_db_DATABASE_API the way
 ' cls_db_DATABASE calls them. Two receipts: 5.3.2024 cash (np 1, category 2), two VAT groups, one line with a discount;
 ' 6.3.2024 card (np 2, category 1) to a company, a service at 25 %.
 Imports System.Data

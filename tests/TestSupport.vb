@@ -1,5 +1,5 @@
 ' The one shared test helper: the checkout root, the stand-ins (stubs/<name>/start), the SQL Server stand-in's connection
-' settings, and the program started behind the licence check (shared/PLAN.md §5): the splash's own start-up steps in the
+' settings, and the program started behind the licence check: the splash's own start-up steps in the
 ' order of frm_Pub_SPLASHSCREEN_MAIN.Timer_START_Tick, the licence step reduced to its non-dialog tail (no licence file
 ' is written, no activation code made), so that the program itself creates its year database and leaves frm_MAIN built.
 Imports System.IO

@@ -533,7 +533,7 @@ Public Class VariantsJobsTests
         Assert.True(logged = "", logged)
     End Sub
 
-    ''' <summary>[pieces] The daily report of sold articles by VAT group, from the back office's tool, laid out when shown.</summary>
+    ''' <summary>The daily report of sold articles by VAT group, from the back office's tool, laid out when shown.</summary>
     <Fact>
     Public Sub Sold_articles_by_VAT_group_report_lays_out_its_buttons_and_grid()
         Custom()
@@ -567,7 +567,7 @@ Public Class VariantsJobsTests
         Assert.Equal({"row fills the panel: True", "row fills the panel: True", "paging fills the side: True", "grid: PDV 25%"}, layout.ToArray())
     End Sub
 
-    ''' <summary>[dialogs] The detailed receipt lists of the back office take the period with hours and the receipt numbers the
+    ''' <summary>The detailed receipt lists of the back office take the period with hours and the receipt numbers the
     ''' user enters (an empty number is refused), and list just those receipts.</summary>
     <Fact>
     Public Sub Receipt_lists_take_the_hours_and_the_receipt_numbers_entered()

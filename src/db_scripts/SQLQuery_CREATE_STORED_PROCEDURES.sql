@@ -1,17 +1,17 @@
 -- SQLQuery_CREATE_STORED_PROCEDURES.sql
--- Sve procedure koje program poziva (cls_db_DATABASE*.vb; ugovori: shared/ref/procs.tsv, shared/ref/db.md 1).
+-- Sve procedure koje program poziva (cls_db_DATABASE*.vb).
 -- Dijalekt MariaDB kroz zamjenu za SQL Server (stubs/SqlServer/README.md): parametar @x je p_x, izostavljeni
 -- parametar stize kao NULL i procedura sama postavlja zadanu vrijednost (IFNULL), izlazni parametri su INOUT,
 -- @Stavke_DTable je privremena tablica Stavke_DTable (COMMENT '@Stavke_DTable udt_X').
 -- Skripta se dijeli na retcima GO: jedna procedura po dijelu. Procedure odjeljka idu izmedu njegovih oznaka
 -- (retci komentara "== section ==" / "== end section =="), svaka zavrsava retkom GO.
 -- Svaka procedura dodana ovdje dodaje se i u SQLQuery_DROP_ALL_PROCEDURES.sql.
--- Tablice i stupci: SQLQuery_CREATE_TABLES.sql (imena kao u shared/ref/db.md 3, osim: administratori su u
+-- Tablice i stupci: SQLQuery_CREATE_TABLES.sql (administratori su u
 -- SYS_ADMINISTRATOR; GRUPE_TOUCH_SCREEN_ARTIKLI ima stupce gt_id_fk, ar_id_fk, gt_ar_order). Okidaci na RACUN_ZAGLAVLJE
 -- i RACUN_STAVKE ne dopustaju brisanje racuna ni izmjenu vec upisanog broja, vremena, kase, djelatnika, placanja i
 -- iznosa (prazno polje se smije popuniti); na SYS_ADMINISTRATOR ne dopustaju brisanje zadnjeg administratora.
 --
--- == section: master data (Osnovno_*) [db-master] ==
+-- == section: master data (Osnovno_*) ==
 -- Osnovni podaci: artikli (i dodatni bar kodovi, KPD sifra), grupe artikala, grupe PDV-a, touch screen grupe i
 -- njihovi artikli, djelatnici, dobavljaci, tvrtke, osobe (narucitelji), mjesta otpreme, nacini placanja.
 -- Liste: filter koji pozivatelj ne posalje stize kao NULL i tada ne filtrira. Unos vraca novi kljuc kao prvi
@@ -613,7 +613,7 @@ END
 GO
 -- == end section: master data ==
 --
--- == section: warehouse (Skladiste_*) [db-warehouse] ==
+-- == section: warehouse (Skladiste_*) ==
 -- Skladiste: primke, izdatnice, inventure, zapisnici o promjeni cijena (ZPC), narudzbenice, pocetno stanje i
 -- izvjesca skladista. Dokument koji nije proknjizen (x_proknjizeno = 0) je dokument "u upisu": Get_INIT_X ga vraca
 -- (zaglavlje i stavke), a kad ga nema vraca prazne skupove i u @RetVal sljedeci broj. Set_X_WRITE_MODE vraca
@@ -1624,7 +1624,7 @@ END
 GO
 -- == end section: warehouse ==
 --
--- == section: sales, reviews, reports, management (Djelatnik_*, Pregledi_*, Izvjesca_*, Management_*, xxx_Custom_*) [db-sales] ==
+-- == section: sales, reviews, reports, management (Djelatnik_*, Pregledi_*, Izvjesca_*, Management_*, xxx_Custom_*) ==
 -- Blagajna, pregledi racuna, izvjesca, ponude, dnevnik pokretanja i ispravci racuna.
 -- Racun: RACUN_ZAGLAVLJE (z) i RACUN_STAVKE (s). Okidaci ne dopustaju izmjenu vec upisanog sadrzaja racuna ni
 -- brisanje racuna; procedure ovdje mijenjaju samo fiskalne podatke, napomenu, dospijece, isporuku i kupca.
@@ -3046,7 +3046,7 @@ END
 GO
 -- == end section: sales, reviews, reports, management ==
 --
--- == section: system and service (System_*, Servis_*) [db-schema] ==
+-- == section: system and service (System_*, Servis_*) ==
 
 -- System_DATABASE_REINDEX: ponovno gradi tablice i njihove indekse (ALTER TABLE ... FORCE).
 CREATE OR REPLACE PROCEDURE System_DATABASE_REINDEX()

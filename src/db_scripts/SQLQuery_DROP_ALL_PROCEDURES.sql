@@ -1,5 +1,5 @@
 -- SQLQuery_DROP_ALL_PROCEDURES.sql
--- Brise sve procedure koje program poziva (shared/ref/procs.tsv: 172). Izvodi se kao jedna cjelina na
+-- Brise sve procedure koje program poziva (172). Izvodi se kao jedna cjelina na
 -- pocetku azuriranja baze (mod_database_UPDATE_BAZE_PODATAKA); SQLQuery_CREATE_STORED_PROCEDURES.sql ih zatim
 -- ponovno stvara. Procedura koja se doda u CREATE_STORED_PROCEDURES dodaje se i ovdje.
 DROP PROCEDURE IF EXISTS Djelatnik_Init_ALL_WORKING_TABLES;

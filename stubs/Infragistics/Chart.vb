@@ -1,5 +1,5 @@
 ' Stands in for the Infragistics WinForms control library (Infragistics.Win.UltraWinChart and Infragistics.UltraChart.*).
-' Written from BluePOSM's callers. UltraChart draws its DataSource plainly: each data row is a category (labelled from
+' UltraChart draws its DataSource plainly: each data row is a category (labelled from
 ' the row-labels column), each included numeric column a series; columns, bars, lines or a pie by ChartType, with axis
 ' labels, chart texts and legend. Label formats understand <DATA_VALUE:fmt>, <ITEM_LABEL:fmt>, <SERIES_LABEL> and
 ' <PERCENT_VALUE:fmt>. Most look settings are stored and ignored.

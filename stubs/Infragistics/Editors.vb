@@ -1,5 +1,5 @@
 ' Stands in for the Infragistics WinForms control library (Infragistics.Win.UltraWinEditors.UltraPictureBox and
-' Infragistics.Win.UltraWinProgressBar.UltraProgressBar). Written from BluePOSM's callers, on PictureBox and ProgressBar.
+' Infragistics.Win.UltraWinProgressBar.UltraProgressBar). Built on PictureBox and ProgressBar.
 Imports System.ComponentModel
 Imports Infragistics.Win
 

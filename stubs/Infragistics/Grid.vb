@@ -1,5 +1,5 @@
 ' Stands in for the Infragistics WinForms control library (Infragistics.Win.UltraWinGrid).
-' Written from BluePOSM's callers. UltraGrid is a DataGridView bound to the DataSource (DataTable, DataView, or the first
+' UltraGrid is a DataGridView bound to the DataSource (DataTable, DataView, or the first
 ' table of a DataSet). Band 0 holds one UltraGridColumn per data column (kept across bindings, so designer and code
 ' settings survive); rows, cells, active row/cell and selection are views of the DataGridView's own rows and cells;
 ' cell values read and write the bound DataRow. Events are raised when the DataGridView reports the matching change.

@@ -1,5 +1,5 @@
 ' Stands in for the Infragistics WinForms control library (Infragistics.Win.Misc: buttons, labels, panels, group boxes).
-' Written from BluePOSM's callers. Each control is the plain WinForms control it resembles, painted from its Appearance.
+' Each control is the plain WinForms control it resembles, painted from its Appearance.
 Imports Infragistics.Win
 
 Namespace Infragistics.Win

@@ -1,5 +1,5 @@
 ' Stands in for the Infragistics WinForms control library (Infragistics.Win.UltraWinSchedule).
-' Written from BluePOSM's callers. UltraCalendarCombo is a text box (EmbeddableTextBoxWithUIPermissions, whose Parent is
+' UltraCalendarCombo is a text box (EmbeddableTextBoxWithUIPermissions, whose Parent is
 ' the combo, as the callers test) with a button that drops down a month calendar; Value holds what was picked or
 ' assigned (a Date, Nothing or DBNull). The calendar info limits the dates; looks are stored and mostly ignored.
 Imports System.ComponentModel

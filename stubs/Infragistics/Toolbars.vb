@@ -1,5 +1,5 @@
 ' Stands in for the Infragistics WinForms control library (Infragistics.Win.UltraWinToolbars).
-' Written from BluePOSM's callers: the manager keeps tools by key and makes a tool the first time a key is read (the
+' The manager keeps tools by key and makes a tool the first time a key is read (the
 ' program reads Tools("key").SharedProps for keys no designer defines). A PopupMenuTool, registered with the manager
 ' (Tools.AddRange), lists the tools its designer adds to its own Tools, in that order; a listed PopupMenuTool opens as
 ' a submenu, and each entry shows the caption and visibility of the manager's tool of its key. A drop-down button

@@ -1,5 +1,5 @@
 ' Stands in for the Infragistics WinForms control library (core: Infragistics.Win).
-' Written from BluePOSM's callers: only the types and members the program uses. Appearance values map onto
+' Only the types and members the program uses. Appearance values map onto
 ' plain WinForms colours, fonts, images and alignment; the rest is stored and ignored.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
