@@ -326,6 +326,12 @@ Public Class MasterDataJobsTests
         Assert.DoesNotContain("Kamen j.d.o.o.", after)
         Assert.Contains("Drvo d.o.o.", report)
         Assert.True(IsPdf(pdf))
+        ' the company's row of the PDF holds its address and OIB
+        Using p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim text = p.StandardOutput.ReadToEnd()
+            AssertOnOneLine(text, "Drvo d.o.o.", "Savska 5")
+            AssertOnOneLine(text, "Drvo d.o.o.", "12345678903")
+        End Using
         File.Delete(pdf)
         Dim rows = Db(Function(x) x.DBase_Get_TVRTKE_LISTA(-1).Lista_DTable, "tv_ime IN ('Drvo d.o.o.', 'Kamen j.d.o.o.')")
         Assert.Equal(1, rows.Length)
@@ -825,9 +831,9 @@ Public Class MasterDataJobsTests
         Assert.Contains("10.83.11", withCode)
         Assert.Equal("10.83.11", Article("KPD kava")("ar_kpd_sifra"))
         Assert.Contains("10.83.11", report)
-        ' the code's section and group come from the code list (the report wraps long names inside their cells)
-        Assert.Contains(">10.8<", report)
-        Assert.Contains("PRERAĐIVA", report)
+        ' the code's description and category come from the code list
+        Assert.Contains("Kava, bez kofeina ili pržena", report)
+        Assert.Contains("Prerađeni čaj i kava", report)
     End Sub
 
     <Fact>
@@ -908,6 +914,8 @@ Public Class MasterDataJobsTests
         Assert.DoesNotContain("Privremeni Radnik", names)
         Assert.Empty(var_DatabaseObject.DBase_Get_DJELATNIK_LISTA(False).Lista_DTable.Select("dj_name = 'Privremeni Radnik'"))
         Assert.Contains("Marko Horvat", report)
+        ' the login PIN is not printed
+        Assert.DoesNotContain("4321", report)
         Assert.True(IsPdf(pdf))
         File.Delete(pdf)
         Dim saved = var_DatabaseObject.DBase_Get_DJELATNIK_LISTA(False).Lista_DTable.Select("dj_name = 'Marko Horvat'")

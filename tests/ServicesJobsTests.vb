@@ -242,6 +242,7 @@ Public Class ServicesJobsTests
         Assert.Contains("Ponuda vrijedi 15 dana.", offer)
         Assert.Contains("Firma d.o.o., Ilica 1, Zagreb", offer)
         Assert.DoesNotContain(str_Report_Title_PONUDA & " 1", offer)
+        AssertOnOneLine(offer, str_frmPrintA4_lbl_UKUPNO_EUR, "5,00")
         Assert.Equal("", ErrorLog())
     End Sub
 
@@ -627,8 +628,8 @@ Public Class ServicesJobsTests
                                         f.Close()
                                     End Sub))
         Assert.Equal(1, rows)
-        Assert.Matches("1-P1-1 +[0-9.]+ [0-9:]+ +5,00 +0,50 +5,50", a4)
-        Assert.Matches("Ukupno: +5,50", a4)
+        Assert.Matches("[0-9.]+ [0-9:]+ +TX-77 +1-P1-1 +5,00 +ODOBRENO +0,50 +5,50 +PRODAJA", a4)
+        AssertOnOneLine(a4, str_frmPrintA4_lbl_UKUPNO, "5,50")
         Assert.Equal("", ErrorLog())
     End Sub
 
