@@ -271,9 +271,17 @@ Public Class UserControl_LOGIN
     End Sub
 
     ''' <summary>
-    ''' var_ExitOK dopušta frm_MAIN da se zatvori; Sub main zatim završava program.
+    ''' Nepotpisani racuni dostavljaju se kao kod pokretanja (Fiskalizacija kod pokretanja i izlaza, isti koraci
+    ''' frm_Pub_SPLASHSCREEN_MAIN). var_ExitOK dopušta frm_MAIN da se zatvori; Sub main zatim završava program.
     ''' </summary>
     Private Sub StartOption_IZLAZ()
+        If varConfig_RAD_OSNOVNO.varConfig_FISKALIZACIJA_ON_START_EXIT Then
+            Using Splash As New frm_Pub_SPLASHSCREEN_MAIN
+                Splash.mod_startup_Init_FISKALIZACIJA_CONNECTION_TEST()
+                Splash.mod_startup_Init_FISKALIZACIJA_NEFISK_RACUNI_PREDHODNA_GODINA()
+                Splash.mod_startup_Init_FISKALIZACIJA_NEFISK_RACUNI_TRENUTNA_GODINA()
+            End Using
+        End If
         mod_backup_restore_csv_ON_EXIT()
         var_ExitOK = True
         var_parentForm.Close()

@@ -1,5 +1,5 @@
 ' The back office's service and settings jobs (shared/ref/jobs.md SV-15..SV-32) and the main window's timers (ST-21,
-' ST-26) as a user runs them: the program started behind the licence check as in ManagementJobsTests (JobsUi), the
+' ST-26) and the exit (ST-20) as a user runs them: the program started behind the licence check as in ManagementJobsTests (JobsUi), the
 ' tools of UserControl_ADMINISTRATOR clicked, every window answered as the user answers it. The e-mail goes to the
 ' SMTP stand-in (stubs/SmtpServer), the customer display is the device stand-in (stubs/Devices), the licence and QR
 ' price-list server is stubs/MasterServer (it always refuses a registration), the tax authority stubs/Fiskalizacija.
@@ -374,7 +374,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub ST21_the_unsigned_receipt_counter_is_refreshed_by_the_timer_and_warns_once_after_the_hour_limit()
+    Public Sub ST21_ST20_the_unsigned_receipt_counter_is_refreshed_by_the_timer_and_warns_once_after_the_hour_limit_and_the_receipt_is_delivered_at_exit()
         StandIn("Fiskalizacija", "stop")
         Dim r As cls_main_RACUN
         Try
@@ -400,6 +400,19 @@ Public Class ServicesJobsTests
         Finally
             PubVar_NEFISK_RACUNI_COUNT_SATI_POPUP = limit
         End Try
+
+        ' ST-20: the exit command at the login delivers it (Fiskalizacija kod pokretanja i izlaza) before the program ends
+        memfrm_frmMain.UC_BPOS_START___M_A_I_N()
+        memfrm_frmMain.UC_Login.TextBox_password.Text = varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_NAREDBA_IZLAZ
+        Try
+            Drive(Sub() memfrm_frmMain.UC_Login.StartOption_PRIJAVA())
+            Assert.True(memfrm_frmMain.IsDisposed)
+        Finally
+            var_ExitOK = False
+        End Try
+        Dim jir = var_DatabaseObject.DBase_Pregledi_Get_RACUN_BY_ID(r.Racun_ID).Fisk_fis_jir
+        Assert.Equal(36, jir.Length)
+        Assert.Contains("OK " & jir, File.ReadAllText(Path.Combine(If(Environment.GetEnvironmentVariable("FISKSTANDIN_DIR"), Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".local/share/bposm-fiskalizacija")), "fiskalizacija.log")))
         Assert.Equal("", ErrorLog())
     End Sub
 
