@@ -243,8 +243,9 @@ Public Class CashierMenusJobsTests
 
     <Fact>
     Public Sub FI09_the_server_certificate_window_shows_the_file_and_installs_it()
+        ' the installation's file, put there by stubs/Fiskalizacija/point-program: the stand-in's server certificate
         Dim certFile = Path.Combine(app_directory, "cert_posl", "cis.porezna-uprava.hr.cer")
-        Dim cert As New X509Certificate2(Path.Combine(FiskDir(), "ca.cer"))
+        Dim cert As New X509Certificate2(Path.Combine(FiskDir(), "cis.porezna-uprava.hr.cer"))
         Dim store As New X509Store(StoreName.Root, StoreLocation.CurrentUser)
         Dim read = Function() As String
                        Dim s = ""
@@ -256,11 +257,6 @@ Public Class CashierMenusJobsTests
                        Return s
                    End Function
         BackOffice()
-        File.Delete(certFile)
-        Assert.StartsWith(str_Podes_Certifikat_Status_GRESKA & " - ", read())
-        ' the installation's file: here the certificate of the tax authority stand-in's CA
-        Directory.CreateDirectory(Path.GetDirectoryName(certFile))
-        File.Copy(Path.Combine(FiskDir(), "ca.cer"), certFile, True)
         Try
             Assert.Equal("NIJE INSTALIRAN | " & cert.Thumbprint, read())
             Dim said = Drive(Sub() ToolClick("tool_ser_pod_fisk_certifikat_prod"),
@@ -280,8 +276,9 @@ Public Class CashierMenusJobsTests
                 store.Remove(c)
             Next
             store.Close()
-            File.Delete(certFile)
         End Try
+        File.Delete(certFile)
+        Assert.StartsWith(str_Podes_Certifikat_Status_GRESKA & " - ", read())
     End Sub
 
     <Fact>

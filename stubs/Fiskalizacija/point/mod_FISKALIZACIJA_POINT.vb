@@ -4,6 +4,7 @@
 '                            file starts from mod_CONFIGURATION.Init_Config_Default_FISKALIZACIJA)
 '   cnfg\bposm_certinf.bps   cls_settings_certifikat.v_Password = the test certificate's password
 '   cert\certifikat.pfx      the test certificate made by make-test-cert
+'   cert_posl\cis.porezna-uprava.hr.cer   the server certificate make-test-cert puts beside it
 ' usage: mono FiskalizacijaPoint.exe <program folder> <url> <pfx> <pfx password>
 Imports System.IO
 Imports System.Reflection
@@ -36,6 +37,8 @@ Public Module mod_FISKALIZACIJA_POINT
 
         Directory.CreateDirectory(Path.Combine(folder, "cert"))
         File.Copy(args(2), Path.Combine(folder, "cert", "certifikat.pfx"), True)
+        Directory.CreateDirectory(Path.Combine(folder, "cert_posl"))
+        File.Copy(Path.Combine(Path.GetDirectoryName(args(2)), "cis.porezna-uprava.hr.cer"), Path.Combine(folder, "cert_posl", "cis.porezna-uprava.hr.cer"), True)
         Console.WriteLine("fiscal host " & args(1) & ", test certificate in " & Path.Combine(folder, "cert"))
         Return 0
     End Function
