@@ -163,9 +163,9 @@ Friend Module JobsUi
     ''' <summary>
     ''' The program started behind the licence (in the test folder, as TestSupport runs it) with the culture
     ''' mod_STARTUP.main sets; the settings files these jobs change are removed first, so each job begins from the
-    ''' program's defaults. The company as its licence carries it, the premises code of the fiscal settings; an
-    ''' employee (PIN 11) and two articles entered, then the back office left (the program reloads its lists);
-    ''' frm_MAIN shown.
+    ''' program's defaults, the fiscal ones as stubs/Fiskalizacija/point-program sets up a fresh installation. The
+    ''' company as its licence carries it; an employee (PIN 11) and two articles entered, then the back office left
+    ''' (the program reloads its lists); frm_MAIN shown.
     ''' </summary>
     Public Sub StartProgram()
         Dim bin = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
@@ -185,7 +185,6 @@ Friend Module JobsUi
         varConfig_LICENCE_MAIN.str_CONFIG_CompanyName = "Firma d.o.o."
         varConfig_LICENCE_MAIN.str_CONFIG_CompanyIBAN = "HR1210010051863000160"
         varConfig_LICENCE_WORK = mod_lic_Get_LICENCE_Clone(varConfig_LICENCE_MAIN)
-        varConfig_FISKALIZACIJA.v_PoslProstor = "P1"
         var_DatabaseObject.DBase_Insert_DJELATNIK(New cls_osn_DJELATNIK_Item With {.Naziv = "Ana", .Lozinka = "11", .OIB = Oib, .Oznaka = "A", .Aktivan = True, .Status = "D"})
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "1", .sifra_KPD = "56.30.10", .barcode = "3850001", .naziv = "Kava", .jmj = "kom", .pdv_id = 1, .cijena_mpc_1 = 2, .active = True, .Kategorija_ID = 2})
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "2", .sifra_KPD = "56.10.11", .barcode = "3850002", .naziv = "Sendvic", .jmj = "kom", .pdv_id = 2, .cijena_mpc_1 = 5, .active = True, .Kategorija_ID = 1})
@@ -355,6 +354,8 @@ Public Class ManagementJobsTests
         Dim r = Close(uc, "btn_Option_ZAKLJUCAK_GOTOVINA")
         Assert.Equal(7.0, r.Total_Ukupno, 2)
         Assert.Equal(2, r.StavkeRacunaDTable.Rows.Count)
+        ' the installation's first receipt, on the premises code and device point-program set up, fiscalised
+        Assert.Equal("1-P1-1", r.Racun_Full_Nr)
         Assert.Equal(36, r.Fisk_fis_jir.Length)
 
         ' a new bill from the offer, closed as an offer: a second offer with the same lines, no new receipt

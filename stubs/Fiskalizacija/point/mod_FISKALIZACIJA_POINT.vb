@@ -1,7 +1,8 @@
 ' Stand-in for the tax authority's fiscalisation service: points the program in a folder at the stand-in, through
 ' the program's own settings files and classes (loaded from BluePOSM.exe):
-'   cnfg\bpos_fiskal.bps     cls_settings_fiskalizacija.v_HostName = the stand-in's address (other fields kept; a new
-'                            file starts from mod_CONFIGURATION.Init_Config_Default_FISKALIZACIJA)
+'   cnfg\bpos_fiskal.bps     cls_settings_fiskalizacija.v_HostName = the stand-in's address; where not set yet, as a
+'                            technician sets up a fresh installation, v_PoslProstor = P1 and v_NapUredaj = 1 (other
+'                            fields kept; a new file starts from mod_CONFIGURATION.Init_Config_Default_FISKALIZACIJA)
 '   cnfg\bposm_certinf.bps   cls_settings_certifikat.v_Password = the test certificate's password
 '   cert\certifikat.pfx      the test certificate made by make-test-cert
 '   cert_posl\cis.porezna-uprava.hr.cer   the server certificate make-test-cert puts beside it
@@ -27,6 +28,8 @@ Public Module mod_FISKALIZACIJA_POINT
         Dim fisk = Citaj(fiskFile)
         If fisk Is Nothing Then fisk = Program.GetType("BluePOSM.mod_CONFIGURATION").GetMethod("Init_Config_Default_FISKALIZACIJA").Invoke(Nothing, Nothing)
         fisk.v_HostName = args(1)
+        If fisk.v_PoslProstor = "" Then fisk.v_PoslProstor = "P1"
+        If fisk.v_NapUredaj = "" Then fisk.v_NapUredaj = "1"
         Zapisi(fiskFile, fisk)
 
         Dim certFile = Path.Combine(folder, "cnfg", "bposm_certinf.bps")
