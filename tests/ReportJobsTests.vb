@@ -482,7 +482,8 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_PrometPoMjesecima", "Rep_izvj_PrometiPoMjesecima", "#24.5;#4.52", "")>
     <InlineData("tool_izv_popust_financijsko", "Rep_izvj_popusti", "#0.5;#24.5", "")>
     Public Sub RP15_29_Sales_reports(key As String, report As String, shows As String, pdf As String)
-        Check(key, report, shows, pdf)
+        Dim r = Check(key, report, shows, pdf)
+        If key = "tool_izv_mat_dnev_ProdaniArtikli" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(18.5))
     End Sub
 
     ' RP-20: the daily sold-articles report of each day of the period goes to the receipt printer by itself.
@@ -511,7 +512,8 @@ Public Class ReportJobsTests
     <InlineData("tool_racuni_detail_period", 1, "Rep_preg_Racuni_list_Details_SaStavkama", "1-P1-1;3-P1-1;#24.5;#4.52", "1-P1-1;3-P1-1;Sendvic")>
     <InlineData("tool_racuni_detail_brojevi", 0, "Rep_preg_Racuni_list_Details_BezStavki", "2-P1-1;3-P1-1;#16;#3.2", "2-P1-1;3-P1-1")>
     Public Sub RP32_34_Receipt_lists(key As String, pick As Integer, report As String, shows As String, pdf As String)
-        Check(key, report, shows, pdf, pick)
+        Dim r = Check(key, report, shows, pdf, pick)
+        If key = "tool_racuni_detail_period" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_OSNOVICA, N(19.98))
     End Sub
 
     ' RP-32: the storno list of a period without reversals is empty.
@@ -538,6 +540,7 @@ Public Class ReportJobsTests
         Assert.Contains("Rep_racun_A4_PDV_DA", String.Join(" ", r.Reports))
         Assert.Contains("Servis", r.Pdf)
         Assert.Contains("2-P1-1", r.Pdf)
+        AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO_EUR, N(10))
     End Sub
 
     ' RP-10: the cashier's own daily turnover from the cashier's report menu: today's receipt of Ivo.
