@@ -452,7 +452,8 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_fin_dnev_Po_Kasama", "Rep_izvj_fin_PoKasama", "#18.5", "")>
     <InlineData("tool_izv_fin_period_Po_Kasama_Placanja", "Rep_izvj_fin_PoKasama_Placanja", "#24.5;#14.5", "")>
     Public Sub RP02_09_Financial_breakdowns(key As String, report As String, shows As String, pdf As String)
-        Check(key, report, shows, pdf)
+        Dim r = Check(key, report, shows, pdf)
+        AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(If(key.Contains("_dnev_"), 18.5, 24.5)))
     End Sub
 
     ' RP-11 … RP-14: Ivo's tip of 1.00 by card on day 1, alone and with the turnover (18.50 + 1.00; Ivo 10.00 + 1.00).
@@ -462,7 +463,8 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_Promet_I_Napojnice_Dnevno", 0, "Rep_izvj_fin_Promet_Napojnice_Zbirno", "#18.5;#19.5", "#19.5")>
     <InlineData("tool_izv_Promet_I_Napojnice_Djelatnik_Period", 1, "", "Ivo;#11", "")>
     Public Sub RP11_14_Tips(key As String, pick As Integer, report As String, shows As String, pdf As String)
-        Check(key, report, shows, pdf, pick)
+        Dim r = Check(key, report, shows, pdf, pick)
+        If report <> "" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(If(report.EndsWith("Zbirno"), 19.5, 1)))
     End Sub
 
     ' RP-15 … RP-29: sold articles in all cuts, daily books, by hour, article by day, top list, months, discounts.
@@ -498,7 +500,8 @@ Public Class ReportJobsTests
     <Fact>
     Public Sub RP30_31_Invoice_books()
         Assert.Single(Run("btn_izvj_ulazni_racuni").Messages)
-        Check("btn_izvj_izlazni_racuni", "Rep_izvj_KnjigaIzlaznihRacuna", "#8.5;#6;Firma d.o.o.;2-P1-1;#10;#24.5", "2-P1-1")
+        Dim r = Check("btn_izvj_izlazni_racuni", "Rep_izvj_KnjigaIzlaznihRacuna", "#8.5;#6;Firma d.o.o.;2-P1-1;#10;#24.5", "2-P1-1")
+        AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(24.5))
     End Sub
 
     ' RP-32 … RP-34: receipt lists by day, card, company, payment, storno; special and detailed lists with their lines.
