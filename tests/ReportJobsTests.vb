@@ -465,6 +465,8 @@ Public Class ReportJobsTests
     Public Sub RP11_14_Tips(key As String, pick As Integer, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf, pick)
         If report <> "" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(If(report.EndsWith("Zbirno"), 19.5, 1)))
+        ' cash in the till with tips: the day's cash receipt (8.50) and no float
+        If report.EndsWith("Zbirno") Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO_U_KASI_PROMET_NAPOJNICE, N(8.5))
     End Sub
 
     ' RP-15 … RP-29: sold articles in all cuts, daily books, by hour, article by day, top list, months, discounts.

@@ -19,7 +19,7 @@ INSERT IGNORE INTO SYS_JMJ (sy_jmj_id_pk, sy_jmj_name) VALUES
 -- nacina placanja u fiskalizaciji (G gotovina, K kartice, T transakcijski racun, O ostalo, C cek).
 INSERT IGNORE INTO SYS_PLACANJA (sypl_id_pk, sypl_name_long, sypl_name_short, sypl_sort) VALUES
   (1, 'Kartice', 'K', 2),
-  (2, 'Gotovina', 'G', 1),
+  (2, 'Gotovinsko plaæanje', 'G', 1),
   (3, 'Transakcijski raèun', 'T', 3),
   (4, 'Ostalo', 'O', 4),
   (5, 'Èek', 'C', 5);

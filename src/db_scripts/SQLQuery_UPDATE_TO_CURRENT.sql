@@ -1053,7 +1053,7 @@ INSERT IGNORE INTO SYS_ARTIKAL_KATEGORIJA (syak_id_pk, syak_name) VALUES
   (2, 'Usluga');
 INSERT IGNORE INTO SYS_PLACANJA (sypl_id_pk, sypl_name_long, sypl_name_short, sypl_sort) VALUES
   (1, 'Kartice', 'K', 2),
-  (2, 'Gotovina', 'G', 1),
+  (2, 'Gotovinsko plaæanje', 'G', 1),
   (3, 'Transakcijski raèun', 'T', 3),
   (4, 'Ostalo', 'O', 4),
   (5, 'Èek', 'C', 5);
