@@ -611,6 +611,8 @@ Public Class WarehouseJobsTests
         Click("tool_sklad_primke_list_all", p)
         Clean(p)
         Holds(p.Pdfs.Single, "Rep_sklad_Primka;R-1;Veletrgovina;Kava;Sok")
+        AssertOnOneLine(p.Pdfs.Single, str_frmPrintA4_lbl_BROJ_PRIMKE, "R-1")
+        AssertOnOneLine(p.Pdfs.Single, str_frmPrintA4_lbl_UKUPNO, "93,75")
     End Sub
 
     <Fact>
@@ -1008,6 +1010,7 @@ Public Class WarehouseJobsTests
         ' Kava: 3 issued + 2 sold = 50.00 net, 62.50 retail; Sok: the shortage of 1 = 4.00 / 5.00
         Holds(s.Values("journal"), "ar_naziv=Kava;kol_izlaz=5,000 Izlaz_VPC=50,00 Izlaz_MPC=62,50;ar_naziv=Sok;kol_izlaz=1,000 Izlaz_VPC=4,00 Izlaz_MPC=5,00;54,00;67,50")
         Holds(s.Pdfs.Single, "Rep_sklad_MaterijalniDnevnik;67,50")
+        AssertOnOneLine(s.Pdfs.Single, str_frmPrintA4_lbl_UKUPNA_PRODAJA_PO_MPC, "67,50")
     End Sub
 #End Region
 
