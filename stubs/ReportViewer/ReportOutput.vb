@@ -39,7 +39,9 @@ Namespace Microsoft.Reporting.WinForms
                     g.SetClip(New RectangleF(d.X, d.Y, d.W, d.H))
                     Dim font As Font = ReportEngine.GetFont(d.Size, d.Bold)
                     For i As Integer = 0 To d.Lines.Count - 1
-                        g.DrawString(d.Lines(i), font, Brushes.Black, LineX(d, i), d.Y + 2 + i * ReportEngine.LineHeight(d.Size), StringFormat.GenericTypographic)
+                        ' aligned text is measured on the page's own graphics (its width there differs from the layout's measure)
+                        Dim free As Single = d.W - 4 - g.MeasureString(d.Lines(i), font, PointF.Empty, StringFormat.GenericTypographic).Width
+                        g.DrawString(d.Lines(i), font, Brushes.Black, d.X + 2 + If(d.Align = 0, 0, If(d.Align = 1, free / 2, free)), d.Y + 2 + i * ReportEngine.LineHeight(d.Size), StringFormat.GenericTypographic)
                     Next
                     g.ResetClip()
                 Next
