@@ -105,7 +105,7 @@ Public Class frm_Pub_PRINT_A4
             dlgSave.FileName = mod_public_Check_And_CorrectFileName(ReportViewer_Main.LocalReport.DisplayName & "." & Extension)
             If dlgSave.ShowDialog() <> DialogResult.OK OrElse dlgSave.FileName = "" Then Exit Sub
             File.WriteAllBytes(dlgSave.FileName, ReportViewer_Main.LocalReport.Render(Format))
-            Dim frm As New frm_Pub_MESSAGEBOX(str_Excel_MsgBox_FILE_CREATED & vbNewLine & dlgSave.FileName & ".", Enum_MessageBox.MSG_INFO)
+            Dim frm As New frm_Pub_MESSAGEBOX(If(Format = "PDF", str_PDF_MsgBox_FILE_CREATED, str_Excel_MsgBox_FILE_CREATED) & vbNewLine & dlgSave.FileName & ".", Enum_MessageBox.MSG_INFO)
             frm.ShowDialog()
         Catch ex As Exception
             mod_log_ErrorFileWrite("4545006" & vbNewLine & ex.ToString)

@@ -754,6 +754,7 @@
     Public str_eracun_MsgBox_Error_Tvrtka_OIB As String = "Akcija nije dozvoljena! Za tvrtku kupca nije upisan ispravan OIB!"
     Public str_eracun_MsgBox_Error_Tvrtka_Postanski_Broj As String = "Akcija nije dozvoljena! Za tvrtku kupca nije upisan poštanski broj!"
     Public str_Excel_MsgBox_FILE_CREATED As String = "Excel datoteka uspješno je kreirana:"
+    Public str_PDF_MsgBox_FILE_CREATED As String = "PDF datoteka uspješno je kreirana:"
 
     ' ---------- Prilagođene opcije djelatnika - PC verzija (F6 / F7) ----------
     Public str_F_CIJENA_ARTIKLA As String = "Cijena artikla"

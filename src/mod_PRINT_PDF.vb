@@ -22,7 +22,7 @@ Module mod_PRINT_PDF
         objPdf.PrintReport(rpt, fullFileName)
 
         If varConfig_PRINT_OPTIONS.Config_OPEN_FILE_AFTER_PRINT_PDF Then
-            Dim frmAsk As New frm_Pub_MESSAGEBOX(str_Excel_MsgBox_FILE_CREATED & vbNewLine & fullFileName & ". " & str_DA_LI_ZELITE_OTVORITI_DATOTEKU, Enum_MessageBox.MSG_QUESTION)
+            Dim frmAsk As New frm_Pub_MESSAGEBOX(str_PDF_MsgBox_FILE_CREATED & vbNewLine & fullFileName & ". " & str_DA_LI_ZELITE_OTVORITI_DATOTEKU, Enum_MessageBox.MSG_QUESTION)
             frmAsk.ShowDialog()
             If frmAsk.DialogResult = DialogResult.OK Then
                 Try
@@ -33,7 +33,7 @@ Module mod_PRINT_PDF
                 End Try
             End If
         Else
-            Dim frmInfo As New frm_Pub_MESSAGEBOX(str_Excel_MsgBox_FILE_CREATED & vbNewLine & fullFileName & ".", Enum_MessageBox.MSG_INFO)
+            Dim frmInfo As New frm_Pub_MESSAGEBOX(str_PDF_MsgBox_FILE_CREATED & vbNewLine & fullFileName & ".", Enum_MessageBox.MSG_INFO)
             frmInfo.ShowDialog()
         End If
     End Sub

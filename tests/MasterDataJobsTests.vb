@@ -279,7 +279,10 @@ Public Class MasterDataJobsTests
     Private Shared Sub PrintPdf(d As Dialogs, l As Form, file As String)
         d.Expect(Of frm_Pub_PRINT_SELECT)(Sub(p) Click(Field(Of Control)(p, "btn_print_pdf")))
         d.ExpectFileDialog(file)
-        d.Expect(Of frm_Pub_MESSAGEBOX)(AddressOf Ok)
+        d.Expect(Of frm_Pub_MESSAGEBOX)(Sub(m)
+                                            Assert.Contains(str_PDF_MsgBox_FILE_CREATED & vbNewLine & file, Dialogs.Text(m))
+                                            Ok(m)
+                                        End Sub)
         Key(l, Keys.F7)
     End Sub
 

@@ -360,6 +360,7 @@ Public Class VariantsJobsTests
         Assert.Equal(6, csvLines.Count)
         Assert.Contains(U.Messages, Function(m) m.StartsWith("Akcija kreiranja CSV datoteke " & csvDir & "PP1_1_"))
         Assert.Contains("Akcija prijenosa CSV datoteke uspješno završena.", U.Messages)
+        Assert.Contains(str_PDF_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(Work, "primka.pdf") & ".", U.Messages)
         Assert.True(File.Exists(Path.Combine(Work, "backup.done")), "the backup program ran")
         ' each receipt of the group printed on the POS printer
         Dim bytes = File.ReadAllBytes(printFile)
