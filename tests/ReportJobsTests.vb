@@ -530,11 +530,16 @@ Public Class ReportJobsTests
                                                             DirectCast(Member(f, "UltraGrid_Main"), UltraGrid).Rows(1).Activate()
                                                             Invoke(f, "StartOption_DETALJI_RACUNA")
                                                         Else
+                                                            res.Forms.Add(String.Join(" ", DirectCast(Member(f, "UltraGrid_Main"), DataGridView).Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name)))
                                                             PrintKey(f)
                                                         End If
                                                     End Sub)
         Assert.Equal("", r.Errors & String.Join(vbLf, r.Messages))
         Assert.Contains("Servis", r.Forms(1))
+        ' the item grid shows the lines' columns, none of the header's (number, time) or of columns no reader uses
+        Assert.Contains("ar_naziv", r.Forms(2))
+        Assert.DoesNotContain("rz_", r.Forms(2))
+        Assert.DoesNotContain("pnp", r.Forms(2))
         Assert.Contains("Rep_racun_A4_PDV_DA", String.Join(" ", r.Reports))
         Assert.Contains("Servis", r.Pdf)
         Assert.Contains("2-P1-1", r.Pdf)

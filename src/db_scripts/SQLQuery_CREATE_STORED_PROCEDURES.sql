@@ -2071,12 +2071,11 @@ BEGIN
     LEFT JOIN RACUN_ZAGLAVLJE src ON src.rz_id_pk = z.rz_fis_racun_source_id
   WHERE z.rz_id_pk = p_rz_id_pk;
 
-  SELECT z.rz_id_pk, z.rz_broj, z.rz_broj_full, z.rz_vrijeme,
-         s.rs_id_pk, s.rs_racun_id_fk, s.rs_artikal_id_fk, IFNULL(a.ar_sifra, a.ar_barcode) AS ar_sifra_barcode,
+  SELECT s.rs_id_pk, s.rs_racun_id_fk, s.rs_artikal_id_fk, IFNULL(a.ar_sifra, a.ar_barcode) AS ar_sifra_barcode,
          a.ar_sifra, a.ar_kpd_sifra, a.ar_barcode, a.ar_naziv, a.ar_description, s.rs_description, a.ar_jmj,
          s.rs_kolicina, s.rs_gpdv_id_fk, g.gpdv_postotak, g.gpdv_name, g.gpdv_type, g.gpdv_text_porezne_obveze,
          s.rs_cijena_bez_popusta, s.rs_popust, s.rs_cijena, s.rs_pov_naknada, s.rs_tot_pov_naknada,
-         s.rs_iznos_bez_popusta, s.rs_pdv, s.rs_iznos, s.rs_gpnp_id_fk, s.rs_pnp
+         s.rs_iznos_bez_popusta, s.rs_pdv, s.rs_iznos
   FROM RACUN_STAVKE s
     JOIN RACUN_ZAGLAVLJE z ON z.rz_id_pk = s.rs_racun_id_fk
     LEFT JOIN ARTIKLI a ON a.ar_id_pk = s.rs_artikal_id_fk
