@@ -115,6 +115,7 @@ Public Class frm_Service_Info_POKRETANJE_PROGRAMA
     Public Sub SetData(ByVal inObj As cls_ser_POKRETANJE_PROGRAMA)
         Try
             var_CurrentObj = inObj
+            var_CurrentObj.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_VRIJEME
             UltraGrid_Main.DataSource = var_CurrentObj.ResultDView
             lbl_main.Text = "POKRETANJE PROGRAMA " & var_CurrentObj.Selected_Day_Start.ToString("dd.MM.yyyy") & " - " & var_CurrentObj.Selected_Day_End.ToString("dd.MM.yyyy")
             UltraGrid_Main.Text = mod_LANGUAGE.str_PT_BROJ_STAVKI_U_LISTI & " " & var_CurrentObj.ResultDView.Count

@@ -169,6 +169,11 @@ Public Class AdminJobsTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Find(Of Control)(f, button), {EventArgs.Empty})
     End Sub
 
+    ''' <summary>A button of the window pressed, as an entry.</summary>
+    Private Shared Function Choose(button As String) As Action(Of Form)
+        Return Sub(f) Press(f, button)
+    End Function
+
     ''' <summary>Makes the grid row whose column holds value the active row.</summary>
     Private Shared Sub PickRow(f As Control, column As String, value As Object, Optional grid As String = "UltraGrid_Main")
         Dim g = Find(Of UltraGrid)(f, grid)
@@ -330,12 +335,20 @@ Public Class AdminJobsTests
             s.mod_startup_Init_INSERT_START_LOG()
         End Using
         Dim starts As String() = Nothing
+        Dim pos = app_directory & "/" & str_CONFIG_FILE_NAME_Print.Replace("\", "/")
+        Dim posBefore = If(File.Exists(pos), New FileInfo(pos).Length, 0L)
         ClickButton("btn_ser_pokretanje_programa", New Date() {Today, Today}, CType(Sub(f)
                                                                                     starts = Column(f, "sp_start")
+                                                                                    ' F7, on the receipt printer
+                                                                                    Run(Sub() Key(f, Keys.F7), {Choose("btn_print_pos")})
                                                                                     Key(f, Keys.Escape)
                                                                                 End Sub, Action(Of Form)))
         Assert.NotEmpty(starts)
         Assert.True(Math.Abs((CDate(starts.Last) - Now).TotalMinutes) < 30)
+        ' the printout names its order, and each heading stands whole in its column
+        Dim printed = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(pos).Skip(CInt(posBefore)).ToArray())
+        Assert.Contains(str_REDOSLIJED & " " & str_SortBy_VRIJEME, printed)
+        Assert.Matches(str_PRINT_GR_HEAD_NADNEVAK & " +" & str_PRINT_GR_HEAD_START_DATE & " +" & str_PRINT_GR_HEAD_START_TIME, printed)
 
         ' the super administrator has switched the activity log on; an administrator deletes an article
         varConfig_SUPER_ADMIN.SupAdm_AKTIVNOST_DJELATNIKA_PRACENJE = True
