@@ -156,7 +156,7 @@ Public Class frm_Service_Info_ADMIN_List
 
     ''' <summary>
     ''' Naziv, lozinka (broj) i RFID. Odustajanje u bilo kojem koraku ne mijenja nista; kod izmjene
-    ''' odustajanje od lozinke zadrzava staru.
+    ''' odustajanje od lozinke ili prazan unos zadrzava staru.
     ''' </summary>
     Private Function Input_ADMINISTRATOR(ByRef inObj As cls_ser_ADMINISTRATOR, ByVal IsNew As Boolean) As Boolean
         Dim var_Name As String = mod_INPUT.mod_Input_INSERT_TEXT(inObj.Name, 50, "Naziv administratora:")
@@ -169,12 +169,12 @@ Public Class frm_Service_Info_ADMIN_List
             Return False
         End If
 
-        Dim var_Password As Double = mod_INPUT.mod_Input_INSERT_INTEGER_WITH_PASSWORD_CHARS(-1, "Lozinka administratora (broj):", False)
+        Dim var_Password As Double = mod_INPUT.mod_Input_INSERT_INTEGER_WITH_PASSWORD_CHARS(-1, "Lozinka administratora (broj):", Not IsNew)
         Me.Refresh()
         Application.DoEvents()
         If var_Password = mod_INPUT.var_Enum_KEYBOARD_NR_CANCELED Then
             If IsNew Then Return False
-        Else
+        ElseIf var_Password >= 0 Then
             inObj.Password = CLng(var_Password).ToString
         End If
 
@@ -232,7 +232,7 @@ Public Class frm_Service_Info_ADMIN_List
             RefreshData(-1)
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("71201023" & vbCrLf & ex.ToString)
-            Dim frmMsg As New frm_Pub_MESSAGEBOX(mod_public_Get_DBase_ErrorMessage(ex.ToString), Enum_MessageBox.MSG_ERROR)
+            Dim frmMsg As New frm_Pub_MESSAGEBOX(mod_public_Get_DBase_ErrorMessage(ex.Message), Enum_MessageBox.MSG_ERROR)
             frmMsg.ShowDialog()
         End Try
     End Sub

@@ -205,13 +205,24 @@ Public Class AdminJobsTests
                       Run(Sub() Press(f, "UltraButton_Izmjena"), {"Voditelj smjene", "5555", ""})
                       PickRow(f, "adm_name", "Administrator")
                       Run(Sub() Press(f, "UltraButton_Brisi"), {"OK"})
+                      ' the name alone changed: the password entry left empty
+                      PickRow(f, "adm_name", "Voditelj smjene")
+                      Run(Sub() Press(f, "UltraButton_Izmjena"), {"Voditelj", "", ""})
                       Key(f, Keys.Escape)
                   End Sub, Action(Of Form)))
         Assert.Equal({"Administrator", "Vlasnik"}, names)
         Dim admins = var_DatabaseObject.DBase_Servis_Get_ADMINISTRATORS()
-        Assert.Equal({"Voditelj smjene"}, admins.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("adm_name"))).ToArray())
+        Assert.Equal({"Voditelj"}, admins.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("adm_name"))).ToArray())
         Assert.Equal("5555", CStr(admins.Rows(0)("adm_password")))
         Assert.Equal("", ErrorLog().Substring(logBefore))
+        ' the last administrator stays: the program's message, without the trace the log keeps
+        ClickButton("btn_ser_administrators", CType(Sub(f)
+                                                        PickRow(f, "adm_name", "Voditelj")
+                                                        Run(Sub() Press(f, "UltraButton_Brisi"), {"OK", "OK"})
+                                                        Key(f, Keys.Escape)
+                                                    End Sub, Action(Of Form)))
+        Assert.EndsWith("zadnji administrator se ne može obrisati.", Messages.Last)
+        Assert.Single(var_DatabaseObject.DBase_Servis_Get_ADMINISTRATORS().Rows)
     End Sub
 
 
