@@ -174,6 +174,23 @@ Public Class AdminJobsTests
         Return Sub(f) Press(f, button)
     End Function
 
+    ''' <summary>The run-time's save dialog (Mono's DialogForm): the file name box gets the path, then Save.</summary>
+    Private Shared Function SaveAs(file As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim all As New List(Of Control)
+                   Dim walk As Action(Of Control) = Nothing
+                   walk = Sub(c)
+                              For Each x As Control In c.Controls
+                                  all.Add(x)
+                                  walk(x)
+                              Next
+                          End Sub
+                   walk(f)
+                   all.OfType(Of ComboBox).First(Function(c) c.Text.Contains(".")).Text = file
+                   all.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
     ''' <summary>Makes the grid row whose column holds value the active row.</summary>
     Private Shared Sub PickRow(f As Control, column As String, value As Object, Optional grid As String = "UltraGrid_Main")
         Dim g = Find(Of UltraGrid)(f, grid)
@@ -366,13 +383,28 @@ Public Class AdminJobsTests
         pub_act_Admin_ID = 1 : pub_act_Admin_Name = "Administrator"
         mod_activity_INSERT_ACTIVITY(str_ActLog_BRISANJE_ARTIKLA, "Kava")
         Dim actions As String() = Nothing
+        ' the list saved as PDF and Excel, and mailed through the SMTP stand-in to the one recipient
+        Dim saved = Path.Combine(Path.GetTempPath(), "sv10_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(saved)
+        StartStandIn("SmtpServer")
+        varConfig_EMAIL_SENDER_SETTINS.Email_Settings_Index_Enum = Enum_EMAIL_Senders_Settigns.PRILAGODENI
+        varConfig_EMAIL_SENDER_PRILAGODENI = New cls_settings_email_senders_prilagodeni With {.Email_Address = "blagajna@firma.example", .SMTP_Server = "127.0.0.1", .Port = 2525}
+        varConfig_EMAIL_RECIPIENTS.Emails_DTable.Rows.Add("vlasnik@firma.example", 1)
+        Messages.Clear()
         ClickButton("btn_ser_log", New Date() {Today, Today}, CType(Sub(f)
                                                                    actions = Column(f, "ac_action")
+                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_print_pdf"), SaveAs(Path.Combine(saved, "log.pdf")), "OK"})
+                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_print_excel"), SaveAs(Path.Combine(saved, "log.xls")), "OK"})
+                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_email"), "OK"})
                                                                    Run(Sub() Press(f, "UltraButton_BrisiPeriod"), {"OK"})
                                                                    Assert.Empty(Column(f, "ac_action"))
                                                                    Key(f, Keys.Escape)
                                                                End Sub, Action(Of Form)))
         Assert.Contains(str_ActLog_BRISANJE_ARTIKLA, actions)
+        Assert.Equal({str_PDF_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.pdf") & ".", str_Excel_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.xls") & ".",
+                      "E-mail je poslan na adresu vlasnik@firma.example."}, Messages.Take(3))
+        Assert.Contains(str_ActLog_BRISANJE_ARTIKLA, File.ReadAllText(Path.Combine(saved, "log.xls")))
+        Directory.Delete(saved, True)
         Assert.Equal("", ErrorLog().Substring(logBefore))
     End Sub
 
