@@ -754,6 +754,7 @@
     Public str_eracun_MsgBox_Error_Tvrtka_OIB As String = "Akcija nije dozvoljena! Za tvrtku kupca nije upisan ispravan OIB!"
     Public str_eracun_MsgBox_Error_Tvrtka_Postanski_Broj As String = "Akcija nije dozvoljena! Za tvrtku kupca nije upisan poštanski broj!"
     Public str_Excel_MsgBox_FILE_CREATED As String = "Excel datoteka uspješno je kreirana:"
+    Public str_PDF_MsgBox_FILE_CREATED As String = "PDF datoteka uspješno je kreirana:"
 
     ' ---------- Prilagođene opcije djelatnika - PC verzija (F6 / F7) ----------
     Public str_F_CIJENA_ARTIKLA As String = "Cijena artikla"
@@ -1784,8 +1785,8 @@
     Public str_PRINT_GR_HEAD_SIFRA As String = "Šifra"
     Public str_PRINT_GR_HEAD_STANJE_PO_MPC As String = "Stanje MPC"
     Public str_PRINT_GR_HEAD_STANJE_PO_VPC As String = "Stanje VPC"
-    Public str_PRINT_GR_HEAD_START_DATE As String = "Nadnevak početka"
-    Public str_PRINT_GR_HEAD_START_TIME As String = "Vrijeme početka"
+    Public str_PRINT_GR_HEAD_START_DATE As String = "Datum"
+    Public str_PRINT_GR_HEAD_START_TIME As String = "Vrijeme"
     Public str_PRINT_GR_HEAD_TOT_MPC As String = "Ukupno MPC"
     Public str_PRINT_GR_HEAD_TOT_PDV As String = "Ukupno PDV"
     Public str_PRINT_GR_HEAD_TOT_VPC As String = "Ukupno VPC"

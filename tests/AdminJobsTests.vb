@@ -169,6 +169,28 @@ Public Class AdminJobsTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Find(Of Control)(f, button), {EventArgs.Empty})
     End Sub
 
+    ''' <summary>A button of the window pressed, as an entry.</summary>
+    Private Shared Function Choose(button As String) As Action(Of Form)
+        Return Sub(f) Press(f, button)
+    End Function
+
+    ''' <summary>The run-time's save dialog (Mono's DialogForm): the file name box gets the path, then Save.</summary>
+    Private Shared Function SaveAs(file As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim all As New List(Of Control)
+                   Dim walk As Action(Of Control) = Nothing
+                   walk = Sub(c)
+                              For Each x As Control In c.Controls
+                                  all.Add(x)
+                                  walk(x)
+                              Next
+                          End Sub
+                   walk(f)
+                   all.OfType(Of ComboBox).First(Function(c) c.Text.Contains(".")).Text = file
+                   all.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
     ''' <summary>Makes the grid row whose column holds value the active row.</summary>
     Private Shared Sub PickRow(f As Control, column As String, value As Object, Optional grid As String = "UltraGrid_Main")
         Dim g = Find(Of UltraGrid)(f, grid)
@@ -200,13 +222,24 @@ Public Class AdminJobsTests
                       Run(Sub() Press(f, "UltraButton_Izmjena"), {"Voditelj smjene", "5555", ""})
                       PickRow(f, "adm_name", "Administrator")
                       Run(Sub() Press(f, "UltraButton_Brisi"), {"OK"})
+                      ' the name alone changed: the password entry left empty
+                      PickRow(f, "adm_name", "Voditelj smjene")
+                      Run(Sub() Press(f, "UltraButton_Izmjena"), {"Voditelj", "", ""})
                       Key(f, Keys.Escape)
                   End Sub, Action(Of Form)))
         Assert.Equal({"Administrator", "Vlasnik"}, names)
         Dim admins = var_DatabaseObject.DBase_Servis_Get_ADMINISTRATORS()
-        Assert.Equal({"Voditelj smjene"}, admins.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("adm_name"))).ToArray())
+        Assert.Equal({"Voditelj"}, admins.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("adm_name"))).ToArray())
         Assert.Equal("5555", CStr(admins.Rows(0)("adm_password")))
         Assert.Equal("", ErrorLog().Substring(logBefore))
+        ' the last administrator stays: the program's message, without the trace the log keeps
+        ClickButton("btn_ser_administrators", CType(Sub(f)
+                                                        PickRow(f, "adm_name", "Voditelj")
+                                                        Run(Sub() Press(f, "UltraButton_Brisi"), {"OK", "OK"})
+                                                        Key(f, Keys.Escape)
+                                                    End Sub, Action(Of Form)))
+        Assert.EndsWith("zadnji administrator se ne može obrisati.", Messages.Last)
+        Assert.Single(var_DatabaseObject.DBase_Servis_Get_ADMINISTRATORS().Rows)
     End Sub
 
 
@@ -330,25 +363,48 @@ Public Class AdminJobsTests
             s.mod_startup_Init_INSERT_START_LOG()
         End Using
         Dim starts As String() = Nothing
+        Dim pos = app_directory & "/" & str_CONFIG_FILE_NAME_Print.Replace("\", "/")
+        Dim posBefore = If(File.Exists(pos), New FileInfo(pos).Length, 0L)
         ClickButton("btn_ser_pokretanje_programa", New Date() {Today, Today}, CType(Sub(f)
                                                                                     starts = Column(f, "sp_start")
+                                                                                    ' F7, on the receipt printer
+                                                                                    Run(Sub() Key(f, Keys.F7), {Choose("btn_print_pos")})
                                                                                     Key(f, Keys.Escape)
                                                                                 End Sub, Action(Of Form)))
         Assert.NotEmpty(starts)
         Assert.True(Math.Abs((CDate(starts.Last) - Now).TotalMinutes) < 30)
+        ' the printout names its order, and each heading stands whole in its column
+        Dim printed = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(pos).Skip(CInt(posBefore)).ToArray())
+        Assert.Contains(str_REDOSLIJED & " " & str_SortBy_VRIJEME, printed)
+        Assert.Matches(str_PRINT_GR_HEAD_NADNEVAK & " +" & str_PRINT_GR_HEAD_START_DATE & " +" & str_PRINT_GR_HEAD_START_TIME, printed)
 
         ' the super administrator has switched the activity log on; an administrator deletes an article
         varConfig_SUPER_ADMIN.SupAdm_AKTIVNOST_DJELATNIKA_PRACENJE = True
         pub_act_Admin_ID = 1 : pub_act_Admin_Name = "Administrator"
         mod_activity_INSERT_ACTIVITY(str_ActLog_BRISANJE_ARTIKLA, "Kava")
         Dim actions As String() = Nothing
+        ' the list saved as PDF and Excel, and mailed through the SMTP stand-in to the one recipient
+        Dim saved = Path.Combine(Path.GetTempPath(), "sv10_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(saved)
+        StartStandIn("SmtpServer")
+        varConfig_EMAIL_SENDER_SETTINS.Email_Settings_Index_Enum = Enum_EMAIL_Senders_Settigns.PRILAGODENI
+        varConfig_EMAIL_SENDER_PRILAGODENI = New cls_settings_email_senders_prilagodeni With {.Email_Address = "blagajna@firma.example", .SMTP_Server = "127.0.0.1", .Port = 2525}
+        varConfig_EMAIL_RECIPIENTS.Emails_DTable.Rows.Add("vlasnik@firma.example", 1)
+        Messages.Clear()
         ClickButton("btn_ser_log", New Date() {Today, Today}, CType(Sub(f)
                                                                    actions = Column(f, "ac_action")
+                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_print_pdf"), SaveAs(Path.Combine(saved, "log.pdf")), "OK"})
+                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_print_excel"), SaveAs(Path.Combine(saved, "log.xls")), "OK"})
+                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_email"), "OK"})
                                                                    Run(Sub() Press(f, "UltraButton_BrisiPeriod"), {"OK"})
                                                                    Assert.Empty(Column(f, "ac_action"))
                                                                    Key(f, Keys.Escape)
                                                                End Sub, Action(Of Form)))
         Assert.Contains(str_ActLog_BRISANJE_ARTIKLA, actions)
+        Assert.Equal({str_PDF_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.pdf") & ".", str_Excel_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.xls") & ".",
+                      "E-mail je poslan na adresu vlasnik@firma.example."}, Messages.Take(3))
+        Assert.Contains(str_ActLog_BRISANJE_ARTIKLA, File.ReadAllText(Path.Combine(saved, "log.xls")))
+        Directory.Delete(saved, True)
         Assert.Equal("", ErrorLog().Substring(logBefore))
     End Sub
 
