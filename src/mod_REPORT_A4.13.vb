@@ -18,7 +18,7 @@ Partial Module mod_REPORT_A4
             If tobj_Izvj_MatProdArtikliObj.enum_PeriodType = Enum_Period_Type.DNEVNO Then
                 myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliObj.SelDate.ToString("yyyyMMdd")
             ElseIf tobj_Izvj_MatProdArtikliObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
-                myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliObj.SelDate.ToString("yyyyMMdd")
+                myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliObj.SelDate_End.ToString("yyyyMMdd")
             End If
 
             myReport.ReportEmbeddedResource = ReportPath_ProjectName & "Rep_izvj_mat_ProdaniArtikli.rdlc"

@@ -39,7 +39,7 @@ Partial Module mod_REPORT_A4
                 myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoGrupama_" & tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate.ToString("yyyyMMdd")
             Else
                 If tobj_Izvj_MatProdArtikliPoGrupamaObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
-                    myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoGrupama_" & tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate.ToString("yyyyMMdd")
+                    myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoGrupama_" & tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate_End.ToString("yyyyMMdd")
                 End If
             End If
 
@@ -225,7 +225,7 @@ Partial Module mod_REPORT_A4
                 myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoPDVGrupama_" & tobj_Izvj_MatProdArtikliPoPoreznimGrupamaObj.SelDate.ToString("yyyyMMdd")
             Else
                 If tobj_Izvj_MatProdArtikliPoPoreznimGrupamaObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
-                    myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoPDVGrupama_" & tobj_Izvj_MatProdArtikliPoPoreznimGrupamaObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliPoPoreznimGrupamaObj.SelDate.ToString("yyyyMMdd")
+                    myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoPDVGrupama_" & tobj_Izvj_MatProdArtikliPoPoreznimGrupamaObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliPoPoreznimGrupamaObj.SelDate_End.ToString("yyyyMMdd")
                 End If
             End If
 

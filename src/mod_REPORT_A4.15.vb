@@ -23,7 +23,7 @@ Partial Module mod_REPORT_A4
             ElseIf tobj_Izvj_MatProdArtikliPoGrupiObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
                 ' If the period type is neither DNEVNO nor PERIOD, DisplayName keeps whatever
                 ' value it had before.
-                myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliPoGrupiObj.GrupaArtikala_Naziv & "_" & tobj_Izvj_MatProdArtikliPoGrupiObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliPoGrupiObj.SelDate.ToString("yyyyMMdd")
+                myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliPoGrupiObj.GrupaArtikala_Naziv & "_" & tobj_Izvj_MatProdArtikliPoGrupiObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliPoGrupiObj.SelDate_End.ToString("yyyyMMdd")
             End If
 
 

@@ -174,6 +174,7 @@ Public Class ReportJobsTests
         Public ReadOnly Forms As New List(Of String)
         Public ReadOnly Pdfs As New List(Of String)
         Public ReadOnly Reports As New List(Of String)
+        Public ReadOnly Names As New List(Of String)
         Public ReadOnly Messages As New List(Of String)
         Public ReadOnly Printed As New List(Of String)
         Public Errors As String = ""
@@ -319,6 +320,7 @@ Public Class ReportJobsTests
                     Case TypeOf f Is frm_Pub_PRINT_A4
                         Dim rv = DirectCast(Member(f, "ReportViewer_Main"), ReportViewer)
                         res.Reports.Add(rv.LocalReport.ReportEmbeddedResource)
+                        res.Names.Add(rv.LocalReport.DisplayName)
                         res.Pdfs.Add(PdfText(rv.LocalReport.Render("PDF")))
                         If print Then
                             ' the preview's print key: the print dialog (answered below), then the pages to the printer
@@ -488,6 +490,8 @@ Public Class ReportJobsTests
     Public Sub RP15_29_Sales_reports(key As String, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf)
         If key = "tool_izv_mat_dnev_ProdaniArtikli" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(18.5))
+        ' a period's report (the PDF's default name) is named after the period's last day
+        If key.Contains("_period_") Then Assert.All(r.Names, Sub(n) Assert.EndsWith(Day2.ToString("yyyyMMdd"), n))
     End Sub
 
     ' RP-20: the daily sold-articles report of each day of the period goes to the receipt printer by itself.
