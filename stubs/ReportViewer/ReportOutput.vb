@@ -48,12 +48,6 @@ Namespace Microsoft.Reporting.WinForms
             End SyncLock
         End Sub
 
-        Friend Function LineX(ByVal d As DrawText, ByVal i As Integer) As Single
-            If d.Align = 0 Then Return d.X + 2
-            Dim free As Single = d.W - 4 - ReportEngine.TextWidth(d.Lines(i), d.Size, d.Bold)
-            Return d.X + 2 + If(d.Align = 1, free / 2, free)
-        End Function
-
         Public Sub WritePage(ByVal page As RenderedPage, ByVal dpi As Integer, ByVal fmt As String, ByVal st As Stream)
             Dim f As ImageFormat
             Select Case fmt
@@ -124,7 +118,9 @@ Namespace Microsoft.Reporting.WinForms
                             g.Save()
                             g.IntersectClip(New XRect(d.X, d.Y, d.W, d.H))
                             For i As Integer = 0 To d.Lines.Count - 1
-                                g.DrawString(d.Lines(i), font, XBrushes.Black, ReportImage.LineX(d, i), d.Y + 2 + i * ReportEngine.LineHeight(d.Size) + d.Size, XStringFormats.Default)
+                                ' aligned text is measured with the PDF's own font (its width there differs from the layout's measure)
+                                Dim free As Single = CSng(d.W - 4 - g.MeasureString(d.Lines(i), font).Width)
+                                g.DrawString(d.Lines(i), font, XBrushes.Black, d.X + 2 + If(d.Align = 0, 0, If(d.Align = 1, free / 2, free)), d.Y + 2 + i * ReportEngine.LineHeight(d.Size) + d.Size, XStringFormats.Default)
                             Next
                             g.Restore()
                         Next
