@@ -86,6 +86,16 @@ Public Class frm_Izvj_Rest_PRODAJA_TOP_LISTA_ARTIKALA
             Else
                 lbl_period.Text = str_ZA_PERIOD & " " & inObj.SelDate_Start.ToString("dd.MM.yyyy") & " - " & inObj.SelDate_End.ToString("dd.MM.yyyy")
             End If
+            ' jedan redak po artiklu: kolicine i iznosi njegovih redaka (po cijeni i PDV grupi) zbrojeni, cijena zadnjeg
+            Dim dt As DataTable = inObj.ArticlesDataTable_FULL.Clone
+            For Each grp In inObj.ArticlesDataTable_FULL.AsEnumerable.GroupBy(Function(r) r("ar_id_pk"))
+                dt.ImportRow(grp.Last)
+                For Each col As String In New String() {"Kolicina", "POV_NAK", "PDV", "TOTAL"}
+                    dt.Rows(dt.Rows.Count - 1)(col) = grp.Sum(Function(r) mod_convert_data_DB_To_APP_Get_DOUBLE(r(col)))
+                Next
+            Next
+            inObj.ArticlesDataTable_FULL = dt
+            inObj.ArticlesDView_FULL = dt.DefaultView
             UltraGrid_Main.DataSource = inObj.ArticlesDView_FULL
             inObj.SortBy_Index = 1
             Call Apply_SortByCurrentIndex()

@@ -21,10 +21,10 @@ Public Class ReportFormsTests
     End Function
 
     Private Shared Function SoldArticles(ByVal period As Enum_Period_Type) As cls_izvj_Mat_PRODANI_ARTIKLI_Osnovno
-        Dim art = Table("ar_sifra", "ar_naziv", "ga_name", "rs_cijena:d", "Kolicina:d", "POV_NAK:d", "Total:d")
-        art.Rows.Add("1", "Kava", "Topli", 1.5, 10.0, 0.0, 15.0)
-        art.Rows.Add("2", "Sok", "Hladni", 2.0, 30.0, 1.5, 60.0)
-        art.Rows.Add("3", "Voda", "Hladni", 1.0, 20.0, 1.0, 20.0)
+        Dim art = Table("ar_id_pk:i", "ar_sifra", "ar_naziv", "ga_name", "rs_cijena:d", "Kolicina:d", "POV_NAK:d", "PDV:d", "Total:d")
+        art.Rows.Add(1, "1", "Kava", "Topli", 1.5, 10.0, 0.0, 3.0, 15.0)
+        art.Rows.Add(2, "2", "Sok", "Hladni", 2.0, 30.0, 1.5, 11.7, 60.0)
+        art.Rows.Add(3, "3", "Voda", "Hladni", 1.0, 20.0, 1.0, 3.8, 20.0)
         Dim rek = Table("gpdv_name", "TOTAL:d", "PDV:d", "POV_NAK:d", "OSNOVICA:d")
         rek.Rows.Add("PDV 25%", 95.0, 18.5, 2.5, 74.0)
         Dim obj As New cls_izvj_Mat_PRODANI_ARTIKLI_Osnovno(art, rek, New Date(2024, 3, 1), New Date(2024, 3, 31))

@@ -469,7 +469,7 @@ Public Class ReportJobsTests
         If report.EndsWith("Zbirno") Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO_U_KASI_PROMET_NAPOJNICE, N(8.5))
     End Sub
 
-    ' RP-15 … RP-29: sold articles in all cuts, daily books, by hour, article by day, top list, months, discounts.
+    ' RP-15 … RP-29: sold articles in all cuts, daily books, by hour, article by day, months, discounts.
     <Theory>
     <InlineData("tool_izv_mat_dnev_ProdaniArtikli", "Rep_izvj_mat_ProdaniArtikli", "Kava;Sendvic;Servis;#4.5;#18.5", "Kava;Servis")>
     <InlineData("tool_izv_mat_period_ProdaniArtikli_Filtrirani", "Rep_izvj_mat_PosebnoIzvjesce", "Ana;Kava;Sendvic", "Kava")>
@@ -482,12 +482,26 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_dnevniPrometPoDanima_PoPlacanjimaPorezima", "Rep_izvj_DnevniPrometPoDanima_PoPlacanjimaPorezima", "#24.5", "")>
     <InlineData("tool_izv_prodaja_po_satima", "Rep_izvj_ProdajaPoSatima", "09 - 10 h;14 - 15 h;#8.5;#10;#6", "")>
     <InlineData("tool_izv_prodaja_artikla_po_danima", "Rep_izvj_ProdajaArtiklaPoDanima", "#4;#6", "")>
-    <InlineData("tool_izv_top_artikli", "Rep_izvj_Pos_TopListaArtikala", "Kava;Servis", "Kava")>
     <InlineData("tool_izv_PrometPoMjesecima", "Rep_izvj_PrometiPoMjesecima", "#24.5;#4.52", "")>
     <InlineData("tool_izv_popust_financijsko", "Rep_izvj_popusti", "#0.5;#24.5", "")>
     Public Sub RP15_29_Sales_reports(key As String, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf)
         If key = "tool_izv_mat_dnev_ProdaniArtikli" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(18.5))
+    End Sub
+
+    ' RP-27: the top list up to today: Sendvic sold at 4.50 (less 10 %) and at 7.00 stands once, 2 for 11.50, between
+    ' Kava (5) and Servis (1), on screen and on A4.
+    <Fact>
+    Public Sub RP27_Top_list_sums_each_article()
+        Dim r = Run("tool_izv_top_artikli", periodEnd:=Today)
+        Assert.Equal("", r.Errors & String.Join(vbLf, r.Messages))
+        Assert.Contains("BluePOSM.Rep_izvj_Pos_TopListaArtikala.rdlc", r.Reports)
+        For Each t In {r.Form, r.Pdf}
+            Dim rows = t.Split(ChrW(10)).Where(Function(l) {"Kava", "Sendvic", "Servis"}.Any(Function(a) l.Contains(a))).ToArray()
+            Assert.Equal({"Kava", "Sendvic", "Servis"}, rows.Select(Function(l) {"Kava", "Sendvic", "Servis"}.First(Function(a) l.Contains(a))))
+            AssertOnOneLine(rows(1), "Sendvic", N(2))
+            AssertOnOneLine(rows(1), "Sendvic", N(11.5))
+        Next
     End Sub
 
     ' RP-20: the daily sold-articles report of each day of the period goes to the receipt printer by itself.
