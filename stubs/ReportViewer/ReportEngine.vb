@@ -1,6 +1,7 @@
 ' Stands in for Microsoft ReportViewer (Microsoft.Reporting.WinForms): reading of a report definition (RDL 2008/2010
 ' XML) and a plain page layout. Text boxes of the body stack in rows by their Top (a row grows with its text), each
-' Tablix prints its static rows once and its details row once per data row, and pages break between rows.
+' Tablix prints its static rows once and its details row once per data row (in a row group on an expression: for each
+' of its values in data order, the group's static rows once, then its details rows), and pages break between rows.
 ' Expressions understood: plain text, "literal", Parameters!X.Value and Fields!X.Value joined with &. An Image shows the
 ' picture a parameter carries as Base64 (Source Database, =System.Convert.FromBase64String(Parameters!X.Value)), fitted
 ' to its box; an item of the page header is drawn at the top of every page.
@@ -33,6 +34,7 @@ Namespace Microsoft.Reporting.WinForms
     Friend Class RowDef
         Public Height As Single
         Public IsDetail As Boolean
+        Public GroupExpr As String ' the row group (GroupExpression) the row belongs to, Nothing outside one
         Public Cells As New List(Of TextDef)
     End Class
 
@@ -109,10 +111,11 @@ Namespace Microsoft.Reporting.WinForms
                             item.Columns.Add(Size(Val(c, "Width"), 72))
                         Next
                         Dim detail As New List(Of Boolean)
-                        CollectRowMembers(El(El(it, "TablixRowHierarchy"), "TablixMembers"), False, detail)
+                        Dim groups As New List(Of String)
+                        CollectRowMembers(El(El(it, "TablixRowHierarchy"), "TablixMembers"), False, Nothing, detail, groups)
                         Dim i As Integer = 0
                         For Each r As XElement In Els(El(body, "TablixRows"), "TablixRow")
-                            Dim row As New RowDef With {.Height = Size(Val(r, "Height"), 14), .IsDetail = i < detail.Count AndAlso detail(i)}
+                            Dim row As New RowDef With {.Height = Size(Val(r, "Height"), 14), .IsDetail = i < detail.Count AndAlso detail(i), .GroupExpr = If(i < groups.Count, groups(i), Nothing)}
                             For Each c As XElement In Els(El(r, "TablixCells"), "TablixCell")
                                 row.Cells.Add(ReadText(El(El(c, "CellContents"), "Textbox")))
                             Next
@@ -138,11 +141,18 @@ Namespace Microsoft.Reporting.WinForms
             Return d
         End Function
 
-        Private Shared Sub CollectRowMembers(ByVal members As XElement, ByVal inGroup As Boolean, ByVal detail As List(Of Boolean))
+        Private Shared Sub CollectRowMembers(ByVal members As XElement, ByVal inGroup As Boolean, ByVal groupExpr As String, ByVal detail As List(Of Boolean), ByVal groups As List(Of String))
             For Each m As XElement In Els(members, "TablixMember")
-                Dim grp As Boolean = inGroup OrElse El(m, "Group") IsNot Nothing
+                ' a group with a GroupExpression is a row group (its rows print per group value); one without is the details
+                Dim own As String = Val(El(El(m, "Group"), "GroupExpressions"), "GroupExpression")
+                Dim grp As Boolean = inGroup OrElse (El(m, "Group") IsNot Nothing AndAlso own Is Nothing)
+                Dim expr As String = If(own, groupExpr)
                 Dim inner As XElement = El(m, "TablixMembers")
-                If inner Is Nothing Then detail.Add(grp) Else CollectRowMembers(inner, grp, detail)
+                If inner Is Nothing Then
+                    detail.Add(grp) : groups.Add(expr)
+                Else
+                    CollectRowMembers(inner, grp, expr, detail, groups)
+                End If
             Next
         End Sub
 
@@ -409,9 +419,23 @@ Namespace Microsoft.Reporting.WinForms
                 Dim header As New List(Of Block)
                 Dim seenDetail As Boolean = False
                 Dim firstTableBlock As Boolean = True
+                ' each row with the data rows it prints for; the rows of a row group print for each group value in data
+                ' order: its static rows with the group's first data row, its details with all of the group's data rows
+                Dim passes As New List(Of Tuple(Of RowDef, List(Of Func(Of String, Object))))
+                Dim grouped As List(Of RowDef) = first.Rows.Where(Function(x) x.GroupExpr IsNot Nothing).ToList()
                 For Each rd As RowDef In first.Rows
-                    Dim instances As List(Of Func(Of String, Object)) = If(rd.IsDetail, rows, New List(Of Func(Of String, Object)) From {If(rows.Count > 0, rows(0), Nothing)})
-                    For Each r As Func(Of String, Object) In instances
+                    If rd.GroupExpr Is Nothing Then
+                        passes.Add(Tuple.Create(rd, If(rd.IsDetail, rows, New List(Of Func(Of String, Object)) From {If(rows.Count > 0, rows(0), Nothing)})))
+                    ElseIf rd Is grouped(0) Then
+                        For Each g As IGrouping(Of String, Func(Of String, Object)) In rows.GroupBy(Function(r) Evaluate(New TextDef With {.Expr = rd.GroupExpr}, params, fields, r))
+                            passes.AddRange(grouped.Select(Function(gr) Tuple.Create(gr, If(gr.IsDetail, g.ToList(), New List(Of Func(Of String, Object)) From {g.First()}))))
+                        Next
+                    End If
+                Next
+                For Each p As Tuple(Of RowDef, List(Of Func(Of String, Object))) In passes
+                    Dim rd As RowDef = p.Item1
+                    Dim inData As Boolean = rd.IsDetail OrElse rd.GroupExpr IsNot Nothing
+                    For Each r As Func(Of String, Object) In p.Item2
                         Dim b As New Block With {.SpaceBefore = If(firstTableBlock, space, 0)}
                         firstTableBlock = False
                         Dim x As Single = first.Left
@@ -425,11 +449,11 @@ Namespace Microsoft.Reporting.WinForms
                         For Each d As DrawText In b.Items
                             d.H = b.Height
                         Next
-                        If rd.IsDetail Then b.RepeatHeader = header
+                        If inData Then b.RepeatHeader = header
                         blocks.Add(b)
-                        If Not rd.IsDetail AndAlso Not seenDetail Then header.Add(b)
+                        If Not inData AndAlso Not seenDetail Then header.Add(b)
                     Next
-                    If rd.IsDetail Then seenDetail = True
+                    If inData Then seenDetail = True
                 Next
             End While
 
