@@ -488,6 +488,11 @@ Public Class ReportJobsTests
     Public Sub RP15_29_Sales_reports(key As String, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf)
         If key = "tool_izv_mat_dnev_ProdaniArtikli" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(18.5))
+        If key.StartsWith("tool_izv_dnevniPrometPoDanima_Po") Then
+            ' RP-22 … RP-24: day 1 (cash at 25 % and 13 %, card at 25 %) prints its own figures once, its tax or payment lines theirs
+            Assert.Single(r.Pdf.Split(ChrW(10)), Function(l) l.Contains(N(18.5)))
+            If key.EndsWith("PoPorezima") Then AssertOnOneLine(r.Pdf, "PDV 25%", N(14)) Else AssertOnOneLine(r.Pdf, "Gotovin", N(8.5))
+        End If
     End Sub
 
     ' RP-20: the daily sold-articles report of each day of the period goes to the receipt printer by itself.
