@@ -491,6 +491,11 @@ Public Class ReportJobsTests
         If key = "tool_izv_mat_dnev_ProdaniArtikli" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(18.5))
         ' a period's report (the PDF's default name) is named after the period's last day
         If key.Contains("_period_") Then Assert.All(r.Names, Sub(n) Assert.EndsWith(Day2.ToString("yyyyMMdd"), n))
+        If key.StartsWith("tool_izv_dnevniPrometPoDanima_Po") Then
+            ' RP-22 … RP-24: day 1 (cash at 25 % and 13 %, card at 25 %) prints its own figures once, its tax or payment lines theirs
+            Assert.Single(r.Pdf.Split(ChrW(10)), Function(l) l.Contains(N(18.5)))
+            If key.EndsWith("PoPorezima") Then AssertOnOneLine(r.Pdf, "PDV 25%", N(14)) Else AssertOnOneLine(r.Pdf, "Gotovin", N(8.5))
+        End If
     End Sub
 
     ' RP-27: the top list up to today: Sendvic sold at 4.50 (less 10 %) and at 7.00 stands once, 2 for 11.50, between
