@@ -41,6 +41,8 @@ Partial Class frm_Service_Info_DNEVNI_POLOG_List
         Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance23 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Me.lbl_main = New System.Windows.Forms.Label()
         Me.lbl_description = New System.Windows.Forms.Label()
         Me.PanelMain = New System.Windows.Forms.Panel()
@@ -54,6 +56,7 @@ Partial Class frm_Service_Info_DNEVNI_POLOG_List
         Me.UltraButton_Unos = New Infragistics.Win.Misc.UltraButton()
         Me.UltraButton_Izmjena = New Infragistics.Win.Misc.UltraButton()
         Me.UltraButton_Brisi = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Ispis = New Infragistics.Win.Misc.UltraButton()
         Me.UltraButton_Cancel = New Infragistics.Win.Misc.UltraButton()
         Me.PanelMain.SuspendLayout()
         CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -282,6 +285,24 @@ Partial Class frm_Service_Info_DNEVNI_POLOG_List
         Me.UltraButton_Brisi.Text = "x Brisanje"
         Me.UltraButton_Brisi.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
         '
+        'UltraButton_Ispis
+        '
+        Me.UltraButton_Ispis.AcceptsFocus = False
+        Me.UltraButton_Ispis.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Appearance22.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance22.FontData.BoldAsString = "True"
+        Me.UltraButton_Ispis.Appearance = Appearance22
+        Me.UltraButton_Ispis.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Ispis.Location = New System.Drawing.Point(478, 623)
+        Me.UltraButton_Ispis.Name = "UltraButton_Ispis"
+        Appearance23.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Ispis.PressedAppearance = Appearance23
+        Me.UltraButton_Ispis.ShowOutline = False
+        Me.UltraButton_Ispis.Size = New System.Drawing.Size(150, 72)
+        Me.UltraButton_Ispis.TabIndex = 0
+        Me.UltraButton_Ispis.Text = "x Ispis"
+        Me.UltraButton_Ispis.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
         'UltraButton_Cancel
         '
         Me.UltraButton_Cancel.AcceptsFocus = False
@@ -307,6 +328,7 @@ Partial Class frm_Service_Info_DNEVNI_POLOG_List
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(974, 705)
         Me.Controls.Add(Me.UltraButton_Cancel)
+        Me.Controls.Add(Me.UltraButton_Ispis)
         Me.Controls.Add(Me.UltraButton_Brisi)
         Me.Controls.Add(Me.UltraButton_Izmjena)
         Me.Controls.Add(Me.UltraButton_Unos)
@@ -344,5 +366,6 @@ Partial Class frm_Service_Info_DNEVNI_POLOG_List
     Friend WithEvents UltraButton_Unos As Infragistics.Win.Misc.UltraButton
     Friend WithEvents UltraButton_Izmjena As Infragistics.Win.Misc.UltraButton
     Friend WithEvents UltraButton_Brisi As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Ispis As Infragistics.Win.Misc.UltraButton
     Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
 End Class

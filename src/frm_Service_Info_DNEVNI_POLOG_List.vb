@@ -1,5 +1,5 @@
 ''' <summary>
-''' Dnevni polog blagajne: lista iz Servis_Get_DNEVNI_POLOG_LIST_ALL, unos, izmjena iznosa i brisanje.
+''' Dnevni polog blagajne: lista iz Servis_Get_DNEVNI_POLOG_LIST_ALL, unos, izmjena iznosa, ispis na POS pisac i brisanje.
 ''' </summary>
 Public Class frm_Service_Info_DNEVNI_POLOG_List
 
@@ -24,6 +24,8 @@ Public Class frm_Service_Info_DNEVNI_POLOG_List
                     StartOption_UNOS()
                 Case Keys.F6
                     StartOption_IZMJENA()
+                Case Keys.F7
+                    StartOption_ISPIS()
                 Case Keys.F8
                     StartOption_BRISANJE()
             End Select
@@ -37,11 +39,12 @@ Public Class frm_Service_Info_DNEVNI_POLOG_List
             Me.Text = "DNEVNI POLOG"
             lbl_main.Text = "DNEVNI POLOG"
             lbl_description.Text = "Iznos gotovine u blagajni na početku radnog dana."
-            lbl_F_options_1.Text = "F5 - unos     F6 - izmjena iznosa     F8 - brisanje"
+            lbl_F_options_1.Text = "F5 - unos     F6 - izmjena iznosa     F7 - ispis     F8 - brisanje"
             lbl_F_options_2.Text = "ESC - izlaz"
             UltraButton_Unos.Text = mod_LANGUAGE.str_Btn_UNOS
             UltraButton_Izmjena.Text = mod_LANGUAGE.str_Btn_IZMJENA
             UltraButton_Brisi.Text = mod_LANGUAGE.str_Btn_BRISI
+            UltraButton_Ispis.Text = mod_LANGUAGE.str_Btn_ISPIS
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("71202002" & vbCrLf & ex.ToString)
         End Try
@@ -58,6 +61,7 @@ Public Class frm_Service_Info_DNEVNI_POLOG_List
             mod_GUI_MAIN.SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Unos)
             mod_GUI_MAIN.SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Izmjena)
             mod_GUI_MAIN.SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Brisi)
+            mod_GUI_MAIN.SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Ispis)
             mod_GUI_MAIN.SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Cancel)
             mod_GUI_MAIN.SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_page_up)
             mod_GUI_MAIN.SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_up)
@@ -69,6 +73,7 @@ Public Class frm_Service_Info_DNEVNI_POLOG_List
             UltraButton_Unos.Visible = IsTouch
             UltraButton_Izmjena.Visible = IsTouch
             UltraButton_Brisi.Visible = IsTouch
+            UltraButton_Ispis.Visible = IsTouch
             UltraButton_Cancel.Visible = IsTouch
             UltraButton_page_up.Visible = IsTouch
             UltraButton_up.Visible = IsTouch
@@ -90,13 +95,14 @@ Public Class frm_Service_Info_DNEVNI_POLOG_List
         End Try
     End Sub
 
-    Private Sub UltraButtons_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_Cancel.Click, UltraButton_Unos.Click, UltraButton_Izmjena.Click, UltraButton_Brisi.Click
+    Private Sub UltraButtons_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_Cancel.Click, UltraButton_Unos.Click, UltraButton_Izmjena.Click, UltraButton_Brisi.Click, UltraButton_Ispis.Click
         Try
             Select Case CType(sender, Infragistics.Win.Misc.UltraButton).Name
                 Case "UltraButton_Cancel" : Me.DialogResult = Windows.Forms.DialogResult.Cancel
                 Case "UltraButton_Unos" : StartOption_UNOS()
                 Case "UltraButton_Izmjena" : StartOption_IZMJENA()
                 Case "UltraButton_Brisi" : StartOption_BRISANJE()
+                Case "UltraButton_Ispis" : StartOption_ISPIS()
             End Select
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("71202005" & vbCrLf & ex.ToString)
@@ -186,6 +192,23 @@ Public Class frm_Service_Info_DNEVNI_POLOG_List
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("71202022" & vbCrLf & ex.ToString)
             Dim frmMsg As New frm_Pub_MESSAGEBOX(mod_public_Get_DBase_ErrorMessage(ex.ToString), Enum_MessageBox.MSG_ERROR)
             frmMsg.ShowDialog()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Odabrani polog (nadnevak i iznos) na POS pisac.
+    ''' </summary>
+    Public Sub StartOption_ISPIS()
+        Try
+            If UltraGrid_Main.ActiveRow Is Nothing Then Exit Sub
+            Dim CurObj As New cls_ser_DNEVNI_POLOG_Item
+            CurObj.Nadnevak = mod_convert_data_DB_To_APP_Get_DATE(UltraGrid_Main.ActiveRow.Cells("dp_vrijeme").Value)
+            CurObj.Iznos = mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.ActiveRow.Cells("dp_iznos").Value)
+            Dim objFrmPrint_Pos As New frm_Pub_PRINT_POS(mod_CONFIGURATION.varConfig_PRINTER_POS, CurObj.Iznos)
+            objFrmPrint_Pos.SetPrintObjectAndIndex(CurObj, Enum_PrintIndex.PRINT_MANAG_POLOG)
+            objFrmPrint_Pos.ShowDialog()
+        Catch ex As Exception
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("71202024" & vbCrLf & ex.ToString)
         End Try
     End Sub
 

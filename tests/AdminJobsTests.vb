@@ -306,12 +306,17 @@ Public Class AdminJobsTests
         Assert.True(Main.Timer_AutoPolog.Enabled)
         Dim today = mod_public_Get_NadnevakRada_From_DateTime(Now).Date
         Dim shown As String() = Nothing
+        Dim pos = app_directory & "/" & str_CONFIG_FILE_NAME_Print.Replace("\", "/")
+        Dim posBefore = If(File.Exists(pos), New FileInfo(pos).Length, 0L)
         ClickButton("btn_ser_dnevni_polog", CType(Sub(f)
                                                       shown = Column(f, "dp_iznos")
                                                       ' a float for another day, then changed and removed again
                                                       Run(Sub() Press(f, "UltraButton_Unos"), {today.AddDays(-1), "80,50"})
                                                       PickRow(f, "dp_iznos", 80.5)
                                                       Run(Sub() Press(f, "UltraButton_Izmjena"), {"90"})
+                                                      ' its slip on the receipt printer (F7)
+                                                      PickRow(f, "dp_iznos", 90)
+                                                      Run(Sub() Key(f, Keys.F7), {})
                                                       PickRow(f, "dp_iznos", 150)
                                                       Run(Sub() Press(f, "UltraButton_Brisi"), {"OK"})
                                                       Key(f, Keys.Escape)
@@ -320,6 +325,8 @@ Public Class AdminJobsTests
         Dim list = var_DatabaseObject.DBase_Servis_Get_DNEVNI_POLOG_LIST()
         Assert.Equal({90.0}, list.BlagajnaList_DTable.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("dp_iznos"))).ToArray())
         Assert.Equal(today.AddDays(-1), CDate(list.BlagajnaList_DTable.Rows(0)("dp_vrijeme")).Date)
+        Assert.Matches(str_PRINT_Caption_POLOG_GOTOVINE & "\s+" & str_PRINT_NADNEVAK & "\s+" & today.AddDays(-1).ToString("dd.MM.yyyy") & "\s+" & str_PRINT_IZNOS & "\s+90.00",
+                       System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(pos).Skip(CInt(posBefore)).ToArray()))
         Assert.Equal("", ErrorLog().Substring(logBefore))
     End Sub
 
