@@ -37,13 +37,13 @@ Public Class cls_rest_EXCEL_EXPORT
         File.WriteAllText(FullFileName, sb.ToString(), New UTF8Encoding(False))
     End Sub
 
-    ''' <summary>Brojevi idu kao Number (invarijantni zapis), datumi kao tekst dd.MM.yyyy, ostalo kao tekst.</summary>
+    ''' <summary>Brojevi idu kao Number (invarijantni zapis), datumi kao tekst dd.MM.yyyy (s vremenom dd.MM.yyyy HH:mm:ss), ostalo kao tekst.</summary>
     Private Function Celija(ByVal v As Object) As String
         If v Is Nothing OrElse IsDBNull(v) Then Return "<Cell/>"
         If TypeOf v Is Double OrElse TypeOf v Is Decimal OrElse TypeOf v Is Integer OrElse TypeOf v Is Single OrElse TypeOf v Is Long OrElse TypeOf v Is Short Then
             Return "<Cell><Data ss:Type=""Number"">" & Convert.ToString(v, Globalization.CultureInfo.InvariantCulture) & "</Data></Cell>"
         End If
-        Dim tekst As String = If(TypeOf v Is Date, CDate(v).ToString("dd.MM.yyyy"), CStr(v))
+        Dim tekst As String = If(TypeOf v Is Date, CDate(v).ToString(If(CDate(v).TimeOfDay = TimeSpan.Zero, "dd.MM.yyyy", "dd.MM.yyyy HH:mm:ss")), CStr(v))
         Return "<Cell><Data ss:Type=""String"">" & SecurityElement.Escape(tekst) & "</Data></Cell>"
     End Function
 

@@ -410,7 +410,8 @@ Public Class AdminJobsTests
         Assert.Contains(str_ActLog_BRISANJE_ARTIKLA, actions)
         Assert.Equal({str_PDF_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.pdf") & ".", str_Excel_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.xls") & ".",
                       "E-mail je poslan na adresu vlasnik@firma.example."}, Messages.Take(3))
-        Assert.Contains(str_ActLog_BRISANJE_ARTIKLA, File.ReadAllText(Path.Combine(saved, "log.xls")))
+        ' the Excel file keeps each entry's time
+        Assert.Matches(">" & Today.ToString("dd.MM.yyyy") & " \d\d:\d\d:\d\d<.*" & str_ActLog_BRISANJE_ARTIKLA, File.ReadAllText(Path.Combine(saved, "log.xls")))
         Directory.Delete(saved, True)
         Assert.Equal("", ErrorLog().Substring(logBefore))
     End Sub
