@@ -125,7 +125,7 @@ Public Class frm_Service_Info_POKRETANJE_PROGRAMA
     End Sub
 
     ''' <summary>
-    ''' Ispis na POS ili A4 pisac (frm_Pub_PRINT_SELECT: 1 POS, 2 A4).
+    ''' Ispis na POS ili A4 pisac, PDF, Excel ili e-mail (frm_Pub_PRINT_SELECT: 1 POS, 2 A4, 3 PDF, 4 Excel, 5 e-mail).
     ''' </summary>
     Public Sub StartOption_ISPIS()
         Try
@@ -134,6 +134,7 @@ Public Class frm_Service_Info_POKRETANJE_PROGRAMA
             objSelect.ShowDialog()
             Me.Refresh()
             Application.DoEvents()
+            Dim _FileInfo As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " " & str_frmPrintA4_MAIN_STRING_MANAG_POKRETANJE_PROGRAMA & " " & var_CurrentObj.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & var_CurrentObj.Selected_Day_End.ToString("dd.MM.yyyy")
             Select Case objSelect.v_Selected_Index
                 Case 1
                     Dim objFrmPrint_Pos As New frm_Pub_PRINT_POS(mod_CONFIGURATION.varConfig_PRINTER_POS, 0)
@@ -143,9 +144,17 @@ Public Class frm_Service_Info_POKRETANJE_PROGRAMA
                     Dim objFrmPrint_A4 As New frm_Pub_PRINT_A4()
                     objFrmPrint_A4.StartPrint(var_CurrentObj, Enum_PrintIndex.PRINT_MANAG_POKRETANJE_PROGRAMA)
                     objFrmPrint_A4.ShowDialog()
+                Case 3
+                    mod_print_pdf_CREATE_PDF(Enum_PrintIndex.PRINT_MANAG_POKRETANJE_PROGRAMA, _FileInfo, var_CurrentObj)
+                Case 4
+                    mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_MANAG_POKRETANJE_PROGRAMA, _FileInfo, var_CurrentObj, UltraGrid_Main)
+                Case 5
+                    mod_print_email_EMAIL_SEND(Enum_PrintIndex.PRINT_MANAG_POKRETANJE_PROGRAMA, _FileInfo, var_CurrentObj)
             End Select
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("71205021" & vbCrLf & ex.ToString)
+            Dim frmMsg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            frmMsg.ShowDialog()
         End Try
     End Sub
 

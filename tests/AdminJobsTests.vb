@@ -191,6 +191,15 @@ Public Class AdminJobsTests
                End Sub
     End Function
 
+    ''' <summary>F7's PDF, Excel and e-mail choices: file.pdf and file.xls saved, the mail sent to the one recipient.</summary>
+    Private Shared Sub SaveAndMail(f As Control, file As String)
+        Messages.Clear()
+        Run(Sub() Key(f, Keys.F7), {Choose("btn_print_pdf"), SaveAs(file & ".pdf"), "OK"})
+        Run(Sub() Key(f, Keys.F7), {Choose("btn_print_excel"), SaveAs(file & ".xls"), "OK"})
+        Run(Sub() Key(f, Keys.F7), {Choose("btn_email"), "OK"})
+        Assert.Equal({str_PDF_MsgBox_FILE_CREATED & vbNewLine & file & ".pdf.", str_Excel_MsgBox_FILE_CREATED & vbNewLine & file & ".xls.", "E-mail je poslan na adresu vlasnik@firma.example."}, Messages)
+    End Sub
+
     ''' <summary>Makes the grid row whose column holds value the active row.</summary>
     Private Shared Sub PickRow(f As Control, column As String, value As Object, Optional grid As String = "UltraGrid_Main")
         Dim g = Find(Of UltraGrid)(f, grid)
@@ -372,10 +381,18 @@ Public Class AdminJobsTests
         Dim starts As String() = Nothing
         Dim pos = app_directory & "/" & str_CONFIG_FILE_NAME_Print.Replace("\", "/")
         Dim posBefore = If(File.Exists(pos), New FileInfo(pos).Length, 0L)
+        ' each list saved as PDF and Excel, and mailed through the SMTP stand-in to the one recipient
+        Dim saved = Path.Combine(Path.GetTempPath(), "sv10_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(saved)
+        StartStandIn("SmtpServer")
+        varConfig_EMAIL_SENDER_SETTINS.Email_Settings_Index_Enum = Enum_EMAIL_Senders_Settigns.PRILAGODENI
+        varConfig_EMAIL_SENDER_PRILAGODENI = New cls_settings_email_senders_prilagodeni With {.Email_Address = "blagajna@firma.example", .SMTP_Server = "127.0.0.1", .Port = 2525}
+        varConfig_EMAIL_RECIPIENTS.Emails_DTable.Rows.Add("vlasnik@firma.example", 1)
         ClickButton("btn_ser_pokretanje_programa", New Date() {Today, Today}, CType(Sub(f)
                                                                                     starts = Column(f, "sp_start")
                                                                                     ' F7, on the receipt printer
                                                                                     Run(Sub() Key(f, Keys.F7), {Choose("btn_print_pos")})
+                                                                                    SaveAndMail(f, Path.Combine(saved, "start"))
                                                                                     Key(f, Keys.Escape)
                                                                                 End Sub, Action(Of Form)))
         Assert.NotEmpty(starts)
@@ -390,28 +407,18 @@ Public Class AdminJobsTests
         pub_act_Admin_ID = 1 : pub_act_Admin_Name = "Administrator"
         mod_activity_INSERT_ACTIVITY(str_ActLog_BRISANJE_ARTIKLA, "Kava")
         Dim actions As String() = Nothing
-        ' the list saved as PDF and Excel, and mailed through the SMTP stand-in to the one recipient
-        Dim saved = Path.Combine(Path.GetTempPath(), "sv10_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(saved)
-        StartStandIn("SmtpServer")
-        varConfig_EMAIL_SENDER_SETTINS.Email_Settings_Index_Enum = Enum_EMAIL_Senders_Settigns.PRILAGODENI
-        varConfig_EMAIL_SENDER_PRILAGODENI = New cls_settings_email_senders_prilagodeni With {.Email_Address = "blagajna@firma.example", .SMTP_Server = "127.0.0.1", .Port = 2525}
-        varConfig_EMAIL_RECIPIENTS.Emails_DTable.Rows.Add("vlasnik@firma.example", 1)
-        Messages.Clear()
         ClickButton("btn_ser_log", New Date() {Today, Today}, CType(Sub(f)
                                                                    actions = Column(f, "ac_action")
-                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_print_pdf"), SaveAs(Path.Combine(saved, "log.pdf")), "OK"})
-                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_print_excel"), SaveAs(Path.Combine(saved, "log.xls")), "OK"})
-                                                                   Run(Sub() Key(f, Keys.F7), {Choose("btn_email"), "OK"})
+                                                                   SaveAndMail(f, Path.Combine(saved, "log"))
                                                                    Run(Sub() Press(f, "UltraButton_BrisiPeriod"), {"OK"})
                                                                    Assert.Empty(Column(f, "ac_action"))
                                                                    Key(f, Keys.Escape)
                                                                End Sub, Action(Of Form)))
         Assert.Contains(str_ActLog_BRISANJE_ARTIKLA, actions)
-        Assert.Equal({str_PDF_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.pdf") & ".", str_Excel_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(saved, "log.xls") & ".",
-                      "E-mail je poslan na adresu vlasnik@firma.example."}, Messages.Take(3))
-        ' the Excel file keeps each entry's time
-        Assert.Matches(">" & Today.ToString("dd.MM.yyyy") & " \d\d:\d\d:\d\d<.*" & str_ActLog_BRISANJE_ARTIKLA, File.ReadAllText(Path.Combine(saved, "log.xls")))
+        ' the Excel files keep each entry's time; the start log's day stays a date
+        Dim d = ">" & Today.ToString("dd.MM.yyyy")
+        Assert.Matches(d & "<.*" & d & " \d\d:\d\d:\d\d<", File.ReadAllText(Path.Combine(saved, "start.xls")))
+        Assert.Matches(d & " \d\d:\d\d:\d\d<.*" & str_ActLog_BRISANJE_ARTIKLA, File.ReadAllText(Path.Combine(saved, "log.xls")))
         Directory.Delete(saved, True)
         Assert.Equal("", ErrorLog().Substring(logBefore))
     End Sub
