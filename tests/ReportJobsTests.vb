@@ -529,7 +529,7 @@ Public Class ReportJobsTests
         Assert.DoesNotContain("P1-1", r.Form)
     End Sub
 
-    ' RP-35: one receipt opened from the day's list and its copy printed on A4.
+    ' RP-35: one receipt opened from the day's list and its copy printed on A4, on one page.
     <Fact>
     Public Sub RP35_Receipt_copy_from_the_list()
         Dim r = Run("btn_preg_dnevna_lista", act:=Sub(f, res)
@@ -551,6 +551,7 @@ Public Class ReportJobsTests
         Assert.Contains("Servis", r.Pdf)
         Assert.Contains("2-P1-1", r.Pdf)
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO_EUR, N(10))
+        Assert.Equal(1, r.Pdf.Count(Function(c) c = ChrW(12)))
     End Sub
 
     ' RP-10: the cashier's own daily turnover from the cashier's report menu: today's receipt of Ivo.

@@ -1,6 +1,7 @@
 ' Stands in for Microsoft ReportViewer (Microsoft.Reporting.WinForms): reading of a report definition (RDL 2008/2010
 ' XML) and a plain page layout. Text boxes of the body stack in rows by their Top (a row grows with its text), each
-' Tablix prints its static rows once and its details row once per data row, and pages break between rows.
+' Tablix prints its static rows once and its details row once per data row, and pages break between rows. A body
+' text box that CanShrink and shows no text takes no room.
 ' Expressions understood: plain text, "literal", Parameters!X.Value and Fields!X.Value joined with &. An Image shows the
 ' picture a parameter carries as Base64 (Source Database, =System.Convert.FromBase64String(Parameters!X.Value)), fitted
 ' to its box; an item of the page header is drawn at the top of every page.
@@ -18,6 +19,7 @@ Namespace Microsoft.Reporting.WinForms
         Public Bold As Boolean
         Public Align As Integer ' 0 left, 1 center, 2 right
         Public Format As String
+        Public CanShrink As Boolean
     End Class
 
     Friend Class ItemDef
@@ -149,6 +151,7 @@ Namespace Microsoft.Reporting.WinForms
         Private Shared Function ReadText(ByVal tb As XElement) As TextDef
             Dim t As New TextDef
             If tb Is Nothing Then Return t
+            t.CanShrink = Val(tb, "CanShrink") = "true"
             Dim paras As New List(Of String)
             For Each para As XElement In Els(El(tb, "Paragraphs"), "Paragraph")
                 Dim parts As New List(Of String)
@@ -387,6 +390,7 @@ Namespace Microsoft.Reporting.WinForms
                         Dim it As ItemDef = items(k)
                         Dim d As DrawText = If(it.ImageExpr IsNot Nothing, ImageItem(it, params, it.Left, 0),
                                                TextBlockItem(it.Text, Evaluate(it.Text, params, Nothing, Nothing), it.Left, 0, Math.Min(it.Width, contentW - it.Left), it.Height, False))
+                        If d IsNot Nothing AndAlso it.Text IsNot Nothing AndAlso it.Text.CanShrink AndAlso d.Lines.All(Function(l) l = "") Then d = Nothing
                         If d IsNot Nothing Then
                             b.Items.Add(d)
                             b.Height = Math.Max(b.Height, d.H)
