@@ -1036,7 +1036,7 @@
     Public str_frmPrintA4_lbl_KUPAC As String = "Kupac:"
     Public str_frmPrintA4_lbl_NACIN_PLACANJA As String = "Način plaćanja:"
     Public str_frmPrintA4_lbl_OIB As String = "OIB:"
-    Public str_frmPrintA4_lbl_OZNAKA_DJELATNIKA As String = ", oznaka:"
+    Public str_frmPrintA4_lbl_OZNAKA_DJELATNIKA As String = "Oznaka djelatnika:"
     Public str_frmPrintA4_lbl_PERIOD As String = "Period:"
     Public str_frmPrintA4_lbl_POREZNI_BROJ As String = "Porezni broj:"
     Public str_frmPrintA4_lbl_TVRTKA As String = "Tvrtka:"

@@ -551,6 +551,7 @@ Public Class ReportJobsTests
         Assert.Contains("Servis", r.Pdf)
         Assert.Contains("2-P1-1", r.Pdf)
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO_EUR, N(10))
+        Assert.Contains(vbLf & "Oznaka djelatnika: I" & vbLf, r.Pdf)
         Assert.Equal(1, r.Pdf.Count(Function(c) c = ChrW(12)))
     End Sub
 
