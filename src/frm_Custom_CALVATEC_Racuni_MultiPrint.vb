@@ -180,6 +180,7 @@ Public Class frm_Custom_CALVATEC_Racuni_MultiPrint
 
                 '######## setup new object (output)
                 Dim obj_OUT_SaleObject As cls_main_RACUN = var_DatabaseObject.DBase_Pregledi_Get_RACUN_BY_ID(RACUN_ID)
+                obj_OUT_SaleObject.IsCopy = True
 
                 '######## Start Printing
                 If varConfig_ALLOW_RACUN_PRINT = True Then

@@ -65,6 +65,7 @@ Partial Public Class frm_Pregledi_RACUN_Item
         Try
             CurrentBill = in_Racun
             If CurrentBill Is Nothing Then Exit Sub
+            CurrentBill.IsCopy = True
 
             'ZAGLAVLJE
             lbl_broj.Text = CurrentBill.Racun_Full_Nr

@@ -137,6 +137,7 @@ Public Class frm_Pregledi_RACUN_List_MultiPrint
                 CurrentRacunID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(CurrentDataRow.Item("rz_id_pk"))
                 'GET REAL OBJECT
                 CurrentDataR = var_DatabaseObject.DBase_Pregledi_Get_RACUN_BY_ID(CurrentRacunID)
+                CurrentDataR.IsCopy = True
 
                 'PRINT
                 If varConfig_ALLOW_RACUN_PRINT Then

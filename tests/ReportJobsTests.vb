@@ -361,7 +361,7 @@ Public Class ReportJobsTests
                                 Invoke(f, "StartOptions_SelectDjelatnik")
                                 Invoke(f, "UltraButton_OK_Click", Nothing, EventArgs.Empty)
                             End Sub))
-                    Case name = "frm_Pub_WAIT_BW_PROGRESS" OrElse name = "frm_Izvj_Mat_PRODANI_ARTIKLI_Auto_Print"
+                    Case name = "frm_Pub_WAIT_BW_PROGRESS" OrElse name = "frm_Izvj_Mat_PRODANI_ARTIKLI_Auto_Print" OrElse name = "frm_Pregledi_RACUN_List_MultiPrint"
                         handled.Remove(f)
                     Case Else
                         Dim a = act
@@ -521,6 +521,22 @@ Public Class ReportJobsTests
         If key = "tool_racuni_detail_period" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_OSNOVICA, N(19.98))
     End Sub
 
+    ' RP-34: the detailed list's receipts reprinted one by one (with their lines) on the POS printer (log/bcprint.txt),
+    ' each marked as a copy.
+    <Fact>
+    Public Sub RP34_Multi_reprint_marks_each_receipt_a_copy()
+        Dim printFile = Path.Combine(Directory.CreateDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log")).FullName, "bcprint.txt")
+        Dim start = If(File.Exists(printFile), New FileInfo(printFile).Length, 0)
+        Dim r = Run("tool_racuni_detail_period", act:=Sub(f, res)
+                                                          Member(f, "var_CurrentObj").PrintOption = 2
+                                                          Invoke(f, "StartOption_PRINT_POS")
+                                                      End Sub)
+        Assert.Equal("", r.Errors & String.Join(vbLf, r.Messages))
+        Dim printed = Encoding.UTF8.GetString(File.ReadAllBytes(printFile).Skip(CInt(start)).ToArray)
+        Assert.Contains("3-P1-1", printed)
+        Assert.Equal(3, printed.Split({str_PRINT_Cap_KOPIJA}, StringSplitOptions.None).Length - 1)
+    End Sub
+
     ' RP-32: the storno list of a period without reversals is empty.
     <Fact>
     Public Sub RP32_Storno_list_of_a_period_without_reversals_is_empty()
@@ -529,7 +545,7 @@ Public Class ReportJobsTests
         Assert.DoesNotContain("P1-1", r.Form)
     End Sub
 
-    ' RP-35: one receipt opened from the day's list and its copy printed on A4, on one page.
+    ' RP-35: one receipt opened from the day's list and its copy printed on A4: marked as a copy, on one page.
     <Fact>
     Public Sub RP35_Receipt_copy_from_the_list()
         Dim r = Run("btn_preg_dnevna_lista", act:=Sub(f, res)
@@ -551,6 +567,7 @@ Public Class ReportJobsTests
         Assert.Contains("Servis", r.Pdf)
         Assert.Contains("2-P1-1", r.Pdf)
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO_EUR, N(10))
+        Assert.Contains(str_frmPrintA4_lbl_KOPIJA_RACUNA, r.Pdf)
         Assert.Contains(vbLf & "Oznaka djelatnika: I" & vbLf, r.Pdf)
         Assert.Equal(1, r.Pdf.Count(Function(c) c = ChrW(12)))
     End Sub

@@ -362,11 +362,12 @@ Public Class VariantsJobsTests
         Assert.Contains("Akcija prijenosa CSV datoteke uspješno završena.", U.Messages)
         Assert.Contains(str_PDF_MsgBox_FILE_CREATED & vbNewLine & Path.Combine(Work, "primka.pdf") & ".", U.Messages)
         Assert.True(File.Exists(Path.Combine(Work, "backup.done")), "the backup program ran")
-        ' each receipt of the group printed on the POS printer
+        ' each receipt of the group printed on the POS printer, as a copy
         Dim bytes = File.ReadAllBytes(printFile)
         Dim printed = Text.Encoding.UTF8.GetString(bytes, CInt(printStart), CInt(bytes.Length - printStart))
         Assert.Matches("Račun broj: 1-PP1-1[\s\S]*1 - Kruh +2,50 +2,000 +5,00[\s\S]*UKUPNO EUR: +8,00[\s\S]*JIR: " & r1.Fisk_fis_jir, printed)
         Assert.Matches("Račun broj: 2-PP1-1[\s\S]*2 - Kifla +0,80 +3,000 +2,40[\s\S]*JIR: " & r2.Fisk_fis_jir, printed)
+        Assert.Equal(2, printed.Split({str_PRINT_Cap_KOPIJA}, StringSplitOptions.None).Length - 1)
         ' the goods receipt on A4 (PDF) and in Excel
         Assert.StartsWith("%PDF", File.ReadAllText(Path.Combine(Work, "primka.pdf")))
         Assert.Contains("Kruh", File.ReadAllText(Path.Combine(csvDir, "Pp1_1_primka_r-77.xls")))
