@@ -281,7 +281,7 @@ Public Class VariantsJobsTests
                                                                                                                  seen.Add("zaglavlja " & String.Join(",", Rows(f, "rz_broj_full")))
                                                                                                                  ' the second receipt clicked with the mouse, and its content shown
                                                                                                                  Dim g As DataGridView = Ctl(Of UltraGrid)(f, "UltraGrid_Main")
-                                                                                                                 Dim cell = g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index, 1, True)
+                                                                                                                 Dim cell = g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) g.GetCellDisplayRectangle(c.Index, 1, True)).OrderByDescending(Function(c) c.Width).First() ' a cell in view
                                                                                                                  MouseClick(g.PointToScreen(New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2)))
                                                                                                                  seen.Add("odabran " & CStr(Ctl(Of UltraGrid)(f, "UltraGrid_Main").ActiveRow.Cells("rz_broj_full").Value) & " " & Ctl(Of UltraGrid)(f, "UltraGrid_Main").ActiveRow.Selected)
                                                                                                                  U.Answer("frm_Pregledi_RACUN_Item", Sub(d)
