@@ -36,9 +36,8 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
 
                 For rowIndex As Integer = 0 To varCurrentObj_Fin_Po_Kasama.Promet_PO_KASAMA_DTable.Rows.Count - 1
 
-                    ' This converts implicitly rather than through the conversion helper, so a
-                    ' DBNull total raises an exception and ends the report here.
-                    tempValue = varCurrentObj_Fin_Po_Kasama.Promet_PO_KASAMA_DTable.Rows(rowIndex)("TOTAL")
+                    ' The total is read through the conversion helper, as in the tax rows below.
+                    tempValue = mod_convert_data_DB_To_APP_Get_DOUBLE(varCurrentObj_Fin_Po_Kasama.Promet_PO_KASAMA_DTable.Rows(rowIndex)("TOTAL"))
 
                     Me.rtxt.Text &= mod_FORMAT_TEXT.mod_text_format_Add_SPACES_AFTER(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(varCurrentObj_Fin_Po_Kasama.Promet_PO_KASAMA_DTable.Rows(rowIndex)("ks_name")), v_NR_HALF_LENGTH)
                     ' The amount is right-aligned with grouping and two decimals, e.g. 1234.5
@@ -117,6 +116,7 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
             Dim frmErr As New frm_Pub_MESSAGEBOX(ex.ToString(), Enum_MessageBox.MSG_ERROR)
             ' The dialog blocks, so the log is written only after the user closes it.
             frmErr.ShowDialog()
+            frmErr.Dispose()
             'Loga gresku
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("3475023" & vbNewLine & ex.ToString())
         End Try
