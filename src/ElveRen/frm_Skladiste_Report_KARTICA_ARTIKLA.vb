@@ -131,7 +131,6 @@ Partial Public Class frm_Skladiste_Report_KARTICA_ARTIKLA
 
             Dim RAZLIKA As Double = CurrentObj.Get_Neuskladeno_RAZLIKA_SALDO()
             Dim ZADNJA_STAVKA As Double = CurrentObj.Get_Neuskladeno_ZADNJA_STAVKA()
-            Dim CIJENA As Double = CurrentObj.Get_Neuskladeno_CIJENA()
 
             Dim DISPLAY_RAZLIKA As Double = 0
 
@@ -140,10 +139,6 @@ Partial Public Class frm_Skladiste_Report_KARTICA_ARTIKLA
             Else
                 If ZADNJA_STAVKA <> 0 Then
                     DISPLAY_RAZLIKA = ZADNJA_STAVKA
-
-                    If ZADNJA_STAVKA <> 0 Then
-                        DISPLAY_RAZLIKA = CIJENA
-                    End If
                 End If
             End If
 
@@ -180,7 +175,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_ARTIKLA
 
             'LISTA podataka
             UltraGrid_Main.DataSource = CurrentObj.tbl_DView_Result_PERIOD
-            UltraGrid_Main.Text = frm_MatKartica_List_Grid_Count & " " & CurrentObj.tbl_DView_Result_FULL.Count
+            UltraGrid_Main.Text = frm_MatKartica_List_Grid_Count & " " & CurrentObj.tbl_DView_Result_PERIOD.Count
             ' Activates the last row, so the card opens on the final entry of the period view.
             Call mod_ultra_grid_SelectRow_Last(UltraGrid_Main)
             Call UltraGrid_Main_RedisplayRowColors()
