@@ -471,6 +471,7 @@ Partial Public Class frm_Skladiste_Servis_ZPC_ZA_ARTIKAL
 
                     '-) ShowDialog
                     Call frmZpcDetalji.ShowDialog()
+                    Call frmZpcDetalji.Dispose()
                 End With
             End If
 
@@ -521,6 +522,7 @@ Partial Public Class frm_Skladiste_Servis_ZPC_ZA_ARTIKAL
                     Call StartOption_EMAIL_SEND()
 
             End Select
+            Call frmPrintSelect.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("3994005013" & vbNewLine & ex.ToString)
         End Try
