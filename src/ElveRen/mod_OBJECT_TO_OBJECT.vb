@@ -239,12 +239,12 @@ Public Module mod_OBJECT_TO_OBJECT
             Dim m_Artikal As cls_osn_ARTIKAL_Item
 
 
-            ' The code is read as an Integer and turned back into text for the lookup, so a code
-            ' such as "007" is looked up as "7".
+            ' The code is passed to the lookup as text, so a code such as "007" is looked up as
+            ' "007".
             i_ARTIKAL_ID = mod_convert_data_DB_To_APP_Get_INTEGER(rw.Item("ar_sifra"))
             ProdanaKolicina = mod_convert_data_DB_To_APP_Get_DOUBLE(rw.Item("Kolicina"))
 
-            m_Artikal_row = modDjelatnik_Get_ARTIKAL_BySifra_Row(CStr(i_ARTIKAL_ID))
+            m_Artikal_row = modDjelatnik_Get_ARTIKAL_BySifra_Row(mod_convert_data_DB_To_APP_Get_TEXT(rw.Item("ar_sifra")))
             '
             m_Artikal = mod_objects_from_row_Get_ARTIKAL_From_DataRow(m_Artikal_row)
 
@@ -627,8 +627,8 @@ Public Module mod_OBJECT_TO_OBJECT
 
     ''' <summary>
     ''' Merges invoice lines that share article ID, price and VAT ID into one line. The first
-    ''' occurrence is imported as it is, and later matches add their quantity, amount, VAT and
-    ''' undiscounted amount to it. Every other column, such as discount or return fee totals, keeps
+    ''' occurrence is imported as it is, and later matches add their quantity, amount, VAT,
+    ''' undiscounted amount and return fee total to it. Every other column, such as discount, keeps
     ''' the first line's value. Prices are compared as exact Double values, so 2.5 and 2.5000001
     ''' stay separate lines. Example: two lines for article 5 at 2.50 with VAT ID 1 and quantities 1
     ''' and 3 become one line with quantity 4. The input table is only read. Each row scans every
@@ -674,6 +674,7 @@ Public Module mod_OBJECT_TO_OBJECT
                     ResultRW.Item("rs_iznos") += mod_convert_data_DB_To_APP_Get_DOUBLE(in_Stavke_DTable.Rows(i).Item("rs_iznos"))
                     ResultRW.Item("rs_pdv") += mod_convert_data_DB_To_APP_Get_DOUBLE(in_Stavke_DTable.Rows(i).Item("rs_pdv"))
                     ResultRW.Item("rs_iznos_bez_popusta") += mod_convert_data_DB_To_APP_Get_DOUBLE(in_Stavke_DTable.Rows(i).Item("rs_iznos_bez_popusta"))
+                    ResultRW.Item("rs_tot_pov_naknada") = mod_convert_data_DB_To_APP_Get_DOUBLE(ResultRW.Item("rs_tot_pov_naknada")) + mod_convert_data_DB_To_APP_Get_DOUBLE(in_Stavke_DTable.Rows(i).Item("rs_tot_pov_naknada"))
                     fnd_OK = True
                     Exit For
                 End If
