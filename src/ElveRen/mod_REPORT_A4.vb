@@ -89,6 +89,7 @@ Partial Module mod_REPORT_A4
 
                 params.Add(New ReportParameter("GRAPH_DJELATNICI_HIDDEN", False, True))
                 params.Add(New ReportParameter("GRAPH_DJELATNICI_IMAGE", System.Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(imgGraphImage_GRAPH_DJELATNICI, ImageFormat.Jpeg)), True))
+                If imgGraphImage_GRAPH_DJELATNICI IsNot Nothing Then imgGraphImage_GRAPH_DJELATNICI.Dispose()
             Else
                 params.Add(New ReportParameter("GRAPH_DJELATNICI_HIDDEN", True, True))
             End If
@@ -113,6 +114,7 @@ Partial Module mod_REPORT_A4
 
                 params.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", False, True))
                 params.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", System.Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(imgGraphImage_GRAPH_PLACANJA, ImageFormat.Jpeg)), True))
+                If imgGraphImage_GRAPH_PLACANJA IsNot Nothing Then imgGraphImage_GRAPH_PLACANJA.Dispose()
             Else
                 params.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
             End If
