@@ -187,6 +187,11 @@ Public Class Frm_PREDEF_NAPOMENE_ARTIKAL
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("46599760007" & vbNewLine & ex.ToString)
 
+            Dim err_message As String
+            err_message = mod_public_Get_DBase_ErrorMessage(ex.ToString)
+            Dim frm_ERR As New frm_Pub_MESSAGEBOX(err_message, Enum_MessageBox.MSG_ERROR)
+            Call frm_ERR.ShowDialog()
+
         End Try
 
     End Sub
