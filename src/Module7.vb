@@ -312,6 +312,7 @@ Public Module Module7
                 ElseIf inObj.Racun_Narucitelj_ID <> -1 Then
                     Return Enum_TIP_FISKALIZACIJE.FISKALIZACIJA_1
                 End If
+                Return Enum_TIP_FISKALIZACIJE.FISKALIZACIJA_1
 
             Else
                 Return Enum_TIP_FISKALIZACIJE.BEZ_FISKALIZACIJE
