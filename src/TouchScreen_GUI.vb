@@ -66,13 +66,23 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_Gui_Item
     Shadows Event Event_Button_ARTIKAL_Clicked(Artikal_TAG As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Tag_Artikal)
 
     Public Sub Insert_ARTIKLI_Into_PANEL()
+        Dim total_cells As Integer = 0
+        For Each cellButton As Infragistics.Win.Misc.UltraButton In v_Button_Array_ARTIKLI
+            Dim cellTag As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Tag_Artikal = CType(cellButton.Tag, cls_osn_GRUPA_TOUCH_SCREEN_Btn_Tag_Artikal)
+            If varConfig_TOUCH_GRUPE_ARTIKLI.varConfig_Touch_ARTIKLI_USE_SIZE_INDEX = False Or cellTag.Size_Index = -1 Or cellTag.Size_Index = 0 Then
+                total_cells = total_cells + 1
+            Else
+                total_cells = total_cells + cellTag.Size_Index
+            End If
+        Next
+
         For Each currentButton As Infragistics.Win.Misc.UltraButton In v_Button_Array_ARTIKLI
 
             Dim Artikal_TAG As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Tag_Artikal = CType(currentButton.Tag, cls_osn_GRUPA_TOUCH_SCREEN_Btn_Tag_Artikal)
-            ' The button count is passed here, but the grid uses the sum of size indexes. With
-            ' wide buttons the font tier can therefore be smaller than the grid tier. The size
-            ' index argument is not read by the callee.
-            Dim Touch_SCREEN_Article_Display_Config As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Display_Artikal = View_Info_Get_Artikal_Size_FONT_IMAGE(Me.v_Button_Array_ARTIKLI.Length, Artikal_TAG.Size_Index)
+            ' The cell count is passed here, the same sum of size indexes that the grid uses, so
+            ' the font tier matches the grid tier. The size index argument is not read by the
+            ' callee.
+            Dim Touch_SCREEN_Article_Display_Config As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Display_Artikal = View_Info_Get_Artikal_Size_FONT_IMAGE(total_cells, Artikal_TAG.Size_Index)
 
             ' Size 10 is only a placeholder. The appearance size on the next line is the one that
             ' applies.
