@@ -509,6 +509,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' ShowDialog blocks until the user closes the box, so the log write and the flag reset
             ' below happen only after that.
             frm1.ShowDialog()
+            frm1.Dispose()
             ' The "2302" prefix is fixed in this handler, so a failure from any toolbar command is
             ' logged under the same tag. It is followed by the full exception text, including its
             ' stack trace.
