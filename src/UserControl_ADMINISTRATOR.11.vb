@@ -459,9 +459,10 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             End Select
         Catch ex As Exception
-            ' The exception is only logged, under "2303", which marks entries from the worker. The
-            ' "90123" entries come from the click handler.
+            ' The exception is logged under "2303", which marks entries from the worker, and its
+            ' message is left in Current_BW_Error_String. The "90123" entries come from the click handler.
             mod_log_ErrorFileWrite("2303" & vbCrLf & ex.ToString)
+            Current_BW_Error_String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
         End Try
     End Sub
 
