@@ -74,7 +74,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' and both dates set to Nothing.
             Me.Param_Input_3 = False
 
-            Dim LocalFormTWO As New frm_Input_TWO_OPTIONS("OPCIJA ZA LISTU PRIMKI", "SVE PRIMKE U PERIODU", "PRIMKE ODABRANOG DOBAVLJAČA U PERIODU")
+            Using LocalFormTWO As New frm_Input_TWO_OPTIONS("OPCIJA ZA LISTU PRIMKI", "SVE PRIMKE U PERIODU", "PRIMKE ODABRANOG DOBAVLJAČA U PERIODU")
             LocalFormTWO.ShowDialog()
             ' This repaints the area the closed dialog covered before the next dialog or database
             ' read holds the UI thread.
@@ -114,6 +114,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Else
                 Exit Sub
             End If
+            End Using
 
         Catch ex As Exception
             Throw New Exception("Throw...22330063" & vbNewLine & ex.Message, ex.InnerException)
