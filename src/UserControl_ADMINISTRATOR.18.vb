@@ -35,6 +35,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim var_frm As frm_Custom_CALVATEC_Main
             var_frm = New frm_Custom_CALVATEC_Main
             var_frm.ShowDialog()
+            var_frm.Dispose()
 
         Catch ex As Exception
             ' Every starter rethrows with its own numbered tag in front of the message, so the
