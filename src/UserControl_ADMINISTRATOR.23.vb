@@ -22,6 +22,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_OSNOVNO
             fin_osnovno.SetData_FINANC_OSNOVNO(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             ' The tag number in the message identifies the throwing method. The new exception
             ' keeps the message and the inner exception of ex, but not ex itself.
@@ -37,6 +38,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_DJELATNICIMA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886121" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -52,6 +54,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' viewer is the first place that would see it.
             fin_osnovno.SetData(os, os_vrste)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...329700003" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -63,6 +66,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_GRUPAMA_ARTIKALA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886123" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -74,6 +78,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_KATEGORIJAMA_POREZI(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...67226123" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -85,6 +90,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_VRSTAMA_PLACANJA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886124" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -96,6 +102,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_VRSTAMA_PLACANJA_POREZI(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...500090424" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -107,6 +114,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_KASAMA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...53454405" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -119,6 +127,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_KASE_PLACANJA
             fin_osnovno.SetData(os, os_vrste_placanja)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...555654655" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -135,6 +144,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_OSNOVNO
             fin_osnovno.SetData_FINANC_OSNOVNO(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886127" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -147,6 +157,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_DJELATNICIMA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886128" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -159,6 +170,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DJELATNICI_PLACANJA
             fin_osnovno.SetData(os, os_vrste)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...329700004" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -170,6 +182,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_GRUPAMA_ARTIKALA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886130" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -181,6 +194,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_KATEGORIJAMA_POREZI(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55843530" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -192,6 +206,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_VRSTAMA_PLACANJA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886131" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -203,6 +218,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_VRSTAMA_PLACANJA_POREZI(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...511390424" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -214,6 +230,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_DETALJNO
             fin_osnovno.SetData_FINANC_PO_KASAMA(os)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886132" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -226,6 +243,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim fin_osnovno As New frm_Izvj_Fin_KASE_PLACANJA
             fin_osnovno.SetData(os, os_vrste_placanja)
             fin_osnovno.ShowDialog()
+            fin_osnovno.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55886132" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -262,6 +280,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
                 StartOption_SKLADISTE_PRIMKE_UPIS()
             End If
+            frm.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Throw...6546363469" & vbCrLf & ex.Message, ex.InnerException)
@@ -275,6 +294,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Throw...55880033" & vbCrLf & ex.Message, ex.InnerException)
@@ -288,6 +308,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Throw...55880674" & vbCrLf & ex.Message, ex.InnerException)
@@ -301,6 +322,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupi
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Throw...55883429" & vbCrLf & ex.Message, ex.InnerException)
@@ -313,6 +335,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55883429" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -328,6 +351,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55880030" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -339,6 +363,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55880034" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -350,6 +375,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...558805463" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -361,6 +387,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupi
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55885530" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -372,6 +399,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm As New frm_Izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
             frm.SetData(os)
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55885530" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -387,6 +415,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim FORM As New frm_Izvj_Knjiga_RACUNI_ULAZNI
             FORM.SetData(oSITEMS)
             FORM.ShowDialog()
+            FORM.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55880035" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -398,6 +427,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim FORM As New frm_Izvj_Knjiga_RACUNI_IZLAZNI
             FORM.SetData(oSITEMS)
             FORM.ShowDialog()
+            FORM.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55880037" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -418,6 +448,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim FORM As New frm_Izvj_Rest_PRODAJA_TOP_LISTA_ARTIKALA
             FORM.SetData(oSITEMS)
             FORM.ShowDialog()
+            FORM.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55880058" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -430,6 +461,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim FORM As New frm_Izvj_Rest_PRODAJA_PO_SATIMA
             FORM.SetData(os)
             FORM.ShowDialog()
+            FORM.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...4546267677" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -442,6 +474,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim FORM As New frm_Izvj_Rest_PRODAJA_ARTIKLA_PO_DANIMA
             FORM.SetData(os)
             FORM.ShowDialog()
+            FORM.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55880058" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -478,12 +511,15 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Dim FORM As New frm_Izvj_List_DNEVNI_PROMETI_Osnovno
                 FORM.SetData(promet)
                 FORM.ShowDialog()
+                FORM.Dispose()
 
             Else
                 Dim msg As New frm_Pub_MESSAGEBOX(wait.Var_ErrorDescription, Enum_MessageBox.MSG_ERROR)
                 msg.ShowDialog()
+                msg.Dispose()
 
             End If
+            wait.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55887639" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -507,12 +543,15 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Dim FORM As New frm_Izvj_List_DNEVNI_PROMETI_Porezi
                 FORM.SetData(promet)
                 FORM.ShowDialog()
+                FORM.Dispose()
 
             Else
                 Dim msg As New frm_Pub_MESSAGEBOX(wait.Var_ErrorDescription, Enum_MessageBox.MSG_ERROR)
                 msg.ShowDialog()
+                msg.Dispose()
 
             End If
+            wait.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55887739" & vbCrLf & ex.Message, ex.InnerException)
         End Try
@@ -540,12 +579,15 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Dim FORM As New frm_Izvj_List_DNEVNI_PROMETI_Placanja
                 FORM.SetData(promet)
                 FORM.ShowDialog()
+                FORM.Dispose()
 
             Else
                 Dim msg As New frm_Pub_MESSAGEBOX(wait.Var_ErrorDescription, Enum_MessageBox.MSG_ERROR)
                 msg.ShowDialog()
+                msg.Dispose()
 
             End If
+            wait.Dispose()
         Catch ex As Exception
             Throw New Exception("Throw...55887839" & vbCrLf & ex.Message, ex.InnerException)
         End Try
