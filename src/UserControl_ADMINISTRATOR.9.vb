@@ -191,9 +191,9 @@ Partial Public Class UserControl_ADMINISTRATOR
             Select Case e.KeyCode
                 ' Windows Forms normally takes arrow keys for its own focus movement, so they
                 ' never reach KeyDown. Marking them as input keys routes them to
-                ' UltraDropDownButton_KeyDown. Down is not marked here, unlike for the plain
+                ' UltraDropDownButton_KeyDown. Down is marked here as well, as for the plain
                 ' buttons.
-                Case Keys.Left, Keys.Right, Keys.Up
+                Case Keys.Left, Keys.Right, Keys.Up, Keys.Down
                     e.IsInputKey = True
             End Select
         Catch ex As Exception
