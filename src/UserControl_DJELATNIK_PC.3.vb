@@ -118,7 +118,7 @@ Partial Public Class UserControl_DJELATNIK_PC
 
             lbl_djelatnik.Text = v_Current_RACUN.Djelatnik_Name
 
-            If v_Current_RACUN.Napomena <> "" Or v_Current_RACUN.Napomena Is Nothing Then
+            If v_Current_RACUN.Napomena <> "" Then
                 lbl_napomena_static.Visible = True
                 lbl_napomena.Visible = True
                 lbl_napomena.Text = v_Current_RACUN.Napomena
