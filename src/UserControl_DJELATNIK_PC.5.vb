@@ -253,6 +253,7 @@ Partial Public Class UserControl_DJELATNIK_PC
             End If
 
         Catch ex As Exception
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("2501119760019" & vbNewLine & ex.ToString)
         End Try
 
     End Sub
@@ -361,8 +362,6 @@ Partial Public Class UserControl_DJELATNIK_PC
                     '========================================================================
                     var_artikal_naziv = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(Me.UltraGrid_Main.Rows(xx).Cells("ar_naziv").Value)
                     var_cijena_artikla = CDbl(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(Me.UltraGrid_Main.Rows(xx).Cells("rs_cijena").Value))
-
-                    DisplayKupacObj.DISPLAY_TEXT_UP2DOWN2(var_artikal_naziv, var_cijena_artikla.ToString("####,##0.00"), mod_LANGUAGE.str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
                     '========================================================================
 
                     return_MATCH_FOUND_PONUDA_ARTIKAL = True
@@ -373,6 +372,8 @@ Partial Public Class UserControl_DJELATNIK_PC
                     Me.UltraGrid_Main.UpdateData()
                     v_Current_RACUN.Recalculate_TOTALS_BY_ARTIKLI()
                     ReDisplay_TotalValues()
+
+                    DisplayKupacObj.DISPLAY_TEXT_UP2DOWN2(var_artikal_naziv, var_cijena_artikla.ToString("####,##0.00"), mod_LANGUAGE.str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
 
                     Exit For
 
