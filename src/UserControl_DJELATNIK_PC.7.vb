@@ -363,7 +363,7 @@ Partial Public Class UserControl_DJELATNIK_PC
                     mod_ultra_grid_SelectRow(UltraGrid_Main, current_index)
 
                     If UltraGrid_Main.ActiveRow IsNot Nothing Then
-                        UltraGrid_Main.ActiveCell = UltraGrid_Main.ActiveRow.Cells(curr_col_key)
+                        If curr_col_key <> "" Then UltraGrid_Main.ActiveCell = UltraGrid_Main.ActiveRow.Cells(curr_col_key)
                     Else
                         UltraGrid_Main_NEW_ROW_CELL()
                     End If
@@ -410,6 +410,7 @@ Partial Public Class UserControl_DJELATNIK_PC
                     ReDisplay_TotalValues()
                     DisplayKupacObj.DISPLAY_TEXT_UPDOWN2("", str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
                 End If
+                frm.Dispose()
             Else
                 Dim frm As New frm_Pub_MESSAGEBOX_TIMER(str_UC_Djelatnik_MsgBox_NoArticles, Enum_MessageBox.MSG_ERROR)
                 frm.ShowDialog()
