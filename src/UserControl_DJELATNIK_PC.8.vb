@@ -174,7 +174,7 @@ Partial Public Class UserControl_DJELATNIK_PC
       End If
 
       If Not UltraGrid_Main.ActiveRow Is Nothing Then
-        If Not UltraGrid_Main.ActiveCell.Row.IsAddRow Then
+        If Not UltraGrid_Main.ActiveRow.IsAddRow Then
           'trenutni racun
           Dim int_ARTIKAL_ID As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(UltraGrid_Main.ActiveRow.Cells("rs_artikal_id_fk").Value)
           Dim str_ARTIKAL As String = mod_convert_data_DB_To_APP_Get_TEXT(UltraGrid_Main.ActiveRow.Cells("ar_naziv").Value)
@@ -236,12 +236,12 @@ Partial Public Class UserControl_DJELATNIK_PC
       'pojedinacni artikli - varijabla da li je dozvoljena ova opcija ........ 
       If varConfig_DJELATNIK_VODITELJ_USED.var_CONFIG_Djelatnik_RACUN_ARTIKAL_CIJENA Then
         If Not UltraGrid_Main.ActiveRow Is Nothing Then
-          If Not UltraGrid_Main.ActiveCell.Row.IsAddRow Then
+          If Not UltraGrid_Main.ActiveRow.IsAddRow Then
             'trenutni racun
             Dim int_ARTIKAL_ID As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(UltraGrid_Main.ActiveRow.Cells("rs_artikal_id_fk").Value)
             Dim str_ARTIKAL As String = mod_convert_data_DB_To_APP_Get_TEXT(UltraGrid_Main.ActiveRow.Cells("ar_naziv").Value)
             Dim str_OLD_CIJENA As String = mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.ActiveRow.Cells("rs_cijena").Value)
-            Dim dbl_RESULT As Double = mod_Input_INSERT_INTEGER(str_OLD_CIJENA, frm_keyboard_Msg_UNOS_CIJENA_ARTIKLA & ": " & str_ARTIKAL, False)
+            Dim dbl_RESULT As Double = mod_Input_INSERT_DOUBLE(str_OLD_CIJENA, frm_keyboard_Msg_UNOS_CIJENA_ARTIKLA & ": " & str_ARTIKAL, False)
 
             ' Cancel leaves the price untouched. A price that rounds to 0 at two decimals, e.g.
             ' 0.004, is refused, also with no change.
