@@ -73,9 +73,9 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
 
                 Dim var_kolicina_artikla As Double = mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.ActiveRow.Cells("rs_kolicina").Value)
 
-                ' The result is an Integer, so a fractional quantity is rounded after subtracting:
-                ' 2.5 - 1 = 1.5 is stored as 2, since VB rounds halves to even.
-                Dim var_kolicin_result As Integer = var_kolicina_artikla - 1
+                ' The result is a Double, so a fractional quantity keeps its decimals after
+                ' subtracting: 2.5 - 1 = 1.5 is stored as 1.5.
+                Dim var_kolicin_result As Double = var_kolicina_artikla - 1
 
                 ' Zero is never stored. Stepping down from 1 gives 1 again when negative
                 ' quantities are off, and jumps straight to -1 when they are on.
