@@ -91,7 +91,7 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
 
                         Me.lbl_napomena.Text = v_Current_RACUN.Napomena
 
-                        If v_Current_RACUN.Napomena <> "" Or v_Current_RACUN.Napomena Is Nothing Then
+                        If Not String.IsNullOrEmpty(v_Current_RACUN.Napomena) Then
                             Me.lbl_napomena.Visible = True
                         Else
                             Me.lbl_napomena.Visible = False
@@ -108,7 +108,7 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
 
                             Me.lbl_napomena.Text = v_Current_RACUN.Napomena
 
-                            If v_Current_RACUN.Napomena <> "" Or v_Current_RACUN.Napomena Is Nothing Then
+                            If Not String.IsNullOrEmpty(v_Current_RACUN.Napomena) Then
                                 Me.lbl_napomena.Visible = True
                             Else
                                 Me.lbl_napomena.Visible = False
@@ -125,7 +125,7 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
 
                     Me.lbl_napomena.Text = v_Current_RACUN.Napomena
 
-                    If v_Current_RACUN.Napomena <> "" Or v_Current_RACUN.Napomena Is Nothing Then
+                    If Not String.IsNullOrEmpty(v_Current_RACUN.Napomena) Then
                         Me.lbl_napomena.Visible = True
                     Else
                         Me.lbl_napomena.Visible = False
