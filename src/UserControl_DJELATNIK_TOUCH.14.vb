@@ -97,9 +97,13 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
         Dim sf = New StringFormat()
         Dim sizef As SizeF
         Dim g = label.CreateGraphics()
+        Dim madeFont As Font = Nothing
         For f As Integer = MaxFontSize To MinFontSize Step -1
 
-            label.Font = New Font(label.Font.FontFamily, f, FontStyle.Bold)
+            Dim newFont = New Font(label.Font.FontFamily, f, FontStyle.Bold)
+            label.Font = newFont
+            If madeFont IsNot Nothing Then madeFont.Dispose()
+            madeFont = newFont
             Dim layoutSize = New SizeF(label.Width, 1000)
 
             sf.Trimming = StringTrimming.Character
@@ -113,6 +117,7 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
                 Exit For
             End If
         Next
+        g.Dispose()
 
         Panel_Main_Resize(Nothing, Nothing)
 
