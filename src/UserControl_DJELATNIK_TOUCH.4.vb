@@ -28,8 +28,8 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
             lbl_djelatnik.Text = v_Current_RACUN.Djelatnik_Name
 
             ' VB reads this as (Napomena = "") = False, so a non-empty note takes this branch. The
-            ' Is Nothing test is a separate Or term.
-            If v_Current_RACUN.Napomena = "" = False Or v_Current_RACUN.Napomena Is Nothing Then
+            ' IsNot Nothing test is a separate And term.
+            If v_Current_RACUN.Napomena = "" = False And v_Current_RACUN.Napomena IsNot Nothing Then
                 lbl_napomena.Visible = True
                 lbl_napomena.Text = v_Current_RACUN.Napomena
             Else
