@@ -108,9 +108,6 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
                     ' var_cijena_artikla is reused for the capped line quantity, which the display
                     ' shows in its second field, so it no longer holds the price.
                     var_cijena_artikla = CDbl(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(Me.UltraGrid_Main.Rows(i).Cells("rs_kolicina").Value))
-                    ' The total shown is read before the totals are recalculated below.
-                    mod_DISPLAY_KUPAC.DisplayKupacObj.DISPLAY_TEXT_UP2DOWN2(var_artikal_naziv, (var_cijena_artikla).ToString("####,##0.00"), mod_LANGUAGE.str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
-
                     bReturn = True
                     ' Grid edits are committed to the bound data before the receipt totals are
                     ' recalculated from the lines.
@@ -118,6 +115,9 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
                     v_Current_RACUN.Recalculate_TOTALS_BY_ARTIKLI()
 
                     ReDisplay_TotalValues()
+
+                    ' The total shown is read after the totals are recalculated.
+                    mod_DISPLAY_KUPAC.DisplayKupacObj.DISPLAY_TEXT_UP2DOWN2(var_artikal_naziv, (var_cijena_artikla).ToString("####,##0.00"), mod_LANGUAGE.str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
 
                     ' Only the first matching line is raised.
                     Exit For
@@ -165,13 +165,12 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
 
                     var_artikal_naziv = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(Me.UltraGrid_Main.Rows(i).Cells("ar_naziv").Value)
                     var_cijena_artikla = CDbl(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(Me.UltraGrid_Main.Rows(i).Cells("rs_kolicina").Value))
-                    mod_DISPLAY_KUPAC.DisplayKupacObj.DISPLAY_TEXT_UP2DOWN2(var_artikal_naziv, (var_cijena_artikla).ToString("####,##0.00"), mod_LANGUAGE.str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
-
                     bReturn = True
                     UltraGrid_Main.UpdateData()
 
                     Me.v_Current_RACUN.Recalculate_TOTALS_BY_ARTIKLI()
                     ReDisplay_TotalValues()
+                    mod_DISPLAY_KUPAC.DisplayKupacObj.DISPLAY_TEXT_UP2DOWN2(var_artikal_naziv, (var_cijena_artikla).ToString("####,##0.00"), mod_LANGUAGE.str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
 
                     Exit For
                 End If
@@ -233,8 +232,8 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
 
             ' VAT is extracted from the gross amount after the deposit fee is taken out. For
             ' example, 12.50 with a 0.50 fee at 25% gives 12.00 * 25 / 125 = 2.40. The fee is
-            ' subtracted once, whatever the quantity.
-            var_pdv_iznos = (var_iznos - var_povratna_naknada) * var_pdv_postotak / (100 + var_pdv_postotak)
+            ' subtracted once per unit of the quantity.
+            var_pdv_iznos = (var_iznos - var_povratna_naknada * newKolicina) * var_pdv_postotak / (100 + var_pdv_postotak)
             var_pdv_iznos = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(var_pdv_iznos, 2)
 
             Dim dRow As System.Data.DataRowView
@@ -271,8 +270,8 @@ Partial Public Class UserControl_DJELATNIK_TOUCH
             dRow("rs_iznos") = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(var_iznos, 2)
 
             dRow("rs_pov_naknada") = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(var_povratna_naknada, 2)
-            ' The line total fee is set to the single fee, matching the VAT base above.
-            dRow("rs_tot_pov_naknada") = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(var_povratna_naknada, 2)
+            ' The line total fee is the fee times the quantity, matching the VAT base above.
+            dRow("rs_tot_pov_naknada") = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(var_povratna_naknada * newKolicina, 2)
 
             dRow("ar_description") = article_row.Cells("ar_description").Value
 
