@@ -5,9 +5,9 @@ Partial Public Class cls_db_DATABASE
 
 #Region "IZVJESCA"
     Public Function DBase_Izvjesca_Get_PRODAJA_ARTIKLA_O_DANIMA(ByVal ArtikalObj As cls_osn_ARTIKAL_Item, ByVal DateStart As DateTime, ByVal DateEnd As DateTime) As cls_izvj_Rest_PRODAJA_ARTIKLA_PO_DANIMA
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet_prodaja_artikla As DataSet
             Dim retObj As cls_izvj_Rest_PRODAJA_ARTIKLA_PO_DANIMA
 
@@ -45,13 +45,14 @@ Partial Public Class cls_db_DATABASE
             ' Callers get a plain Exception with the original message and the original's
             ' InnerException, not the original exception itself. The type and stack trace of the
             ' failure are lost, so a caller cannot catch SqlException from here.
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     Public Function DBase_Izvjesca_Get_PRODAJA_ARTIKALA_PO_SATIMA(ByVal DateStart As DateTime, ByVal DateEnd As DateTime) As cls_izvj_Rest_PRODAJA_PO_SATIMA
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet_prodaja_artikla As DataSet
             Dim retObj As cls_izvj_Rest_PRODAJA_PO_SATIMA
 
@@ -81,13 +82,14 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     Public Function DBase_Izvjesca_Get_TOP_LISTA_ARTIKALA(ByVal BrojArtikala As Integer) As DataTable
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet As DataSet
 
             ' inicijalizacije
@@ -112,12 +114,13 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return DSet.Tables(0)
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     Public Function DBase_Izvjesca_Get_PROMET_PO_MJESCIMA() As cls_izvj_Rest_PRODAJA_PO_MJESECIMA
+        Dim Dbase As cls_db_DATABASE_API = Nothing
         Try
-            Dim Dbase As cls_db_DATABASE_API
             Dim DSet_PrometPoMjesecima As DataSet
             Dim retObj As cls_izvj_Rest_PRODAJA_PO_MJESECIMA
 
@@ -146,6 +149,7 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If Dbase IsNot Nothing Then Dbase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -155,9 +159,9 @@ Partial Public Class cls_db_DATABASE
 #Region "PREGLEDI"
     ' osnovni zaglavlje
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_SVI() As cls_preg_Racuni_MAIN
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet As DataSet
             Dim retObj As cls_preg_Racuni_MAIN
 
@@ -202,13 +206,14 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_DNEVNO(ByVal in_day As DateTime) As cls_preg_Racuni_DNEVNA_List
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet As DataSet
             Dim retObj As cls_preg_Racuni_DNEVNA_List
 
@@ -250,13 +255,14 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_PERIOD(ByVal DateStart As DateTime, ByVal DateEnd As DateTime) As cls_preg_Racuni_PERIOD
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet As DataSet
             Dim retObj As cls_preg_Racuni_PERIOD
 
@@ -295,14 +301,15 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     ' detalji
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO(ByVal in_day_start As DateTime, ByVal in_day_end As DateTime) As cls_preg_Racuni_DETALJNA_List
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet As DataSet
             Dim retObj As cls_preg_Racuni_DETALJNA_List
             Dim i, TableCount As Integer
@@ -398,13 +405,14 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO_VRIJEME(ByVal in_day_start As DateTime, ByVal in_day_end As DateTime) As cls_preg_Racuni_DETALJNA_List
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet As DataSet
             Dim retObj As cls_preg_Racuni_DETALJNA_List
             Dim i, TableCount As Integer
@@ -485,13 +493,14 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO_BROJEVI(ByVal BrRacuna_start As Integer, ByVal BrRacuna_end As Integer) As cls_preg_Racuni_DETALJNA_List
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
             ' deklaracije
-            Dim DBase As cls_db_DATABASE_API
             Dim DSet As DataSet
             Dim retObj As cls_preg_Racuni_DETALJNA_List
             Dim i, TableCount As Integer
@@ -572,6 +581,7 @@ Partial Public Class cls_db_DATABASE
             ' return
             Return retObj
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
