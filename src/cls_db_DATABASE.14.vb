@@ -217,7 +217,7 @@ Partial Public Class cls_db_DATABASE
 
 
     ''' <summary>
-    ''' Loads one document with its line items; Proknjizeno is not read in this method.
+    ''' Loads one document with its line items; Proknjizeno is read from the header row.
     ''' </summary>
     Public Function DBase_Skladiste_Get_IZDATNICA_BY_ID(ByVal izdatnicaID As Integer) As cls_sklad_IZDATNICA_Item
         Dim data_api As cls_db_DATABASE_API
@@ -254,6 +254,7 @@ Partial Public Class cls_db_DATABASE
                 resultIzdatnicaItem.MjestoOtpremeName = mod_convert_data_DB_To_APP_Get_TEXT(res_DSet.Tables(0).Rows(0)("mo_oznaka"))
                 resultIzdatnicaItem.Opis = mod_convert_data_DB_To_APP_Get_TEXT(res_DSet.Tables(0).Rows(0)("iz_opis"))
                 resultIzdatnicaItem.Napomena = mod_convert_data_DB_To_APP_Get_TEXT(res_DSet.Tables(0).Rows(0)("iz_napomena"))
+                resultIzdatnicaItem.Proknjizeno = CType(mod_convert_data_DB_To_APP_Get_BOOLEAN(res_DSet.Tables(0).Rows(0)("iz_proknjizeno")), Boolean)
                 resultIzdatnicaItem.Count_Zaduzenje_OSNOVICA = CType(mod_convert_data_DB_To_APP_Get_DOUBLE(res_DSet.Tables(0).Rows(0)("iz_vpc")), Double)
                 resultIzdatnicaItem.Count_Zaduzenje_PDV = CType(mod_convert_data_DB_To_APP_Get_DOUBLE(res_DSet.Tables(0).Rows(0)("iz_pdv")), Double)
                 resultIzdatnicaItem.Count_Zaduzenje_UKUPNO = CType(mod_convert_data_DB_To_APP_Get_DOUBLE(res_DSet.Tables(0).Rows(0)("iz_mpc")), Double)
