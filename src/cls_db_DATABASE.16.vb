@@ -38,11 +38,12 @@ Partial Public Class cls_db_DATABASE
     ''' the returned item.
     ''' </summary>
     Public Function DBase_Skladiste_Get_ZPC_BY_ID(ByVal ZPC_ID As Integer) As cls_sklad_ZPC_Item
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
             Dim ZPCItem As New cls_sklad_ZPC_Item()
             Dim dds As New DataSet()
 
-            Dim db_api As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             db_api.Command = Nothing
             db_api.SQL = "Skladiste_Get_PROMJENA_CIJENE_BY_ID"
             db_api.InitializeCommand()
@@ -91,6 +92,7 @@ Partial Public Class cls_db_DATABASE
             db_api.Dispose()
             Return ZPCItem
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -138,8 +140,9 @@ Partial Public Class cls_db_DATABASE
     ''' from the output parameters.
     ''' </summary>
     Public Function DBase_Skladiste_Insert_ZPC(ByVal InObj As cls_sklad_ZPC_Item) As cls_sklad_ZPC_Item
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim db_api As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             db_api.Command = Nothing
             db_api.SQL = "Skladiste_Insert_PROMJENA_CIJENE_ALL"
             db_api.InitializeCommand()
@@ -192,13 +195,15 @@ Partial Public Class cls_db_DATABASE
             db_api.Dispose()
             Return InObj
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Sub DBase_Skladiste_Update_ZPC(ByVal InObj As cls_sklad_ZPC_Item)
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim db_api As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             db_api.Command = Nothing
             db_api.SQL = "Skladiste_Update_PROMJENA_CIJENE_ALL"
             db_api.InitializeCommand()
@@ -229,6 +234,7 @@ Partial Public Class cls_db_DATABASE
 
             db_api.Dispose()
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -238,8 +244,9 @@ Partial Public Class cls_db_DATABASE
     ''' Deletes a price-change document by its key.
     ''' </summary>
     Public Sub DBase_Skladiste_Delete_ZPC(ByVal ZPC_ID As Integer)
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim db_api As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             db_api.Command = Nothing
             db_api.SQL = "Skladiste_Delete_PROMJENA_CIJENE_ALL"
             db_api.InitializeCommand()
@@ -251,6 +258,7 @@ Partial Public Class cls_db_DATABASE
 
             db_api.Dispose()
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Sub
@@ -305,8 +313,9 @@ Partial Public Class cls_db_DATABASE
     ''' Saves all opening stock lines in one table-valued parameter taken from the view.
     ''' </summary>
     Public Sub DBase_Skladiste_Update_POCETNO_STANJE(ByVal InObj As cls_sklad_POCETNO_STANJE_List)
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim db_api As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             db_api.Command = Nothing
             db_api.SQL = "Skladiste_Update_POCETNO_STANJE_ALL"
             db_api.InitializeCommand()
@@ -314,6 +323,7 @@ Partial Public Class cls_db_DATABASE
             db_api.ExecuteScalar()
             db_api.Dispose()
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Sub
