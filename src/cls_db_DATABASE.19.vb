@@ -249,6 +249,8 @@ Partial Public Class cls_db_DATABASE
             DBObj.ExecuteStoredProcedure()
             DBObj.Dispose()
 
+            Return 1
+
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
