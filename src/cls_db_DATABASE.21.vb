@@ -6,10 +6,11 @@ Partial Public Class cls_db_DATABASE
     ''' list object wrapping the first returned table.
     ''' </summary>
     Public Function DBase_Custom_M2PAY_Get_Transakcija(ByVal QueryObj As cls_M2PAY_TRANSAKCIJE_List_Query) As cls_M2PAY_TRANSAKCIJE_List
+        Dim DB_API As cls_db_DATABASE_API = Nothing
         Try
             ' Every call builds its own API object from the current connection string, so a change
             ' to DB_settings takes effect on the next call.
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim results As New DataSet
             DB_API.Command = Nothing
             DB_API.SQL = "xxx_Custom_M2PAY_Get_Transakcije"
@@ -49,6 +50,9 @@ Partial Public Class cls_db_DATABASE
             ' Rethrows as a plain Exception with the same message and the caught exception's own
             ' inner exception. Callers cannot catch SqlException by type, and the caught
             ' exception's stack trace is not carried along.
+            If (DB_API IsNot Nothing) Then
+                DB_API.Dispose()
+            End If
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -205,6 +209,7 @@ Partial Public Class cls_db_DATABASE
                 DB_API.AddParameter("@arbk_ar_barcode", SqlDbType.NVarChar, 30, mod_CONVERT_DATA.mod_convert_data_APP_To_DB_Get_TEXT(inbarkod))
             End If
             DB_API.FillDataSet(results, "list")
+            DB_API.Dispose()
             Return results.Tables(0)
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -242,6 +247,7 @@ Partial Public Class cls_db_DATABASE
             DB_API.Command.CommandTimeout = DB_timeout
             DB_API.AddParameter("@arbk_ar_id_fk", SqlDbType.Int, 12, mod_CONVERT_DATA.mod_convert_data_APP_To_DB_Get_INTEGER(in_ID))
             DB_API.ExecuteStoredProcedure()
+            DB_API.Dispose()
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
