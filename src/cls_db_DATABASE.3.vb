@@ -94,7 +94,12 @@ Partial Public Class cls_db_DATABASE
             End If
 
             x_settings.Command.CommandTimeout = DB_timeout
-            x_settings.FillDataSet(x_data_set, "narucitelji_list")
+            Try
+                x_settings.FillDataSet(x_data_set, "narucitelji_list")
+            Catch
+                x_settings.Dispose()
+                Throw
+            End Try
             '----------------------------------------------------------------------------------------
             Lista_item = New cls_osn_OSOBA_List
             ' Read by index, not by the "narucitelji_list" name, so only the first result set of
@@ -145,7 +150,12 @@ Partial Public Class cls_db_DATABASE
             ' The new key comes back as the scalar result and is written into inObj. The caller's
             ' object therefore holds the database ID once this returns, and the procedure has to
             ' return that key as the first column of its first row.
-            inObj.ID = x_settings.ExecuteScalar()
+            Try
+                inObj.ID = x_settings.ExecuteScalar()
+            Catch
+                x_settings.Dispose()
+                Throw
+            End Try
             '----------------------------------------------------------------------------------------
             x_settings.Dispose()
 
@@ -290,7 +300,12 @@ Partial Public Class cls_db_DATABASE
             x_settings.AddParameter("@tv_note", SqlDbType.NVarChar, 40, mod_convert_data_APP_To_DB_Get_TEXT(inObj.Zabiljeska))
             ' As with contacts, the first returned value becomes inObj.ID. The returned object is
             ' the same instance the caller passed in.
-            inObj.ID = x_settings.ExecuteScalar()
+            Try
+                inObj.ID = x_settings.ExecuteScalar()
+            Catch
+                x_settings.Dispose()
+                Throw
+            End Try
             '----------------------------------------------------------------------------------------
             x_settings.Dispose()
 
