@@ -10,6 +10,7 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Izvjesca_Get_FINANCIJSKO_PO_DJELATNICIMA(ByVal DateStart As Date, ByVal DateEnd As Date) As cls_izvj_Fin_DJELATNICI
         Dim is_dnevni_izvjestaj As Boolean
+        Dim DBApi As cls_db_DATABASE_API = Nothing
         Try
 
             ' A default Date (year 1) as DateEnd marks a daily report. DateEnd is then set to
@@ -22,7 +23,7 @@ Partial Public Class cls_db_DATABASE
             End If
 
             '----------------
-            Dim DBApi As cls_db_DATABASE_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DBApi = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim ds_TAB As DataSet = New DataSet
             Dim DnevniPolog_Kune As Double = 0
             Dim DnevniPolog_Euri As Double = 0
@@ -126,6 +127,7 @@ Partial Public Class cls_db_DATABASE
             Return FinObj
 
         Catch ex As Exception
+            If DBApi IsNot Nothing Then DBApi.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -139,6 +141,7 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Izvjesca_Get_FINANCIJSKO_PO_DJELATNICIMA_PLACANJA(ByVal DateStart As Date, ByVal DateEnd As Date) As cls_izvj_Fin_DJELATNICI_PLACANJA
         Dim is_dnevni_izvjestaj As Boolean
+        Dim DBApi As cls_db_DATABASE_API = Nothing
         Try
 
             If DateEnd.Year = 1 Then
@@ -148,7 +151,7 @@ Partial Public Class cls_db_DATABASE
                 is_dnevni_izvjestaj = False
             End If
             '----------------
-            Dim DBApi As cls_db_DATABASE_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DBApi = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim ds_TAB As DataSet = New DataSet
             Dim DnevniPolog_Kune As Double = 0
             Dim DnevniPolog_Euri As Double = 0
@@ -223,6 +226,7 @@ Partial Public Class cls_db_DATABASE
             Return FinObj
 
         Catch ex As Exception
+            If DBApi IsNot Nothing Then DBApi.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -236,6 +240,7 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Izvjesca_Get_FINANCIJSKO_PO_VRSTAMA_PLACANJA(ByVal DateStart As Date, ByVal DateEnd As Date) As cls_izvj_Fin_VRSTE_PLACANJA
         Dim is_dnevni_izvjestaj As Boolean
+        Dim DBApi As cls_db_DATABASE_API = Nothing
         Try
 
             If DateEnd.Year = 1 Then
@@ -246,7 +251,7 @@ Partial Public Class cls_db_DATABASE
             End If
 
             '----------------
-            Dim DBApi As cls_db_DATABASE_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DBApi = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim ds_TAB As DataSet = New DataSet
             Dim DnevniPolog_Kune As Double = 0
             Dim DnevniPolog_Euri As Double = 0
@@ -371,6 +376,7 @@ Partial Public Class cls_db_DATABASE
             Return FinObj
 
         Catch ex As Exception
+            If DBApi IsNot Nothing Then DBApi.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
