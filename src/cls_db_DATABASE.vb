@@ -55,13 +55,16 @@ Partial Public Class cls_db_DATABASE
         Try
 
             Dim Local_DB_obj As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
-            Local_DB_obj.Command = Nothing
+            Try
+                Local_DB_obj.Command = Nothing
 
-            Local_DB_obj.SQL = inScript
-            Local_DB_obj.InitializeCommand_SQLscript()
-            Local_DB_obj.Command.CommandTimeout = DB_timeout
-            Local_DB_obj.ExecuteStoredProcedure()
-            Local_DB_obj.Dispose()
+                Local_DB_obj.SQL = inScript
+                Local_DB_obj.InitializeCommand_SQLscript()
+                Local_DB_obj.Command.CommandTimeout = DB_timeout
+                Local_DB_obj.ExecuteStoredProcedure()
+            Finally
+                Local_DB_obj.Dispose()
+            End Try
 
 
         Catch ex As Exception
@@ -82,6 +85,7 @@ Partial Public Class cls_db_DATABASE
             Local_DB_obj.InitializeCommand_SQLscript()
             Local_DB_obj.Command.CommandTimeout = DB_timeout
             Local_DB_obj.FillDataSet(Local_DataSet, "result")
+            Local_DB_obj.Dispose()
             ' The result table takes the requested name. Copy returns a new table that belongs to
             ' no DataSet, so the caller can add it to another DataSet.
             Local_DataSet.Tables(0).TableName = in_table_name
@@ -514,6 +518,7 @@ Partial Public Class cls_db_DATABASE
             ' its state across a reload.
             Local_Object_items.Query_ar_id_pk = in_Obj.Query_ar_id_pk
             Local_Object_items.Query_ar_kat_id_fk = in_Obj.Query_ar_kat_id_fk
+            Local_Object_items.Query_ar_grupa_id_fk = in_Obj.Query_ar_grupa_id_fk
             Local_Object_items.Query_ar_sifra = in_Obj.Query_ar_sifra
             Local_Object_items.Query_ar_barcode = in_Obj.Query_ar_barcode
             Local_Object_items.Query_ar_is_active = in_Obj.Query_ar_is_active
