@@ -247,7 +247,7 @@ Public Class cls_db_DATABASE_API
     End Sub
 
     ''' <summary>
-    ''' SqlException is swallowed, leaving the table empty or partly filled.
+    ''' SqlException is rethrown as a plain Exception with the same message and inner exception.
     ''' </summary>
     Public Sub FillDataTable(ByRef oDataTable As DataTable)
 
@@ -261,6 +261,8 @@ Public Class cls_db_DATABASE_API
             DataAdapter.Fill(oDataTable)
 
         Catch se As SqlException
+
+            Throw New Exception(se.Message, se.InnerException)
 
         Finally
 
@@ -323,7 +325,8 @@ Public Class cls_db_DATABASE_API
     End Function
 
     ''' <summary>
-    ''' Builds a quoted literal with month and day unpadded, e.g. '...-3-5' for day 5 of month 3.
+    ''' Builds a quoted literal with no separators and month and day padded, e.g. '....0305' for
+    ''' day 5 of month 3.
     ''' The time part is dropped.
     ''' </summary>
     Public Function Date_to_SQLDate(ByVal myDate As Date) As String
@@ -331,9 +334,9 @@ Public Class cls_db_DATABASE_API
         Date_to_SQLDate = ""
         Try
 
-            Date_to_SQLDate = "'" & myDate.Year.ToString & "-" & _
-            myDate.Month.ToString & "-" & _
-            myDate.Day.ToString & "'"
+            Date_to_SQLDate = "'" & myDate.Year.ToString("0000") & _
+            myDate.Month.ToString("00") & _
+            myDate.Day.ToString("00") & "'"
 
         Catch ex As Exception
 
