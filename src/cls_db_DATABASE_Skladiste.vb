@@ -5,13 +5,14 @@ Partial Public Class cls_db_DATABASE
 
     Public Function DBase_Skladiste_Get_PRIMKA_INIT() As BluePOSM.cls_sklad_PRIMKA_Item
 
+        Dim dbapi_TEMP As BluePOSM.cls_db_DATABASE_API = Nothing
         Try
             Dim primkaItem As BluePOSM.cls_sklad_PRIMKA_Item = New BluePOSM.cls_sklad_PRIMKA_Item
             Dim ds As DataSet = New DataSet
 
             Dim RetVal As Integer
 
-            Dim dbapi_TEMP As BluePOSM.cls_db_DATABASE_API = New BluePOSM.cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            dbapi_TEMP = New BluePOSM.cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             dbapi_TEMP.Command = Nothing
             dbapi_TEMP.SQL = "Skladiste_Get_INIT_PRIMKA"
 
@@ -168,8 +169,6 @@ Partial Public Class cls_db_DATABASE
             ' over the same rows as ArtikliList_DTable.
             primkaItem.ArtikliList_DView = primkaItem.ArtikliList_DTable.DefaultView
 
-            dbapi_TEMP.Dispose()
-
             Return primkaItem
 
         Catch ex As Exception
@@ -177,17 +176,21 @@ Partial Public Class cls_db_DATABASE
             ' Callers therefore do not see ex's own type or stack trace.
             Throw New System.Exception(ex.Message, ex.InnerException)
 
+        Finally
+            If dbapi_TEMP IsNot Nothing Then dbapi_TEMP.Dispose()
+
         End Try
 
     End Function
 
     Public Function DBase_Skladiste_Set_PRIMKA_WRITE_MODE(ByVal PrimkaID As Integer) As Integer
 
+        Dim dbapi_TEMP As BluePOSM.cls_db_DATABASE_API = Nothing
         Try
 
             Dim RetVal As Integer
 
-            Dim dbapi_TEMP As BluePOSM.cls_db_DATABASE_API = New BluePOSM.cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            dbapi_TEMP = New BluePOSM.cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             dbapi_TEMP.Command = Nothing
             dbapi_TEMP.SQL = "Skladiste_Set_PRIMKA_WRITE_MODE"
 
@@ -203,12 +206,13 @@ Partial Public Class cls_db_DATABASE
 
             If (dbapi_TEMP.Command.Parameters("@RetVal").Value IsNot DBNull.Value) Then RetVal = dbapi_TEMP.Command.Parameters("@RetVal").Value Else RetVal = -1
 
-            dbapi_TEMP.Dispose()
-
             Return RetVal
 
         Catch ex As Exception
             Throw New System.Exception(ex.Message, ex.InnerException)
+
+        Finally
+            If dbapi_TEMP IsNot Nothing Then dbapi_TEMP.Dispose()
 
         End Try
 
