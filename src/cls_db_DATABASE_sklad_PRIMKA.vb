@@ -62,7 +62,7 @@ Partial Public Class cls_db_DATABASE
                 outPrimka_Item.Napomena = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(DS.Tables(0).Rows(0)("pr_napomena"))
                 outPrimka_Item.Proknjizeno = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(DS.Tables(0).Rows(0)("pr_proknjizeno"))
                 outPrimka_Item.StornoSign = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(DS.Tables(0).Rows(0)("pr_storno_sign"))
-                outPrimka_Item.Storno_ID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DS.Tables(0).Rows(0)("pr_storno_sign"))
+                outPrimka_Item.Storno_ID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DS.Tables(0).Rows(0)("pr_storno_id_fk"))
                 outPrimka_Item.Storno_pr_sys_broj = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DS.Tables(0).Rows(0)("pr_sys_broj_storno"))
                 outPrimka_Item.Storno_pr_broj = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(DS.Tables(0).Rows(0)("pr_broj_storno"))
                 outPrimka_Item.ZPC_ID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(DS.Tables(0).Rows(0)("pr_pcz_id_fk"))
