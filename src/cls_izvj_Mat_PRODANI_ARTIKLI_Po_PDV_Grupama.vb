@@ -198,7 +198,6 @@ Public Class cls_izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama
                     ArticleRow.Item("TOT_PDV") = PoreznaGrRow.Item("Tot_PDV")
                     ArticleRow.Item("TOT_UKUPNO") = PoreznaGrRow.Item("Tot_UKUPNO")
                     ArticleRow.Item("TOT_POV_NAK") = PoreznaGrRow.Item("Tot_POV_NAK")
-                    Exit For
                 End If
             Next
         Next
