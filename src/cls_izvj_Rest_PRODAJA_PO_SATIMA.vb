@@ -69,8 +69,9 @@ Public Class cls_izvj_Rest_PRODAJA_PO_SATIMA
             SortBy_Description = ""
             '
         Catch ex As Exception
-            ' Errors are only logged, so the object may be left without a view.
+            ' Errors are logged and passed on to the caller.
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("6633436676" & vbCrLf & ex.ToString)
+            Throw
         End Try
     End Sub
     '
