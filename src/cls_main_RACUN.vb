@@ -1759,12 +1759,12 @@ Public Class cls_main_RACUN
 
             If diff <> 0 Then
 
-                ' The whole gap goes to the row with the largest rs_iznos_VPC, whatever its
-                ' gpdv_type. Only a positive amount can be chosen, so when every row is zero or
-                ' negative, as on a cancellation, no row is adjusted and the gap stays.
+                ' The whole gap goes to the gpdv_type 1 row with the largest rs_iznos_VPC. Only
+                ' a positive amount can be chosen, so when every such row is zero or negative,
+                ' as on a cancellation, no row is adjusted and the gap stays.
                 For Each r As DataRow In Me.StavkeRacunaDTable_Fisk2.Rows
                     price_VPC = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(r.Item("rs_iznos_VPC"))
-                    If price_VPC > max_amount Then
+                    If price_VPC > max_amount AndAlso mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(r.Item("gpdv_type")) = 1 Then
                         row_max = r
                         max_amount = price_VPC
                     End If
