@@ -38,7 +38,7 @@ Public Class cls_main_RACUN_OTVORENI_List
     Public Sub Insert_OTVORENI_RACUN(ByVal inObj As cls_main_RACUN)
 
         inObj.Nadnevak_Vrijeme = Now
-        inObj.tmp_var = Now.ToString("yyyyMMddhhmmssfff")
+        inObj.tmp_var = Now.ToString("yyyyMMddHHmmssfff")
 
         Otvoreni_Racuni_List.Add(inObj)
 
