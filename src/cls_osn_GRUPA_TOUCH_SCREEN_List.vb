@@ -40,15 +40,15 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_List
             Dim nrTables As Integer = Grupe_DTable.Rows.Count
             ' This is the number of article rows, not columns.
             Dim nrColumns As Integer = ListaArtikala_DView.Count
+            ' The top-sellers table is created before the group loop, so it is always
+            ' Tables(0), even with zero group rows.
+            If TopArtikli_DTable IsNot Nothing Then
+                cTabName = strMAIN_TOP_ARTIKLI
+                Dim TopArtikliTable As DataTable = GetEmptyDataTable(cTabName, -1, -1)
+                TopArtikliTable.Columns.Add("Kolicina", Type.GetType("System.Double"))
+                FullList_DSet.Tables.Add(TopArtikliTable)
+            End If
             For GroupIndex = 0 To nrTables - 1
-                ' The top-sellers table is created only on the first pass of the group loop,
-                ' so it is always Tables(0). With zero group rows it is never created.
-                If TopArtikli_DTable IsNot Nothing And GroupIndex = 0 Then
-                    cTabName = strMAIN_TOP_ARTIKLI
-                    Dim TopArtikliTable As DataTable = GetEmptyDataTable(cTabName, -1, -1)
-                    TopArtikliTable.Columns.Add("Kolicina", Type.GetType("System.Double"))
-                    FullList_DSet.Tables.Add(TopArtikliTable)
-                End If
 
                 ' Inactive groups get no table, so their articles are dropped later because no
                 ' table name matches.
@@ -216,6 +216,7 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_List
                                              in_ArticleRow("ar_cijena_mpc_1"), _
                                              in_ArticleRow("ar_color_index"), _
                                              in_ArticleRow("ar_size_index"), _
+                                             DBNull.Value, _
                                              ProdanaKolicina)
         Catch ex As Exception
             mod_log_ErrorFileWrite("457222" & vbNewLine & ex.ToString)
