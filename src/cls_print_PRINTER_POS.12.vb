@@ -107,7 +107,7 @@ Partial Public Class cls_print_PRINTER_POS
             API_PRINT_BOLD_2_Centered(str_PRINT_UKUPNE_VRIJEDNOSTI)
 
             API_PRINT_NORMAL_Enter()
-            API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_UKUPNA_KOLICINA, In_Obj.v__T_O_T_A_L__KOLICINA.ToString("####,##0.00"))
+            API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_UKUPNA_KOLICINA, In_Obj.v__T_O_T_A_L__KOLICINA.ToString("####,###0.000"))
             API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_POVRATNA_NAKNADA, In_Obj.v__T_O_T_A_L__POV_NAK.ToString("####,##0.00"))
             API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_OSNOVICA, In_Obj.v__T_O_T_A_L__OSNOVICA.ToString("####,##0.00"))
 
