@@ -404,9 +404,9 @@ Partial Public Class cls_print_PRINTER_POS
                 var_tv_mjesto_postanski_broj = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(InObj.Lista_DView.Item(i).Item("tv_mjesto_postanski_broj")))
 
                 If var_tv_mjesto_postanski_broj = -1 Then
-                    var_do_mjesto_postanski_broj_print = CStr(-1)
+                    var_do_mjesto_postanski_broj_print = ""
                 Else
-                    var_do_mjesto_postanski_broj_print = var_tv_mjesto_postanski_broj.ToString
+                    var_do_mjesto_postanski_broj_print = var_tv_mjesto_postanski_broj.ToString & " "
                 End If
 
                 If var_tv_adresa <> "" Then
@@ -415,9 +415,9 @@ Partial Public Class cls_print_PRINTER_POS
 
                 If var_tv_mjesto <> "" Then
                     If var_adresaMjesto <> "" Then
-                        var_adresaMjesto = var_adresaMjesto & ", " & CStr(var_tv_mjesto_postanski_broj) & " " & var_tv_mjesto
+                        var_adresaMjesto = var_adresaMjesto & ", " & var_do_mjesto_postanski_broj_print & var_tv_mjesto
                     Else
-                        var_adresaMjesto = CStr(var_tv_mjesto_postanski_broj) & " " & var_tv_mjesto
+                        var_adresaMjesto = var_do_mjesto_postanski_broj_print & var_tv_mjesto
                     End If
 
                 End If
