@@ -572,7 +572,7 @@ Partial Public Class cls_print_PRINTER_POS
                 v_Rect_ImgAndText_Text.X = v_Rect_PAPER_LEFT
         End Select
 
-        v_Rect_ImgAndText_Text.Width = v_Rect_PAPER_LEFT + v_Rect_PAPER_WIDTH - Img_Width - Margin_Image_Text
+        v_Rect_ImgAndText_Text.Width = v_Rect_PAPER_WIDTH - Img_Width - Margin_Image_Text
         v_Rect_ImgAndText_Text.Y = Cur_Position_Y
 
         Dim NumberOfCharactersCanFit As Integer
