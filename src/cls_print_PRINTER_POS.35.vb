@@ -138,7 +138,7 @@ Partial Public Class cls_print_PRINTER_POS
 
             ' If adding this word overflows the line, the line built before it is emitted and the
             ' word starts the next line.
-            If tempString.Length > (TotalCharNr - SpacesNr) Then
+            If tempString.Length > (TotalCharNr - SpacesNr) AndAlso tempSTRING_testLEN <> "" Then
                 tempString = strPomocna(i)
 
                 'add to NEW
@@ -157,6 +157,9 @@ Partial Public Class cls_print_PRINTER_POS
         Next
 
         If tempString <> "" Then
+            If tempSTRING_testLEN.Length > (TotalCharNr - SpacesNr) Then
+                tempSTRING_testLEN = tempSTRING_testLEN.Substring(0, TotalCharNr - SpacesNr)    'OVO TRIMA WORD AKO JE PREVELIK
+            End If
             ReDim Preserve StringArray(i_count)
             StringArray(i_count) = strSpace & tempSTRING_testLEN
         End If
