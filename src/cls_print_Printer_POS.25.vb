@@ -100,7 +100,7 @@ Partial Public Class cls_print_PRINTER_POS
             API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_UK_POV_NAK, InObj.Count_Zateceno_POVRATNA_NAKNADA.ToString("####,##0.00"))
             API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_UK_PO_NAB_VPC, InObj.Count_Zateceno_Nabava_OSNOVICA.ToString("####,##0.00"))
             API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_OSNOVICA, InObj.Count_Zateceno_Zaduzenje_OSNOVICA.ToString("####,##0.00"))
-            If varConfig_FISKALIZACIJA.v_U_Sustavu_PDV Then API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_PDV, InObj.Count_Razlika_Zaduzenje_PDV.ToString("####,##0.00"))
+            If varConfig_FISKALIZACIJA.v_U_Sustavu_PDV Then API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_PDV, InObj.Count_Zateceno_Zaduzenje_PDV.ToString("####,##0.00"))
             API_PRINT_BOLD_1_LeftAndRight_Smart(str_PRINT_UKUPNO, InObj.Count_Zateceno_Zaduzenje_UKUPNO.ToString("####,##0.00"))
 
             API_PRINT_NORMAL_Enter()
