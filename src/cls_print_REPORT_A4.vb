@@ -118,6 +118,7 @@ Public Class cls_print_REPORT_A4
     Dim pageImage As Image = Image.FromStream(m_streams(m_currentPageIndex))
     ' The image is stretched to the full page bounds, not the printable margins.
     ev.Graphics.DrawImage(pageImage, ev.PageBounds)
+    pageImage.Dispose()
     m_currentPageIndex += 1
     ev.HasMorePages = (m_currentPageIndex < m_streams.Count)
   End Sub
