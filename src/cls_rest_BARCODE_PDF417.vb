@@ -83,7 +83,10 @@ Public Class cls_rest_BARCODE_PDF417
         ' https://github.com/zxing/zxing/wiki/Barcode-Contents
         ' https://github.com/zxing/zxing/blob/master/com.google.zxing.client.j2se/src/com/google/zxing/client/j2se/CommandLineRunner.java
 
-        Dim result = New System.Drawing.Bitmap(writer.Write(in_text))
+        Dim result As System.Drawing.Bitmap
+        Using source_image = writer.Write(in_text)
+            result = New System.Drawing.Bitmap(source_image)
+        End Using
 
         Return result
 
@@ -104,9 +107,9 @@ Public Class cls_rest_BARCODE_PDF417
 
     Private Function Get_Strucured_Iznos_String(in_value As Double, max_width As Integer) As String
 
-        ' Example: 1234.5 gives "1,234.50", then "123450", then "000000000123450". Both "," and
-        ' "." are removed, so the result is in hundredths whichever culture sets the separators.
-        Dim string_return As String = in_value.ToString("####,##0.00")
+        ' Example: 1234.5 gives "1,234.50", then "123450", then "000000000123450". The invariant
+        ' culture supplies "," and "."; both are removed, so the result is in hundredths.
+        Dim string_return As String = in_value.ToString("####,##0.00", System.Globalization.CultureInfo.InvariantCulture)
 
         ' NAMJENA - uklanjanje separatora za disanje teksta
         string_return = string_return.Replace(",", "")
