@@ -70,10 +70,12 @@ Public Class cls_ser_DISPLAY_KUPAC
     Public Function ClosePort() As Boolean
         Try
             COM_Obj.Close()
+            Return True
         Catch ex As Exception
             '###############################################################################################################
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("23420000" & vbNewLine & ex.ToString)
             '###############################################################################################################
+            Return False
         End Try
     End Function
 
