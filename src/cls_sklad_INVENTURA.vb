@@ -138,6 +138,8 @@ Public Class cls_sklad_INVENTURA_List
         'init brojke
         Me.Count_Razlika_Count_POVRATNA_NAKNADA = 0
         Me.Count_Razlika_Nabava_OSNOVICA = 0
+        Me.Count_Razlika_Nabava_PDV = 0
+        Me.Count_Razlika_Nabava_UKUPNO = 0
         Me.Count_Razlika_Zaduzenje_OSNOVICA = 0
         Me.Count_Razlika_Zaduzenje_PDV = 0
         Me.Count_Razlika_Zaduzenje_UKUPNO = 0
