@@ -60,7 +60,7 @@ Public Class cls_sklad_REPORT_Dostupnost_Info
         'ako proslo cijelo - dodaj novi
 
 
-        Artikli_DTable_NEW.Rows.Add(inRow.Item("ar_naziv"), inRow.Item("rs_kolicina"), inRow.Item("STANJE_SKLADISTA"))
+        Artikli_DTable_NEW.Rows.Add(tmp_ar_naziv, tmp_rs_kolicina, inRow.Item("STANJE_SKLADISTA"))
 
     End Sub
 
