@@ -227,18 +227,16 @@ Public Class frm_Custom_CALVATEC_Main
 
                         Try
 
-                            ' The second argument True opens the file for appending. Choosing an
-                            ' existing file therefore adds this CSV text after its current content
-                            ' instead of replacing it. Code page 1250 (Windows Central European)
+                            ' The second argument False replaces any existing content of the
+                            ' chosen file. Code page 1250 (Windows Central European)
                             ' is used, not UTF-8.
-                            SaveFileStream = New System.IO.StreamWriter(SaveFileDialog1.FileName, True, System.Text.Encoding.GetEncoding(1250))
-                            SaveFileStream.Write(CSVObj.Get_CSV_String)
+                            SaveFileStream = New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.GetEncoding(1250))
                             Try
-                                ' A failure while closing is ignored, and the success message is
-                                ' still shown.
+                                SaveFileStream.Write(CSVObj.Get_CSV_String)
+                                ' A failure while closing goes to the error message below.
                                 SaveFileStream.Close()
-                            Catch ex As Exception
-
+                            Finally
+                                SaveFileStream.Dispose()
                             End Try
                             'MESSAGE
                             Dim message_box As New frm_Pub_MESSAGEBOX("Akcija kreiranja CSV datoteke " & SaveFileDialog1.FileName & " uspješno završena.", mod_CONSTANTS.Enum_MessageBox.MSG_INFO)
@@ -339,11 +337,11 @@ Public Class frm_Custom_CALVATEC_Main
                     ' current directory. The file is opened for appending, so a second transfer
                     ' within the same minute adds to the same file.
                     SaveFileStream = New System.IO.StreamWriter(mod_custom_CALVATEC_DEFAULT_FOLDER & File_Name, True, System.Text.Encoding.GetEncoding(1250))
-                    SaveFileStream.Write(CSVObj.Get_CSV_String)
                     Try
+                        SaveFileStream.Write(CSVObj.Get_CSV_String)
                         SaveFileStream.Close()
-                    Catch ex As Exception
-
+                    Finally
+                        SaveFileStream.Dispose()
                     End Try
 
                     'IZVRŠI BACKUP BAT
