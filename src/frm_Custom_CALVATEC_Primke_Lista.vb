@@ -362,7 +362,7 @@ Public Class frm_Custom_CALVATEC_Primke_Lista
             Dim my_directory As String = ""
             Dim ext As String = "xls"
             Dim FileName As String = mod_public_Check_And_CorrectFileName(xl_file)
-            Dim saveFileDialog As SaveFileDialog = New SaveFileDialog
+            Using saveFileDialog As SaveFileDialog = New SaveFileDialog
             saveFileDialog.DefaultExt = "." & ext
             saveFileDialog.Filter = ext & " Files|*." & ext
             saveFileDialog.FileName = FileName
@@ -377,6 +377,7 @@ Public Class frm_Custom_CALVATEC_Primke_Lista
             Else
                 Exit Sub
             End If
+            End Using
             ' This guards against the dialog returning OK with an empty file name.
             If my_directory = "" Then
                 Exit Sub
@@ -398,17 +399,21 @@ Public Class frm_Custom_CALVATEC_Primke_Lista
                     Catch ex As System.Exception
                         Dim myform As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
                         myform.ShowDialog()
+                        myform.Dispose()
                     End Try
                 End If
+                msg.Dispose()
                 '
             Else
                 Dim msg As New frm_Pub_MESSAGEBOX(str_Excel_MsgBox_FILE_CREATED & vbNewLine & my_directory & ".", Enum_MessageBox.MSG_INFO)
                 msg.ShowDialog()
+                msg.Dispose()
             End If
 
         Catch ex As System.Exception
             Dim msg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             msg.ShowDialog()
+            msg.Dispose()
             mod_log_ErrorFileWrite("499088877704" & vbNewLine & ex.ToString)
             Exit Sub
         End Try
@@ -433,6 +438,7 @@ Public Class frm_Custom_CALVATEC_Primke_Lista
                 Dim myform As New frm_Custom_CALVATEC_Primka_Item
                 myform.SetData(ObjItem)
                 myform.ShowDialog()
+                myform.Dispose()
                 '
             End If
 
