@@ -13,6 +13,7 @@ Public Class frm_Custom_CALVATEC_Racuni_MultiPrint
     Private FormTriedToClose As Boolean = False
     Private Thread_PRINT As Thread                          '###// odvojen thread (od GUI programa) koji obrađuje podatke i isppis računa
     Private Return_obj As New cls_main_RACUN
+    Private PrintFailed As Boolean = False                  '###// set by the worker when the batch stops on an error
 
     Private v_count_TOTAL As Integer = 0
     Private v_count_CURRENT As Integer = 0
@@ -210,6 +211,7 @@ Public Class frm_Custom_CALVATEC_Racuni_MultiPrint
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("35110007" & vbNewLine & ex.ToString)
+            PrintFailed = True
             ' The form must still be closed after a failure. Without this, FormCloseOK stays False
             ' and the dialog can never be closed.
             CallDelegate_CloseForm()
@@ -340,7 +342,11 @@ Public Class frm_Custom_CALVATEC_Racuni_MultiPrint
             ' FormCloseOK must be set before DialogResult, because assigning DialogResult closes a
             ' modal dialog and FormClosing would otherwise cancel that close.
             Me.FormCloseOK = True
-            Me.DialogResult = Windows.Forms.DialogResult.OK
+            If PrintFailed = True Then
+                Me.DialogResult = Windows.Forms.DialogResult.Abort
+            Else
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+            End If
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("35110013" & vbNewLine & ex.ToString)
