@@ -74,8 +74,9 @@ Public Class frm_Custom_SOLSATO_Djelatnik_Opcije
             ' Any non-Nothing AccessibleName marks the option as not allowed. The dialog then
             ' stays open, because DialogResult is left unset.
             If Not (Btn.AccessibleName Is Nothing) Then
-                Dim frm_cancel As New frm_Pub_MESSAGEBOX_TIMER(str_frmUserTools_MsgBox_OptionNotAllowed, Enum_MessageBox.MSG_ERROR)
-                frm_cancel.ShowDialog()
+                Using frm_cancel As New frm_Pub_MESSAGEBOX_TIMER(str_frmUserTools_MsgBox_OptionNotAllowed, Enum_MessageBox.MSG_ERROR)
+                    frm_cancel.ShowDialog()
+                End Using
             Else
                 ' The control Name is returned, not its caption, so renaming a button changes what
                 ' the caller receives.
