@@ -196,6 +196,8 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
             modFile_SaveObject_Serialized(varConfig_MDF_BACKUP, app_directory & "\" & str_CONFIG_FILE_NAME_MDF_Backup)
 
         Catch ex As Exception
+            Dim Msgbox As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            Msgbox.ShowDialog()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("10604478004" & vbNewLine & ex.ToString())
         End Try
 
