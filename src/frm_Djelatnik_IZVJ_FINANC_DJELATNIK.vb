@@ -115,6 +115,7 @@ Public Class frm_Djelatnik_IZVJ_FINANC_DJELATNIK
             Dim vMyForm As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, Me.CurrentDetailObj.tot_TOTAL)
             vMyForm.SetPrintObjectAndIndex(Me.CurrentDetailObj, Enum_PrintIndex.PRINT_DJELATNIK_PROMET)
             vMyForm.ShowDialog()
+            vMyForm.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("332891007" & vbNewLine & ex.ToString)
         End Try
