@@ -378,6 +378,8 @@ Public Class frm_Djelatnik_OPCIJE_NACINI_PLACANJA_VISE
                 Case "btn_placanje_1_Clear"
                     txt_placanje_1_Name.Clear()
                     txt_placanje_1_Iznos.Clear()
+                    lbl_placanje_1_ID.Text = "-1"
+                    lbl_placanje_1_cat_ID.Text = -1
                     txt_placanje_1_Name.Select()
                     txt_placanje_1_Name.Focus()
                 Case "btn_placanje_1_Izacunaj"
@@ -393,6 +395,8 @@ Public Class frm_Djelatnik_OPCIJE_NACINI_PLACANJA_VISE
                 Case "btn_placanje_2_Clear"
                     txt_placanje_2_Name.Clear()
                     txt_placanje_2_Iznos.Clear()
+                    lbl_placanje_2_ID.Text = "-1"
+                    lbl_placanje_2_cat_ID.Text = -1
                     txt_placanje_2_Name.Select()
                     txt_placanje_2_Name.Focus()
 
@@ -408,6 +412,8 @@ Public Class frm_Djelatnik_OPCIJE_NACINI_PLACANJA_VISE
                 Case "btn_placanje_3_Clear"
                     txt_placanje_3_Name.Clear()
                     txt_placanje_3_Iznos.Clear()
+                    lbl_placanje_3_ID.Text = "-1"
+                    lbl_placanje_3_cat_ID.Text = -1
                     txt_placanje_3_Name.Select()
                     txt_placanje_3_Name.Focus()
 
@@ -475,6 +481,7 @@ Public Class frm_Djelatnik_OPCIJE_NACINI_PLACANJA_VISE
                 txt_placanje_1_Name.Text = np_name
                 lbl_placanje_1_cat_ID.Text = CStr(np_cat)
             End If
+            Frm_NACINI_PLACANJA.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("4076504014" & vbNewLine & ex.ToString)
@@ -494,6 +501,7 @@ Public Class frm_Djelatnik_OPCIJE_NACINI_PLACANJA_VISE
                 txt_placanje_2_Name.Text = np_name
                 lbl_placanje_2_cat_ID.Text = CStr(np_cat)
             End If
+            Frm_NACINI_PLACANJA.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("4076504015" & vbNewLine & ex.ToString)
@@ -513,6 +521,7 @@ Public Class frm_Djelatnik_OPCIJE_NACINI_PLACANJA_VISE
                 txt_placanje_3_Name.Text = np_name
                 lbl_placanje_3_cat_ID.Text = CStr(np_cat)
             End If
+            Frm_NACINI_PLACANJA.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("4076504016" & vbNewLine & ex.ToString)
