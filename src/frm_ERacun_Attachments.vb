@@ -101,8 +101,7 @@ Public Class Frm_ERacun_Attachments
     End Sub
 
     ''' <summary>
-    ''' Loads only the three text fields from the invoice. The document link boxes are not loaded
-    ''' and keep whatever they already hold.
+    ''' Loads the three text fields and the three document link boxes from the invoice.
     ''' </summary>
     Public Sub setData(ByVal inObj As cls_main_RACUN)
 
@@ -114,6 +113,10 @@ Public Class Frm_ERacun_Attachments
             Me.txt_poslovni_proces.Text = Me.CurRacun.Fisk2_POSLOVNI_PROCES
             Me.txt_sifra_poslovne_jedinice.Text = Me.CurRacun.Fisk2_SIFRA_POSLOVNE_JEDINICE
             Me.txt_broj_narudzbenice.Text = Me.CurRacun.Fisk2_BROJ_NARUDZBENICE
+
+            Me.txt_link_DOC1.Text = Me.CurRacun.Fisk2_Add_Doc_PDF_Link_1
+            Me.txt_link_DOC2.Text = Me.CurRacun.Fisk2_Add_Doc_PDF_Link_2
+            Me.txt_link_DOC3.Text = Me.CurRacun.Fisk2_Add_Doc_PDF_Link_3
 
 
         Catch ex As Exception
@@ -564,7 +567,7 @@ Public Class Frm_ERacun_Attachments
 
             Me.PoslProcesi_DTable = mod_datatables_get_ERACUN_POSLOVNI_PROCESI()
 
-            Dim LS As frm_Pub_LIST_SELECT_MEDIUM = New frm_Pub_LIST_SELECT_MEDIUM
+            Using LS As frm_Pub_LIST_SELECT_MEDIUM = New frm_Pub_LIST_SELECT_MEDIUM
 
             LS.enum_FormSelectMedData = Enum_SelectListMedium.POSLOVNI_PROCESI
 
@@ -586,6 +589,8 @@ Public Class Frm_ERacun_Attachments
                 ' On cancel the current business process text is left unchanged.
                 Exit Sub
             End If
+
+            End Using
 
         Catch ex As Exception
         End Try
