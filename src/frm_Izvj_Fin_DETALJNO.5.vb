@@ -310,8 +310,9 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
 
             ' ShowDialog is modal, so the log entry is written only after the user closes the
             ' message box.
-            Dim frm As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
-            frm.ShowDialog()
+            Using frm As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
+                frm.ShowDialog()
+            End Using
 
             ' The fixed prefix is written ahead of the exception text in every log entry from this
             ' method.
