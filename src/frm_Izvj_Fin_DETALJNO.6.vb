@@ -52,10 +52,10 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
                 ' and the total is right-aligned in the second.
                 For INDEX = 0 To varCurrentObj_Fin_Po_Kategorijama_Porezi.Promet_PO_KATEGORIJAMA_DTable.Rows.Count - 1
 
-                    ' Reads TOTAL by direct conversion, not through the converter used for the tax
-                    ' tables. The cell must convert to Double, or the whole report stops at the
-                    ' Catch.
-                    Dim value As Double = varCurrentObj_Fin_Po_Kategorijama_Porezi.Promet_PO_KATEGORIJAMA_DTable.Rows(INDEX).Item("TOTAL")
+                    ' Reads TOTAL through the same converter used for the tax tables.
+                    Dim value As Double = mod_convert_data_DB_To_APP_Get_DOUBLE( _
+                        varCurrentObj_Fin_Po_Kategorijama_Porezi.Promet_PO_KATEGORIJAMA_DTable.Rows(INDEX).Item("TOTAL") _
+                    )
 
                     ' NAZIV KATEGORIJE
                     rtxt.Text += mod_text_format_Add_SPACES_AFTER( _
