@@ -106,6 +106,7 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
                             StartOption_FIN_KATEGORIJE_ARTIKALA_EMAIL_SEND()
                     End Select
             End Select
+            varFrmSelect.Dispose()
 
         Catch ex As Exception
             ' The user sees the full exception text with its stack trace here. The PDF and e-mail
