@@ -553,6 +553,7 @@ Public Class frm_Izvj_Fin_DJELATNICI_PLACANJA
             ' failure here leaves the detail box incomplete.
             Dim FrmMsg As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
             FrmMsg.ShowDialog()
+            FrmMsg.Dispose()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("86281014" & vbCrLf & ex.ToString)
         End Try
@@ -643,6 +644,7 @@ Public Class frm_Izvj_Fin_DJELATNICI_PLACANJA
                 Case 5
                     StartOption_EMAIL_SEND()
             End Select
+            FrmPrintSelect.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("3400670000" & vbCrLf & ex.ToString)
         End Try
@@ -653,6 +655,7 @@ Public Class frm_Izvj_Fin_DJELATNICI_PLACANJA
             Dim FRM As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, varCurrentObj_Fin_Po_Djelatnicima_Placanja.tot_TOTAL)
             FRM.SetPrintObjectAndIndex(varCurrentObj_Fin_Po_Djelatnicima_Placanja, mod_CONSTANTS.Enum_PrintIndex.PRINT_IZVJ_FIN_PO_DJELATNICIMA_PLACANJA)
             FRM.ShowDialog()
+            FRM.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("3400670001" & vbCrLf & ex.ToString)
         End Try
@@ -662,6 +665,7 @@ Public Class frm_Izvj_Fin_DJELATNICI_PLACANJA
             Dim FRM As New frm_Pub_PRINT_A4
             FRM.StartPrint(varCurrentObj_Fin_Po_Djelatnicima_Placanja, mod_CONSTANTS.Enum_PrintIndex.PRINT_IZVJ_FIN_PO_DJELATNICIMA_PLACANJA)
             FRM.ShowDialog()
+            FRM.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("3400670002" & vbCrLf & ex.ToString)
         End Try
@@ -685,6 +689,7 @@ Public Class frm_Izvj_Fin_DJELATNICI_PLACANJA
             ' Shows only ex.Message to the user. The full exception goes to the log.
             Dim FRMMSG As New frm_Pub_MESSAGEBOX(ex.Message, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
             FRMMSG.ShowDialog()
+            FRMMSG.Dispose()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("3400670003" & vbCrLf & ex.ToString)
         End Try
@@ -705,6 +710,7 @@ Public Class frm_Izvj_Fin_DJELATNICI_PLACANJA
         Catch ex As Exception
             Dim FRMMSG As New frm_Pub_MESSAGEBOX(ex.Message, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
             FRMMSG.ShowDialog()
+            FRMMSG.Dispose()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("3400670004" & vbCrLf & ex.ToString)
         End Try
