@@ -378,6 +378,7 @@ Public Class frm_Izvj_Knjiga_RACUNI_IZLAZNI
             ' Indices 2 to 5 map to A4, PDF, Excel and e-mail. Any other value, for example after
             ' closing the menu, does nothing.
             Dim SelectedMenuOption As Integer = frmMenu.v_Selected_Index
+            frmMenu.Dispose()
 
             If SelectedMenuOption = 2 Then
                 Call StartOption_PRINT_A4()
@@ -406,6 +407,7 @@ Public Class frm_Izvj_Knjiga_RACUNI_IZLAZNI
             ' The data is handed over before the dialog opens.
             frmPrint.StartPrint(Me.var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_KNJIGA_IZLAZNIH_RACUNA)
             frmPrint.ShowDialog()
+            frmPrint.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("45006701" & vbNewLine & ex.ToString)
