@@ -347,6 +347,7 @@ Public Class frm_Izvj_Knjiga_RACUNI_ULAZNI
                 StartOption_EMAIL_SEND()
 
             End If
+            var_FormPrintSelect.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("2300400" & vbNewLine & ex.ToString)
         End Try
@@ -358,6 +359,7 @@ Public Class frm_Izvj_Knjiga_RACUNI_ULAZNI
             var_FormA4.StartPrint(Me.var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_KNJIGA_ULAZNIH_RACUNA)
 
             var_FormA4.ShowDialog()
+            var_FormA4.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("2300401" & vbNewLine & ex.ToString)
