@@ -467,7 +467,7 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
 
             ' ----------------------------------------------------------------------------------
             ' OTVORI FORMU
-            Dim frm As New frm_Pub_PRINT_SELECT()
+            Using frm As New frm_Pub_PRINT_SELECT()
             ' The selection form is modal. Its v_Selected_Index picks the output: 1 POS, 2 A4, 3
             ' PDF, 4 Excel, 5 e-mail. Any other value, such as closing without a choice, does
             ' nothing.
@@ -485,6 +485,7 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
                 Case 4 : StartOption_CREATE_EXCEL()
                 Case 5 : StartOption_EMAIL_SEND()
             End Select
+            End Using
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("6829600428" & vbNewLine & ex.ToString)
@@ -495,11 +496,12 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
         Try
 
             ' ----------------------------------------------------------------------------
-            Dim frm As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_CurrentObj.Tot_DnevniPromet_Fin_VRSTE_PLACANJA_Obj.tot_TOTAL)
+            Using frm As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_CurrentObj.Tot_DnevniPromet_Fin_VRSTE_PLACANJA_Obj.tot_TOTAL)
             ' The print index passed here must match the one the PDF, Excel and A4 paths use for
             ' this report.
             frm.SetPrintObjectAndIndex(var_CurrentObj, mod_CONSTANTS.Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA)
             frm.ShowDialog()
+            End Using
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("6829600429" & vbNewLine & ex.ToString)
@@ -510,9 +512,10 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
     Public Sub StartOption_PRINT_A4()
         Try
 
-            Dim frm As New frm_Pub_PRINT_A4()
+            Using frm As New frm_Pub_PRINT_A4()
             frm.StartPrint(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA)
             frm.ShowDialog()
+            End Using
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("6829600430" & vbNewLine & ex.ToString)
