@@ -549,6 +549,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupi
                 Var_CurObj_ProdaniArtikli.SortBy_Index = CType(frm_ListSelect.sel_SortByRow.Cells("SortIndex").Value, Integer)
                 Call Apply_SortByCurrentIndex()
             End If
+            frm_ListSelect.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("307600817" & vbNewLine & ex.ToString)
@@ -805,6 +806,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupi
                 Case Enum_PrintSelect.PRINT_EMAIL
                     Call StartOption_EMAIL_SEND()
             End Select
+            frm_SelPrint.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("450067000" & vbNewLine & ex.ToString)
@@ -821,11 +823,13 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupi
 
                 frm_PosPrint.SetPrintObjectAndIndex(Var_CurObj_ProdaniArtikli, Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPI)
                 frm_PosPrint.ShowDialog()
+                frm_PosPrint.Dispose()
             Else
                 Dim frm_PosPrint As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, Var_CurObj_ProdaniArtikli.v__T_O_T_A_L)
 
                 frm_PosPrint.SetPrintObjectAndIndex(Var_CurObj_ProdaniArtikli, Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPI)
                 frm_PosPrint.ShowDialog()
+                frm_PosPrint.Dispose()
             End If
 
         Catch ex As Exception
@@ -844,6 +848,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupi
             frm_A4Print.StartPrint(Var_CurObj_ProdaniArtikli, Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI_PO_GRUPI)
 
             frm_A4Print.ShowDialog()
+            frm_A4Print.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("450067002" & vbNewLine & ex.ToString)
