@@ -362,6 +362,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 lbl_djelatnik_ID.Text = CStr(mod_convert_data_DB_To_APP_Get_INTEGER(Form_SelectListMedium.sel_Row.Cells("dj_id_pk").Value))
                 txt_djelatnik.Text = mod_convert_data_DB_To_APP_Get_TEXT(Form_SelectListMedium.sel_Row.Cells("dj_name").Value)
             End If
+            Form_SelectListMedium.Dispose()
             ' Focus goes back to the box so keyboard navigation continues from this criterion.
             txt_djelatnik.Select()
             txt_djelatnik.Focus()
@@ -390,6 +391,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 lbl_nacin_placanja_ID.Text = CStr(mod_convert_data_DB_To_APP_Get_INTEGER(Form_SelectListSmall.sel_SortByRow.Cells("np_id_pk").Value))
                 txt_nacin_placanja.Text = mod_convert_data_DB_To_APP_Get_TEXT(Form_SelectListSmall.sel_SortByRow.Cells("np_name").Value)
             End If
+            Form_SelectListSmall.Dispose()
             txt_nacin_placanja.Select()
             txt_nacin_placanja.Focus()
 
