@@ -340,7 +340,7 @@ Public Class frm_Izvj_Rest_POPUSTI_IZVJESTAJ
 
             '###########################################################
             Dim num_selected = 0
-            Dim objSelect As New frm_Pub_PRINT_SELECT
+            Using objSelect As New frm_Pub_PRINT_SELECT
             objSelect.ShowDialog()
             ' Repaint the report after the selection dialog closes, before a print or export that
             ' may take a while.
@@ -350,6 +350,7 @@ Public Class frm_Izvj_Rest_POPUSTI_IZVJESTAJ
             '###########################################################
             'START OPTION
             num_selected = objSelect.v_Selected_Index
+            End Using
             ' Only indexes 1 to 5 start an output. Any other value falls through and nothing
             ' happens.
             Select Case num_selected
