@@ -1258,7 +1258,7 @@ Public Class frm_MAIN
             mod_backup_restore_csv_SAVE_XML_BACKUP(result)
 
         Catch ex As Exception
-
+            mod_log_ErrorFileWrite(ex.ToString)
         End Try
     End Sub
 
