@@ -1047,6 +1047,7 @@ Public Class frm_Manag_CJENIK
 
     Public Sub StartOption_IZMJENA_PDV_GRUPE()
         Try
+            If UltraGrid_Main.ActiveRow Is Nothing Then Exit Sub
             'dohvat PDV grupa iz baze
 
             If GRUPE_PDV_dtable Is Nothing Then
@@ -1330,6 +1331,9 @@ Public Class frm_Manag_CJENIK
             NeedMsgBoxOnExit = False
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
+            Dim ErrorMsg As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)
+            Dim msgbox As New frm_Pub_MESSAGEBOX(ErrorMsg, Enum_MessageBox.MSG_ERROR)
+            msgbox.ShowDialog()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("408064224" & vbNewLine & ex.ToString)
         End Try
     End Sub
