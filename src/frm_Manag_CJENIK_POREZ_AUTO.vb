@@ -433,6 +433,7 @@ Public Class frm_Manag_CJENIK_POREZ_AUTO
                 ' e.g. 25 gives "25.00".
                 lbl_cur_porez_POSTOTAK.Text = cur_postotak.ToString("####,##0.00")
             End If
+            new_select.Dispose()
 
             ' Runs even after cancel, so the user lands back on the name box and can press F4
             ' again.
@@ -473,6 +474,7 @@ Public Class frm_Manag_CJENIK_POREZ_AUTO
                 lbl_new_porez_ID.Text = cur_id
                 lbl_new_porez_POSTOTAK.Text = cur_postotak.ToString("####,##0.00")
             End If
+            new_select.Dispose()
 
             txt_new_porez_name.Select()
             txt_new_porez_name.Focus()
