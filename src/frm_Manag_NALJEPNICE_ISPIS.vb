@@ -1606,6 +1606,7 @@ Public Class frm_Manag_NALJEPNICE_ISPIS
 
 
                 memFrm.ShowDialog()
+                memFrm.Dispose()
             End If
 
         Catch ex As Exception
