@@ -60,7 +60,7 @@ Partial Public Class frm_Manag_PONUDA_Item
     Private Sub frm_Management_Ponuda_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             If Me.IsFormDirty = True Then
-                Dim MSG As New frm_Pub_MESSAGEBOX(frm_Ponuda_msgBox_ExitWithoutSave_ASK, Enum_MessageBox.MSG_QUESTION)
+                Using MSG As New frm_Pub_MESSAGEBOX(frm_Ponuda_msgBox_ExitWithoutSave_ASK, Enum_MessageBox.MSG_QUESTION)
                 MSG.ShowDialog()
                 ' Anything other than OK, including dismissing the question box, cancels the close
                 ' so the edits stay on screen.
@@ -68,6 +68,7 @@ Partial Public Class frm_Manag_PONUDA_Item
                     e.Cancel = True
                     Exit Sub
                 End If
+                End Using
             End If
         Catch ex As Exception
             ' If showing the prompt throws, e.Cancel stays False and the form closes without
