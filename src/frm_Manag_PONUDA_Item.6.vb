@@ -51,7 +51,7 @@ Partial Public Class frm_Manag_PONUDA_Item
             ' touch keyboard instance, which SetData refills before each use.
             If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC Then
                 'get the user choice
-                Dim tmpFrm_INPUT_NUMBER As New frm_Input_NUMBER(frm_Ponuda_Keyboard_POPUST, CInt(var_pns_popust), Enum_InsertNumber.NR_DOUBLE)
+                Dim tmpFrm_INPUT_NUMBER As New frm_Input_NUMBER(frm_Ponuda_Keyboard_POPUST, var_pns_popust, Enum_InsertNumber.NR_DOUBLE)
                 tmpFrm_INPUT_NUMBER.ShowDialog()
 
                 If tmpFrm_INPUT_NUMBER.DialogResult = Windows.Forms.DialogResult.OK Then
