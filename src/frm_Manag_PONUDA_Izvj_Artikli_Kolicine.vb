@@ -409,6 +409,7 @@ Public Class frm_Manag_PONUDA_Izvj_Artikli_Kolicine
                 Case 5 '  POST EMAIL
                     Call StartOption_EMAIL_SEND()
             End Select
+            frm.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("2062330011" & vbNewLine & ex.ToString)
         End Try
@@ -430,6 +431,7 @@ Public Class frm_Manag_PONUDA_Izvj_Artikli_Kolicine
             Dim FRM As New frm_Pub_PRINT_A4()
             FRM.StartPrint(CurObj, Enum_PrintIndex.PRINT_MANAG_PONUDA_PRODANI_ARTIKLI)
             FRM.ShowDialog()
+            FRM.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("2062330013" & vbNewLine & ex.ToString)
         End Try
