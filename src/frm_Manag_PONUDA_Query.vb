@@ -553,6 +553,7 @@ Public Class frm_Manag_PONUDA_Query
             Dim tmp_MsgBox As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
 
             tmp_MsgBox.ShowDialog()
+            tmp_MsgBox.Dispose()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2062350013" & vbNewLine & ex.ToString)
 
@@ -739,6 +740,8 @@ Public Class frm_Manag_PONUDA_Query
 
             End If
 
+            DialogObject.Dispose()
+
             txt_djelatnik.Select()
             txt_djelatnik.Select()
         Catch ex As Exception
@@ -778,6 +781,8 @@ Public Class frm_Manag_PONUDA_Query
 
             End If
 
+            DialogObject.Dispose()
+
             txt_tvrtka.Select()
             txt_tvrtka.Select()
         Catch ex As Exception
@@ -815,6 +820,8 @@ Public Class frm_Manag_PONUDA_Query
                 txt_osoba.Text = mod_convert_data_DB_To_APP_Get_TEXT(DialogObject.sel_Row.Cells("na_ime").Value)
 
             End If
+
+            DialogObject.Dispose()
 
             txt_osoba.Select()
             txt_osoba.Select()
