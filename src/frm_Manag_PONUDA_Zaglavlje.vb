@@ -264,6 +264,10 @@ Public Class frm_Manag_PONUDA_Zaglavlje
                         txt_kreator.Text = ""
                         CurPonudaObj.Djelatnik_ID = -1
                         CurPonudaObj.Djelatnik_Name = ""
+                    Case "txt_osoba"
+                        txt_osoba.Text = ""
+                        CurPonudaObj.Narucitelj_ID = -1
+                        CurPonudaObj.Narucitelj_Name = ""
                 End Select
             End If
 
