@@ -580,7 +580,7 @@ Public Class frm_Manag_SKLADISTE_POCETNO_STANJE_Item
     Public Sub StartOption_REDOSLIJED()
         Try
             '  1) Open Select Sort List...
-            Dim frm As New frm_Pub_LIST_SELECT_SORTBY
+            Using frm As New frm_Pub_LIST_SELECT_SORTBY
             frm.SetData(CreateSortBy_Datatable())
             frm.ShowDialog()
 
@@ -590,6 +590,7 @@ Public Class frm_Manag_SKLADISTE_POCETNO_STANJE_Item
 
             '  3) Apply Selected Index
             Call Apply_SortByCurrentIndex()
+            End Using
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("63008915" & vbNewLine & ex.ToString)
