@@ -322,12 +322,12 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             txt_opis.Text = varCurrentArticle.opis
             lbl_opis.Text = varCurrentArticle.opis
 
-            txt_index_color.Text = mod_color_Get_COLOR_NAME_By_Index(in_obj.index_color)
-            lbl_index_color.Text = mod_color_Get_COLOR_NAME_By_Index(in_obj.index_color)
-            lbl_index_color_nr.Text = in_obj.index_color
+            txt_index_color.Text = mod_color_Get_COLOR_NAME_By_Index(varCurrentArticle.index_color)
+            lbl_index_color.Text = mod_color_Get_COLOR_NAME_By_Index(varCurrentArticle.index_color)
+            lbl_index_color_nr.Text = varCurrentArticle.index_color
             ' A colour index with no colour returns an empty Color. The swatch then takes the
             ' form's own background, so it looks blank.
-            Dim iTempColor As Color = mod_color_Get_COLOR_By_Index(in_obj.index_color)
+            Dim iTempColor As Color = mod_color_Get_COLOR_By_Index(varCurrentArticle.index_color)
 
             If Not iTempColor.IsEmpty Then
                 lbl_index_color_color.BackColor = iTempColor
@@ -338,7 +338,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
 
             ' Button size codes are 1 normal, 2 XL and 3 XXL. Any other value, including 0, clears
             ' all three size fields.
-            Select Case in_obj.index_size
+            Select Case varCurrentArticle.index_size
                 Case 1
                     txt_index_size.Text = mod_LANGUAGE.str_frmArticlesDetails_SizeList_NORMAL
                     lbl_index_size.Text = mod_LANGUAGE.str_frmArticlesDetails_SizeList_NORMAL
