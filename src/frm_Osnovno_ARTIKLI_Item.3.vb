@@ -366,9 +366,9 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
         ' BARKOD SE NE MORA UNIJETI
         '-----------------------------------------------------------------
         If txt_barcode.Text.Trim <> "" Then
-            ' The emptiness test above trims the text, but this length test counts the text as
-            ' typed. With a minimum of 8, "12345" fails and the message ends with " 8".
-            If txt_barcode.Text.Length < varConfig_BARCODE_SCANNER.BarCode_MinCodeLength Then
+            ' The emptiness test above trims the text, and this length test counts the trimmed
+            ' text too. With a minimum of 8, "12345" fails and the message ends with " 8".
+            If txt_barcode.Text.Trim.Length < varConfig_BARCODE_SCANNER.BarCode_MinCodeLength Then
                 CheckInsertedValues = str_frmArticlesDetails_MsgBox_Error_BarCode_TooShort & " " & _
                                       CStr(varConfig_BARCODE_SCANNER.BarCode_MinCodeLength)
                 Exit Function
