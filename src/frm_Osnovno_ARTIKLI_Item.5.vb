@@ -109,7 +109,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                             txt_price_vpc.Text = ""
                         End If
                     Catch ex As Exception
-                        txt_price_mpc.Text = ""
+                        txt_price_vpc.Text = ""
                     End Try
 
                     ' Editing VPC derives MPC, while editing MPC derives VPC. The field just typed
