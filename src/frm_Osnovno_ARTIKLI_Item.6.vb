@@ -193,7 +193,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             osnARTIKAL.pdv_id = mod_convert_data_STRING_To_INTEGER(lbl_PDV_ID.Text.Trim)
             osnARTIKAL.pdv_naziv = txt_PDV.Text
             '
-            osnARTIKAL.sifra_KPD = txt_sifra_kpd.Text
+            osnARTIKAL.sifra_KPD = txt_sifra_kpd.Text.Trim
             osnARTIKAL.pdv_postotak = mod_convert_data_STRING_To_DOUBLE(lbl_PDV_postotak.Text)
             osnARTIKAL.pdv_type = mod_convert_data_STRING_To_INTEGER(lbl_PDV_type.Text)
 
@@ -260,11 +260,11 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             'In edit mode the barcodes are deleted first and then inserted again with the data from this dialog
             If enum_FormMode = Enum_DialogMode.VIEW_EDIT Then
                 '
-                'ARTIKLI BARKODOVI
-                Call var_DatabaseObject.DBase_Delete_ARTIKLI_BAR_KODOVI_LISTA(osnARTIKAL.id)
-                '
                 'UPDATE MAIN ARTIKAL DATA
                 osnARTIKAL = var_DatabaseObject.DBase_Update_ARTIKLI(osnARTIKAL)
+                '
+                'ARTIKLI BARKODOVI
+                Call var_DatabaseObject.DBase_Delete_ARTIKLI_BAR_KODOVI_LISTA(osnARTIKAL.id)
                 '
                 'ARTIKLI BARKODOVI
                 Dim str_ARTIKAL_BARKOD As String
