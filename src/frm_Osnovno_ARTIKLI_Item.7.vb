@@ -450,7 +450,9 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
 
             End If
         Catch ex As Exception
-
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite(ex.ToString)
+            Dim msg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            msg.ShowDialog()
         End Try
     End Sub
 
