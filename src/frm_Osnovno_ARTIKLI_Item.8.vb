@@ -16,7 +16,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             '------------------------------------------------------------------------
             '---> UPIT O VRSTI NALJEPNICE KOJA SE SELEKTIRA <---
             '------------------------------------------------------------------------
-            Dim FormSelNaljepnicaType As New frm_Input_NALJEPNICA_TIP 'PITA O VRSTI NALJEPNICA
+            Using FormSelNaljepnicaType As New frm_Input_NALJEPNICA_TIP 'PITA O VRSTI NALJEPNICA
             ' Only an OK result starts the label steps. Closing the dialog any other way ends the
             ' method without printing.
             FormSelNaljepnicaType.ShowDialog()
@@ -78,6 +78,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                 mod_print_naljepnice_PRINT____M_A_I_N(Me.varCurrentArticle, Enum_PrintNaljepnicaObject.ARTIKAL, FormSelNaljepnicaType.EnumSelNaljpnicaType)
 
             End If
+            End Using
 
 
         Catch ex As Exception
