@@ -46,7 +46,9 @@ Partial Public Class frm_Osnovno_ARTIKLI_List
                 ' Single quotes are doubled because the RowFilter expression wraps the text in
                 ' single quotes. An unescaped quote typed by the user would break the filter
                 ' syntax.
-                Dim filter_text As String = Replace(search_text, "'", "''")
+                ' The LIKE wildcards and the opening bracket are wrapped in brackets so they match
+                ' as plain characters.
+                Dim filter_text As String = Replace(Replace(Replace(Replace(search_text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]")
                 ' Matches the typed text anywhere in the name or the code, not only at the start.
                 Var_CurrentList_Obj.Lista_DView.RowFilter = "ar_naziv LIKE'%" & filter_text & "%'OR ar_sifra LIKE'%" & filter_text & "%'"
                 ' The caption count is read after the filter is set, so it shows how many rows
