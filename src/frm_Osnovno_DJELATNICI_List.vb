@@ -178,22 +178,25 @@ Public Class frm_Osnovno_DJELATNICI_List
             '/////////// 1) SET DEFAULT VALUES
             Dim var_function_result As Boolean = False
             Dim i_row As Integer
-            ' Only rows that are currently in the grid are compared. Rows hidden by the active
-            ' search RowFilter are not visited.
-            Dim _GridRowsCount As Integer = UltraGrid_Main.Rows.Count
+            ' Every row of the list's table is compared, including rows hidden by the active
+            ' search RowFilter. Deleted rows are skipped.
+            Dim _AllRows As DataTable = Var_CurrentList_Obj.Lista_DView.Table
+            Dim _GridRowsCount As Integer = _AllRows.Rows.Count
             Dim _TempUserId As Integer = 0
 
             '/////////// 2) CHECK EVERY ROW OF THE GRID
             For i_row = 0 To (_GridRowsCount - 1)
 
-                _TempUserId = mod_convert_data_DB_To_APP_Get_INTEGER(UltraGrid_Main.Rows(i_row).Cells("dj_id_pk").Value)
+                If _AllRows.Rows(i_row).RowState = DataRowState.Deleted Then Continue For
+
+                _TempUserId = mod_convert_data_DB_To_APP_Get_INTEGER(_AllRows.Rows(i_row)("dj_id_pk"))
 
                 ' The record whose ID is passed in is skipped, so editing an employee does not
                 ' match that employee's own card code.
                 If DjelatnikID <> _TempUserId Then
 
 
-                    If InCodeText = mod_convert_data_DB_To_APP_Get_TEXT(UltraGrid_Main.Rows(i_row).Cells("dj_barcode").Value) Then
+                    If InCodeText = mod_convert_data_DB_To_APP_Get_TEXT(_AllRows.Rows(i_row)("dj_barcode")) Then
                         var_function_result = True
                         Exit For
                     End If
