@@ -454,7 +454,7 @@ Public Class frm_Osnovno_DOBAVLJACI_List
                     ' Empty input is skipped because Substring(0, 1) would throw on an empty
                     ' string. Only the first character is used to jump to a name.
                     If memFrm_Touch_Keyboard_FULL.keyboard_string <> "" Then
-                        mod_ultra_grid_SelectRow(Me.UltraGrid_Main, "do_name", memFrm_Touch_Keyboard_FULL.keyboard_string.Substring(0, 1))
+                        mod_ultra_grid_SelectRow_ByFirstLetter(Me.UltraGrid_Main, "do_name", memFrm_Touch_Keyboard_FULL.keyboard_string.Substring(0, 1))
                     End If
                 End If
             End If
