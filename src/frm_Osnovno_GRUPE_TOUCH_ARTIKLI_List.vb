@@ -77,8 +77,8 @@ Public Class frm_Osnovno_GRUPE_TOUCH_ARTIKLI_List
 
     ''' <summary>
     ''' When IsFormDirty is set, the group's stored list is replaced on close: every link is
-    ''' deleted, then one row is inserted per view row. An exception here is only logged and ends
-    ''' the loop, so any rows not yet inserted stay out of the database.
+    ''' deleted, then one row is inserted per view row. An exception here is logged, shown to the
+    ''' user and ends the loop, so any rows not yet inserted stay out of the database.
     ''' </summary>
     Private Sub frm_Osnovno_ts_grupe_details_artikli_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         Dim resID As Integer
@@ -107,6 +107,9 @@ Public Class frm_Osnovno_GRUPE_TOUCH_ARTIKLI_List
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("76092343331" + vbCrLf + ex.ToString)
+            Dim msg_TMP As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)
+            Dim SmallMSG As New frm_Pub_MESSAGEBOX(msg_TMP, Enum_MessageBox.MSG_ERROR)
+            SmallMSG.ShowDialog()
         End Try
     End Sub
 
