@@ -299,6 +299,7 @@ Public Class frm_Osnovno_NACINI_PLACANJA_List
                 UltraGrid_Main.Text = frm_admin_listSmall_gridCaption_NACINI_PLACANJA & " " & UltraGrid_Main.Rows.Count
 
             End If
+            objFrmItem.Dispose()
         Catch ex As Exception
             ' Database errors from the item form or the delete are turned into a readable message
             ' and shown before being logged.
@@ -340,6 +341,7 @@ Public Class frm_Osnovno_NACINI_PLACANJA_List
                 If _objPlacanje.Naziv = Config_VrstaPlacanja_OSTALO Then
                     objFrmMsg = New frm_Pub_MESSAGEBOX(frm_admin_listSmall_NacinPlacanja_OstaloNoChange, Enum_MessageBox.MSG_ERROR)
                     Call objFrmMsg.ShowDialog()
+                    objFrmItem.Dispose()
                     Exit Sub
                 End If
 
@@ -381,6 +383,7 @@ Public Class frm_Osnovno_NACINI_PLACANJA_List
                 End If
 
             End If
+            objFrmItem.Dispose()
 
         Catch ex As Exception
             Dim err_msg As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)
