@@ -167,6 +167,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
                 lbl_company.Text = Ime
                 txt_company.Text = Ime
             End If
+            SelFrm.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2591006" & vbNewLine & ex.ToString)
         End Try
@@ -766,6 +767,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
                 If Not is_oib_ok Then
                     Dim memSadr As New frm_Pub_MESSAGEBOX(str_frmNarucitelji_MsgBox_Error_WrongOIB, Enum_MessageBox.MSG_ERROR)
                     memSadr.ShowDialog()
+                    memSadr.Dispose()
                     Return
 
                 End If
@@ -808,6 +810,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
             Dim ErrorText As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim memSadr As New frm_Pub_MESSAGEBOX(ErrorText, Enum_MessageBox.MSG_ERROR)
             memSadr.ShowDialog()
+            memSadr.Dispose()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2591015" & vbNewLine & ex.ToString)
         End Try
 
