@@ -196,7 +196,7 @@ Partial Public Class frm_Pregledi_RACUN_Item
         Try
 
 
-            Dim frm_OpenPrintSelect As New frm_Pub_PRINT_SELECT
+            Using frm_OpenPrintSelect As New frm_Pub_PRINT_SELECT
             ' The dialog is shown modally, so the selected index is read only after it has closed.
             frm_OpenPrintSelect.ShowDialog()
 
@@ -222,6 +222,7 @@ Partial Public Class frm_Pregledi_RACUN_Item
                 Case 5
                     StartOption_EMAIL_SEND()
             End Select
+            End Using
 
 
         Catch ex As Exception
