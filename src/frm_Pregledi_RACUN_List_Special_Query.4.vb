@@ -450,6 +450,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_djelatnik_ID.Text = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(frm_getID.sel_Row.Cells("dj_id_pk").Value))
                 txt_djelatnik.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_getID.sel_Row.Cells("dj_name").Value)
             End If
+            frm_getID.Dispose()
 
             txt_djelatnik.Select()
             txt_djelatnik.Select()
