@@ -24,6 +24,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_kasa_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(f.sel_SortByRow.Cells("ks_id_pk").Value)
                 txt_kasa.Text = mod_convert_data_DB_To_APP_Get_TEXT(f.sel_SortByRow.Cells("ks_name").Value)
             End If
+            f.Dispose()
 
             ' Focus goes back to the text box whether the user confirmed or cancelled.
             txt_kasa.Select()
@@ -56,6 +57,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_artikal_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(f.sel_Row.Cells("ar_id_pk").Value)
                 txt_artikal.Text = mod_convert_data_DB_To_APP_Get_TEXT(f.sel_Row.Cells("ar_naziv").Value)
             End If
+            f.Dispose()
 
             txt_artikal.Select()
             txt_artikal.Focus()
@@ -68,12 +70,13 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
         Try
 
             If Grupe_Artikala_LIST Is Nothing Then
-                Grupe_Artikala_LIST = New cls_osn_GRUPA_ARTIKALA_List
-                Grupe_Artikala_LIST.Lista_DTable = var_DatabaseObject.DBase_Get_GRUPA_ARTIKALA()
+                Dim grupeList As New cls_osn_GRUPA_ARTIKALA_List
+                grupeList.Lista_DTable = var_DatabaseObject.DBase_Get_GRUPA_ARTIKALA()
 
                 ' The picker takes a view, so the group table's DefaultView is exposed after the
                 ' table is loaded.
-                Grupe_Artikala_LIST.Lista_DView = Grupe_Artikala_LIST.Lista_DTable.DefaultView
+                grupeList.Lista_DView = grupeList.Lista_DTable.DefaultView
+                Grupe_Artikala_LIST = grupeList
             End If
             Dim f As New frm_Pub_LIST_SELECT_MEDIUM
             f.enum_FormSelectMedData = Enum_SelectListMedium.GRUPE_ARTIKALA
@@ -84,6 +87,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_grupa_artikala_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(f.sel_Row.Cells("ga_id_pk").Value)
                 txt_grupa_artikala.Text = mod_convert_data_DB_To_APP_Get_TEXT(f.sel_Row.Cells("ga_name").Value)
             End If
+            f.Dispose()
             txt_grupa_artikala.Select()
             txt_grupa_artikala.Focus()
         Catch ex As Exception
@@ -107,6 +111,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_popust_ID.Text = f.sel_SortByRow.Cells("Index").Value
                 txt_popust.Text = f.sel_SortByRow.Cells("Name").Value
             End If
+            f.Dispose()
             txt_popust.Select()
             txt_popust.Focus()
         Catch ex As Exception
@@ -128,6 +133,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_napojnica_ID.Text = f.sel_SortByRow.Cells("Index").Value
                 txt_napojnica.Text = f.sel_SortByRow.Cells("Name").Value
             End If
+            f.Dispose()
             txt_napojnica.Select()
             txt_napojnica.Select()
         Catch ex As Exception
@@ -150,6 +156,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_fiskalizacija_ID.Text = f.sel_SortByRow.Cells("Index").Value
                 txt_fiskalizacija.Text = f.sel_SortByRow.Cells("Name").Value
             End If
+            f.Dispose()
             txt_fiskalizacija.Select()
             txt_fiskalizacija.Select()
         Catch ex As Exception
