@@ -493,7 +493,7 @@ Public Class frm_Pub_LIST_SELECT_MEDIUM
             Application.DoEvents()
 
 
-            Dim frm_SearchBarcode As New frm_Osnovno_ARTIKLI_BARCODE_Search
+            Using frm_SearchBarcode As New frm_Osnovno_ARTIKLI_BARCODE_Search
 
             frm_SearchBarcode.ShowDialog()
 
@@ -523,11 +523,13 @@ Public Class frm_Pub_LIST_SELECT_MEDIUM
                 ' The message appears only when neither column matched. The list dialog stays open
                 ' either way.
                 If Not isSelected Then
-                    Dim _Form As New frm_Pub_MESSAGEBOX_TIMER(str_frmARTIKLIlist_ArticleWithBarCodeDontExists, Enum_MessageBox.MSG_ERROR)
-                    _Form.ShowDialog()
+                    Using _Form As New frm_Pub_MESSAGEBOX_TIMER(str_frmARTIKLIlist_ArticleWithBarCodeDontExists, Enum_MessageBox.MSG_ERROR)
+                        _Form.ShowDialog()
+                    End Using
                 End If
 
             End If
+            End Using
 
 
         Catch ex As Exception
