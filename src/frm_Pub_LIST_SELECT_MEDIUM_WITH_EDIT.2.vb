@@ -68,6 +68,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 ' Clearing RowFilter makes the shared view show every row again. Because the grid
                 ' is bound to this same DataView, the change appears in the grid at once.
                 Var_Current_DView.RowFilter = ""
+                DisplayGridHeaderText()
 
             End If
 
