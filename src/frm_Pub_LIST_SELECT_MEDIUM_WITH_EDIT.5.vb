@@ -55,6 +55,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 ' call it.
                 DisplayGridHeaderText()
             End If    ' --> DialogResult.OK
+            dlg_ItemSelect.Dispose()
 
         Catch oException As Exception
             Dim varCurrentErorMsg As String
@@ -64,6 +65,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
             Dim dlg_Msg As New frm_Pub_MESSAGEBOX(varCurrentErorMsg, Enum_MessageBox.MSG_ERROR)
             dlg_Msg.ShowDialog()
+            dlg_Msg.Dispose()
 
             mod_log_ErrorFileWrite("61087035" & vbNewLine & oException.ToString)
         End Try
@@ -145,6 +147,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 ' must be after SelectRow
                 UltraGrid_Main.DisplayLayout.RowScrollRegions(0).ScrollRowIntoView(varCurrentRow)
             End If    ' --> DialogResult.OK
+            dlg_ItemSelect.Dispose()
 
         Catch oException As Exception
             Dim varCurrentErorMsg As String
@@ -152,6 +155,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
             Dim dlg_Msg As New frm_Pub_MESSAGEBOX(varCurrentErorMsg, Enum_MessageBox.MSG_ERROR)
             dlg_Msg.ShowDialog()
+            dlg_Msg.Dispose()
 
             mod_log_ErrorFileWrite("61087036" & vbNewLine & oException.ToString)
         End Try
@@ -189,6 +193,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 mod_ultra_grid_SelectRow(UltraGrid_Main, varCurrentRowIndex)
                 DisplayGridHeaderText()
             End If
+            dlg_Msg.Dispose()
 
         Catch oException As Exception
             Dim varCurrentErorMsg As String
@@ -196,6 +201,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
             Dim dlg_Msg As New frm_Pub_MESSAGEBOX(varCurrentErorMsg, Enum_MessageBox.MSG_ERROR)
             dlg_Msg.ShowDialog()
+            dlg_Msg.Dispose()
 
             mod_log_ErrorFileWrite("61087037" & vbNewLine & oException.ToString)
         End Try
@@ -237,6 +243,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
             dlg_ItemSelect.SetData(varCurrentDobavljac, Enum_DialogMode.VIEW_READONLY)
 
             dlg_ItemSelect.ShowDialog()
+            dlg_ItemSelect.Dispose()
 
         Catch oException As Exception
 
@@ -245,6 +252,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
             Dim dlg_Msg As New frm_Pub_MESSAGEBOX(varCurrentErorMsg, Enum_MessageBox.MSG_ERROR)
             dlg_Msg.ShowDialog()
+            dlg_Msg.Dispose()
 
             mod_log_ErrorFileWrite("61087038" & vbNewLine & oException.ToString)
         End Try
@@ -281,6 +289,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
                 DisplayGridHeaderText()
             End If    ' --> DialogResult.OK
+            dlg_ItemSelect.Dispose()
 
         Catch oException As Exception
             Dim varCurrentErorMsg As String
@@ -288,6 +297,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
             Dim dlg_Msg As New frm_Pub_MESSAGEBOX(varCurrentErorMsg, Enum_MessageBox.MSG_ERROR)
             dlg_Msg.ShowDialog()
+            dlg_Msg.Dispose()
 
             mod_log_ErrorFileWrite("61087039" & vbNewLine & oException.ToString)
         End Try
@@ -318,6 +328,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
                 dlg_ItemSelect.ShowDialog()
             Else
+                dlg_ItemSelect.Dispose()
                 Exit Sub
             End If
 
@@ -339,6 +350,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 UltraGrid_Main.DisplayLayout.RowScrollRegions(0).ScrollRowIntoView(varCurrentRow)
 
             End If    ' --> DialogResult.OK
+            dlg_ItemSelect.Dispose()
 
         Catch oException As Exception
             Dim varCurrentErorMsg As String
@@ -346,6 +358,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
             Dim dlg_Msg As New frm_Pub_MESSAGEBOX(varCurrentErorMsg, Enum_MessageBox.MSG_ERROR)
             dlg_Msg.ShowDialog()
+            dlg_Msg.Dispose()
 
             mod_log_ErrorFileWrite("61087040" & vbNewLine & oException.ToString)
         End Try
@@ -378,6 +391,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 mod_ultra_grid_SelectRow(UltraGrid_Main, varCurrentRowIndex)
                 DisplayGridHeaderText()
             End If
+            dlg_Msg.Dispose()
 
         Catch oException As Exception
             Dim varCurrentErorMsg As String
@@ -385,6 +399,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
             Dim dlg_Msg As New frm_Pub_MESSAGEBOX(varCurrentErorMsg, Enum_MessageBox.MSG_ERROR)
             dlg_Msg.ShowDialog()
+            dlg_Msg.Dispose()
 
             mod_log_ErrorFileWrite("61087041" & vbNewLine & oException.ToString)
         End Try
@@ -429,6 +444,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
             If dlg_BarCodeSearch.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim varCurrentBarCode As String = dlg_BarCodeSearch.CurrentBarCode
                 Dim varCurrentSifra As String = dlg_BarCodeSearch.CurrentSifra
+                dlg_BarCodeSearch.Dispose()
 
                 ' With both fields empty the method returns silently and shows no "not found"
                 ' message.
@@ -445,8 +461,10 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 If Not varIsSelected Then
                     Dim dlg_Message As New frm_Pub_MESSAGEBOX_TIMER(str_frmARTIKLIlist_ArticleWithBarCodeDontExists, Enum_MessageBox.MSG_ERROR)
                     dlg_Message.ShowDialog()
+                    dlg_Message.Dispose()
                 End If
             End If
+            dlg_BarCodeSearch.Dispose()
 
         Catch oException As Exception
             ' Search errors are only logged. Unlike the other options, no message box is shown.
