@@ -79,7 +79,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
 
                 '------------make label count for result
                 Dim varRowsCount As Integer = UltraGrid_Main.Rows.Count
-                UltraGrid_Main.Text = str_frm_SelListMediumEdit_AskDelete & " " & varRowsCount
+                UltraGrid_Main.Text = frm_admin_listSmall_gridCaption_ARTIKLI & " " & varRowsCount
                 mod_ultra_grid_SelectRow(UltraGrid_Main, "ar_id_pk", CStr(varArtikal.id))
             End If
 
