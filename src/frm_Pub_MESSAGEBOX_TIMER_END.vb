@@ -192,7 +192,9 @@ Public Class frm_Pub_MESSAGEBOX_TIMER_END
 
             For fontSize As Integer = fontSizeStart To fontSizeEnd Step -1
                 ' Each attempt replaces the designer font with a bold font of the same family.
+                Dim oldFont As Font = lbl_message.Font
                 lbl_message.Font = New Font(lbl_message.Font.FontFamily, fontSize, FontStyle.Bold)
+                If fontSize < fontSizeStart Then oldFont.Dispose()
                 ' The height of 1000 lets MeasureString report the full wrapped height instead of
                 ' clipping it to the label.
                 Dim reducedSize As New SizeF(lbl_message.Width, 1000)
@@ -205,6 +207,9 @@ Public Class frm_Pub_MESSAGEBOX_TIMER_END
                 End If
 
             Next
+
+            g.Dispose()
+            sf.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("42023343523" & vbNewLine & ex.ToString)
