@@ -102,10 +102,10 @@ Public Class frm_Pub_PRINT_POS
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("743002" & vbNewLine & ex.ToString)
-            ' Errors also end with DialogResult.OK, so the caller cannot tell a failed print from
-            ' a good one; only the log shows it.
+            ' Errors end with DialogResult.Abort, so the caller can tell a failed print from
+            ' a good one; the log holds the details.
             FormCloseOK = True
-            Me.DialogResult = DialogResult.OK
+            Me.DialogResult = DialogResult.Abort
         End Try
     End Sub
 
