@@ -165,17 +165,18 @@ Public Class frm_Pub_SELECT_DAY_WITH_TIME
             Try
                 var_Selected_HOUR = CInt(txt_hour.Text)
             Catch ex As Exception
+                var_Selected_HOUR = 0
             End Try
 
             Try
                 var_Selected_MINUTE = CInt(txt_minute.Text)
             Catch ex As Exception
+                var_Selected_MINUTE = 0
             End Try
 
 
             ' Out-of-range values fall back to 0, not to the nearest limit, so hour 24 gives 0 and
-            ' minute 75 gives 0. If CInt failed above, the field keeps its earlier value (0 on
-            ' first use).
+            ' minute 75 gives 0. If CInt failed above, the field is set to 0, as in Validating.
             If var_Selected_HOUR > 23 Or var_Selected_HOUR < 0 Then var_Selected_HOUR = 0
             If var_Selected_MINUTE > 59 Or var_Selected_MINUTE < 0 Then var_Selected_MINUTE = 0
 
