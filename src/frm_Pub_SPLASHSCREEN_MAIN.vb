@@ -808,22 +808,24 @@ Public Class frm_Pub_SPLASHSCREEN_MAIN
                 Dim objPoslu As X509Certificate2 = New X509Certificate2(strPosluziteljCert)
                 Dim storeP As X509Store = New X509Store(StoreName.Root, StoreLocation.CurrentUser)
                 storeP.Open(OpenFlags.MaxAllowed)
-                Dim objCollP As X509Certificate2Collection = storeP.Certificates.Find(X509FindType.FindByThumbprint, "8DA6857A261F3F1E515003D2BD07069A2C8A3C6A", True)
+                Try
+                    Dim objCollP As X509Certificate2Collection = storeP.Certificates.Find(X509FindType.FindByThumbprint, "8DA6857A261F3F1E515003D2BD07069A2C8A3C6A", True)
 
-                If objCollP.Count = 0 Then
+                    If objCollP.Count = 0 Then
 
-                    Dim FormMsg1 As New frm_Pub_MESSAGEBOX(msgbox_startup_Certifikat_Posluzitelj_NePostoji_StartInstalacija, Enum_MessageBox.MSG_INFO)
-                    FormMsg1.ShowDialog()
+                        Dim FormMsg1 As New frm_Pub_MESSAGEBOX(msgbox_startup_Certifikat_Posluzitelj_NePostoji_StartInstalacija, Enum_MessageBox.MSG_INFO)
+                        FormMsg1.ShowDialog()
 
-                    storeP.Add(objPoslu)
-                    Dim FormMsg2 As New frm_Pub_MESSAGEBOX(msgbox_startup_Certifikat_Posluzitelj_UspjesnoInstaliran, Enum_MessageBox.MSG_INFO)
-                    FormMsg2.ShowDialog()
+                        storeP.Add(objPoslu)
+                        Dim FormMsg2 As New frm_Pub_MESSAGEBOX(msgbox_startup_Certifikat_Posluzitelj_UspjesnoInstaliran, Enum_MessageBox.MSG_INFO)
+                        FormMsg2.ShowDialog()
 
-                Else
-                    'Nema potrebe za instaliranjem
-                End If
-
-                storeP.Close()
+                    Else
+                        'Nema potrebe za instaliranjem
+                    End If
+                Finally
+                    storeP.Close()
+                End Try
 
             End If
         Catch ex As Exception
