@@ -674,7 +674,6 @@ Public Class frm_Pub_WAIT_BW_PROGRESS
         Dim temp_Final_Razlika As Double = 0.0
         Dim temp_Card_Razlika As Double = 0.0
         Dim temp_Card_Zadnja_Stavka As Double = 0.0
-        Dim temp_Card_Cijena_MPC As Double = 0.0
 
         ' From 2000-01-01 to 2100-01-01 spans the whole card, so the difference covers all
         ' postings and not a period.
@@ -707,7 +706,6 @@ Public Class frm_Pub_WAIT_BW_PROGRESS
             temp_ArtikalObj = Me.cur_DatabaseObject.DBase_Skladiste_Get_KARTICA_ARTIKLA(DateFrom, DateTo, temp_ar_id)
             temp_Card_Razlika = temp_ArtikalObj.Get_Neuskladeno_RAZLIKA_SALDO()
             temp_Card_Zadnja_Stavka = temp_ArtikalObj.Get_Neuskladeno_ZADNJA_STAVKA()
-            temp_Card_Cijena_MPC = temp_ArtikalObj.Get_Neuskladeno_CIJENA()
             temp_Final_Razlika = 0.0
 
             ' POSTAVI FINALNU RAZLIKU, KOJA SE ARHIVIRA
@@ -716,9 +714,6 @@ Public Class frm_Pub_WAIT_BW_PROGRESS
             Else
                 If temp_Card_Zadnja_Stavka <> 0.0 Then
                     temp_Final_Razlika = temp_Card_Zadnja_Stavka
-                    If temp_Card_Zadnja_Stavka <> 0.0 Then
-                        temp_Final_Razlika = temp_Card_Cijena_MPC
-                    End If
                 End If
             End If
 
@@ -1780,12 +1775,12 @@ Public Class frm_Pub_WAIT_BW_PROGRESS
         Dim DateFrom As DateTime = New DateTime(2000, 1, 1)
         Dim DateTo As DateTime = New DateTime(2100, 1, 1)
 
+        TotalCount = ListSet.Lista_DTable.Rows.Count
         oRes.Main_NAME = ""
         oRes.Main_Counter_CURRENT = 0
         oRes.Main_Counter_MAX = TotalCount
         Me.bw_main.ReportProgress(0, New cls_rest_PROGRESS_INFO(oRes))
 
-        TotalCount = ListSet.Lista_DTable.Rows.Count
         Dim temp_ArtikalObj As cls_sklad_REPORT_Kartica_Artikla
         Dim newRow As DataRow
         Dim temp_DOK_FULL_COUNT As Integer
