@@ -104,6 +104,9 @@ Public Class frm_Pub_WAIT_INSIDE_THREAD
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("1288304" & vbNewLine & ex.ToString)
+            Me.m_bw_ErrMess = ex.Message
+            Me.FormCloseOK = True
+            Me.DialogResult = Windows.Forms.DialogResult.Abort
         End Try
     End Sub
 End Class
