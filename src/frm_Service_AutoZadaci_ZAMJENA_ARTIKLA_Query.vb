@@ -236,11 +236,11 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_ARTIKLA_Query
             ' The item list is loaded once per dialog, on the first pick from either side, and
             ' both pickers reuse it. Only items with Query_ar_is_active = 1 are queried.
             If (ARTIKLIlist Is Nothing) Then
-                ARTIKLIlist = New cls_osn_ARTIKAL_List()
-                ARTIKLIlist.Query_ar_is_active = 1
+                Dim tmpList As New cls_osn_ARTIKAL_List()
+                tmpList.Query_ar_is_active = 1
                 ' The database call returns the list object that is kept, and this replaces the
                 ' one built just above.
-                ARTIKLIlist = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(ARTIKLIlist)
+                ARTIKLIlist = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(tmpList)
             End If
 
             Dim frm As New frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
@@ -258,6 +258,7 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_ARTIKLA_Query
                 txt_cur_artikal.Select()
                 txt_cur_artikal.Focus()
             End If
+            frm.Dispose()
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("76765444013" & vbNewLine & ex.ToString)
         End Try
@@ -267,9 +268,9 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_ARTIKLA_Query
     Public Sub StartOptions_SELECT_ARTIKAL_NOVI()
         Try
             If (ARTIKLIlist Is Nothing) Then
-                ARTIKLIlist = New cls_osn_ARTIKAL_List()
-                ARTIKLIlist.Query_ar_is_active = 1
-                ARTIKLIlist = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(ARTIKLIlist)
+                Dim tmpList As New cls_osn_ARTIKAL_List()
+                tmpList.Query_ar_is_active = 1
+                ARTIKLIlist = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(tmpList)
             End If
 
             Dim frm As New frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
@@ -283,6 +284,7 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_ARTIKLA_Query
                 txt_new_artikal.Select()
                 txt_new_artikal.Focus()
             End If
+            frm.Dispose()
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("76765444014" & vbNewLine & ex.ToString)
         End Try
