@@ -152,6 +152,7 @@ Partial Public Class frm_Service_Info_LICENCA_Main
             Select Case Char.ToUpper(e.KeyChar)
 
                 Case mod_LANGUAGE.str_D
+                    e.Handled = True
                     T_txt.Text = mod_LANGUAGE.str_D
 
                 Case mod_LANGUAGE.str_N
@@ -414,13 +415,13 @@ Partial Public Class frm_Service_Info_LICENCA_Main
             lbl_adresa_tvrtke_naziv.Text = "Primjerna ulica"
 
             txt_adresa_tvrtke_broj.Text = "2a"
-            txt_adresa_tvrtke_broj.Text = "2a"
+            lbl_adresa_tvrtke_broj.Text = "2a"
 
             txt_postanski_broj_tvrtke.Text = "10010"
             lbl_postanski_broj_tvrtke.Text = "10010"
 
             txt_mjesto_tvrtke.Text = "PRIMJEROVO"
-            txt_mjesto_tvrtke.Text = "PRIMJEROVO"
+            lbl_mjesto_tvrtke.Text = "PRIMJEROVO"
 
             txt_vlasnik.Text = "Ivan Primjer"
             lbl_vlasnik.Text = "Ivan Primjer"
