@@ -20,7 +20,7 @@ Public Class frm_Service_Info_MASTER
     Private Sub Display_DEBUG_TEXT(ByVal inText As String)
         Try
             If v_master_DEBUG_ACTIVE = True Then
-                txt_master_debug.AppendText(Now.ToString("dd.MM.yyyy hh:mm:ss") & "     " & inText & vbNewLine)
+                txt_master_debug.AppendText(Now.ToString("dd.MM.yyyy HH:mm:ss") & "     " & inText & vbNewLine)
             End If
         Catch ex As Exception
         End Try
@@ -111,10 +111,12 @@ Public Class frm_Service_Info_MASTER
                 v_master_Timer_SubCounter = 0
 
                 ' Assigning a new worker to the WithEvents field moves the DoWork and
-                ' RunWorkerCompleted handlers onto it. A fresh instance also avoids the exception
-                ' RunWorkerAsync throws on a worker that is still busy.
-                bw_master = New System.ComponentModel.BackgroundWorker
-                bw_master.RunWorkerAsync()
+                ' RunWorkerCompleted handlers onto it. A worker that is still busy is left to
+                ' finish, so its reply is processed before a new request starts.
+                If bw_master Is Nothing OrElse Not bw_master.IsBusy Then
+                    bw_master = New System.ComponentModel.BackgroundWorker
+                    bw_master.RunWorkerAsync()
+                End If
 
             Else
                 Display_DEBUG_TEXT("TIMER TICK  -  DO NOTHING   Counter: " & v_master_Timer_SubCounter & "/" & v_master_Timer_SubTotal)
