@@ -139,8 +139,7 @@ Public Class frm_Service_Pod_Dod_NALJEPNICE
 
     ''' <summary>
     ''' Values are looked up by Settings_ID, not by row position, so sorting or reordering the view
-    ''' does not matter. On an error, the object is returned with only the fields read before the
-    ''' failure.
+    ''' does not matter. On an error, Nothing is returned.
     ''' </summary>
     Public Function GetNewConfigParams() As cls_settings_print_naljepnice
         Dim retObj As New cls_settings_print_naljepnice
@@ -167,7 +166,7 @@ Public Class frm_Service_Pod_Dod_NALJEPNICE
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("6588007" & vbNewLine & ex.ToString)
-            Return retObj
+            Return Nothing
         End Try
     End Function
 
@@ -177,6 +176,7 @@ Public Class frm_Service_Pod_Dod_NALJEPNICE
             Dim tmpObj As cls_settings_print_naljepnice
 
             tmpObj = GetNewConfigParams()
+            If tmpObj Is Nothing Then Exit Sub
 
             ' The shared config object is replaced, so later label printing uses the new values
             ' without reloading the file.
