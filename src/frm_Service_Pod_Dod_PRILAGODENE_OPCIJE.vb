@@ -398,6 +398,7 @@ Public Class frm_Service_Pod_Dod_PRILAGODENE_OPCIJE
                 ' leaves the in-memory setting changed but the file as before.
                 modFile_SaveObject_Serialized(varConfig_CUSTOM_OPTIONS, app_directory & "\" & str_CONFIG_FILE_NAME_CustomOptions)
             End If
+            a_Form_Pub_Worker_List.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("14452506" & vbCrLf & ex.ToString())
         End Try
@@ -427,6 +428,7 @@ Public Class frm_Service_Pod_Dod_PRILAGODENE_OPCIJE
                 varConfig_CUSTOM_OPTIONS = CurObj
                 modFile_SaveObject_Serialized(varConfig_CUSTOM_OPTIONS, app_directory & "\" & str_CONFIG_FILE_NAME_CustomOptions)
             End If
+            a_Form_Pub_Worker_List.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("14452507" & vbCrLf & ex.ToString())
         End Try
@@ -456,6 +458,7 @@ Public Class frm_Service_Pod_Dod_PRILAGODENE_OPCIJE
                 varConfig_CUSTOM_OPTIONS = CurObj
                 modFile_SaveObject_Serialized(varConfig_CUSTOM_OPTIONS, app_directory & "\" & str_CONFIG_FILE_NAME_CustomOptions)
             End If
+            a_Form_Pub_Worker_List.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("14452512" & vbCrLf & ex.ToString())
         End Try
@@ -485,6 +488,7 @@ Public Class frm_Service_Pod_Dod_PRILAGODENE_OPCIJE
                 varConfig_CUSTOM_OPTIONS = CurObj
                 modFile_SaveObject_Serialized(varConfig_CUSTOM_OPTIONS, app_directory & "\" & str_CONFIG_FILE_NAME_CustomOptions)
             End If
+            a_Form_Pub_Worker_List.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("14452512" & vbCrLf & ex.ToString())
         End Try
