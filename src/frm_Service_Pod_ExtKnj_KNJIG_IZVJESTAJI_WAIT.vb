@@ -1334,8 +1334,8 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_WAIT
             Dim lmao_FINANCIJSKO_PO_VRSTAMA_PLACANJA As cls_izvj_Fin_VRSTE_PLACANJA_POREZI
             Dim lmao_sypl_id As Integer
             Dim lmao_rz_as_sypl_name As String
-            ' Assigning Nothing to a Double gives 0.0, so this holds 0 until the tax loop below
-            ' first sets it.
+            ' Assigning Nothing to a Double gives 0.0, so this holds 0 until the loops below
+            ' first set it.
             Dim lmao_TOT_IznosPoNacinuPlacanja As Double = Nothing
             Dim lmao_FirstItem As Boolean
 
@@ -1365,6 +1365,7 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_WAIT
                     For j = 0 To lmao_placanje_RowCount - 1 Step 1
                         lmao_sypl_id = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(lmao_FINANCIJSKO_PO_VRSTAMA_PLACANJA.Promet_PO_NACINU_PLACANJA_MAIN_DTable.Rows(j).Item("np_id_pk")))
                         lmao_rz_as_sypl_name = mod_convert_data_DB_To_APP_Get_TEXT(lmao_FINANCIJSKO_PO_VRSTAMA_PLACANJA.Promet_PO_NACINU_PLACANJA_MAIN_DTable.Rows(j).Item("np_name"))
+                        lmao_TOT_IznosPoNacinuPlacanja = lmao_FINANCIJSKO_PO_VRSTAMA_PLACANJA.Get_Total_By_Placanje_ID(lmao_sypl_id)
 
                         RPS.AddRow_PoPlacanjima_DataSet_PLACANJA(lmao_rz_as_sypl_name,
                                                                lmao_TOT_IznosPoNacinuPlacanja,
@@ -1757,7 +1758,7 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_WAIT
             RPS.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_BROJU_RACUNA
 
             ' 4. Crate REPORT FILE
-            TempFileName_FullPath = ReportFolder_FULL & str_Report_Title_RACUNI_DETALJNO & "_" & FileName_Sufix & ".pdf"
+            TempFileName_FullPath = ReportFolder_FULL & str_Report_Title_RACUNI_DETALJNO & "_" & CStr(RPS.PrintOption) & "_" & FileName_Sufix & ".pdf"
 
             ' 5. REPORTING
             Dim oLocalReport As New Microsoft.Reporting.WinForms.LocalReport
