@@ -227,6 +227,7 @@ Public Class frm_Service_Pod_Fiskal_CETRIFIKAT
             Display_Certifikat_Info()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("665900208" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
 
@@ -277,8 +278,8 @@ Public Class frm_Service_Pod_Fiskal_CETRIFIKAT
             End If
 
         Catch ex As Exception
-            ' Failures inside SaveNewConfigParams are caught and logged there, so they never reach
-            ' this message box.
+            ' Failures inside SaveNewConfigParams are logged there and then passed on to this
+            ' message box.
             Dim strMessage As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)
 
             Dim message As New frm_Pub_MESSAGEBOX(strMessage, Enum_MessageBox.MSG_ERROR)
