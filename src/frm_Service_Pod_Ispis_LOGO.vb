@@ -166,11 +166,14 @@ Public Class frm_Service_Pod_Ispis_LOGO
             If varConfig_COMP_LOGO_DEFAULT = True Then Exit Sub
             '
             'OPEN FORM - frm_Pub_MESSAGEBOX - to ask user to confirm deleting the logo
-            Dim frm As New frm_Pub_MESSAGEBOX(str_Podes_FrmLogo_MsgBox_AskDelete, Enum_MessageBox.MSG_QUESTION)
-            frm.ShowDialog()
+            Dim frmResult As Windows.Forms.DialogResult
+            Using frm As New frm_Pub_MESSAGEBOX(str_Podes_FrmLogo_MsgBox_AskDelete, Enum_MessageBox.MSG_QUESTION)
+                frm.ShowDialog()
+                frmResult = frm.DialogResult
+            End Using
             '
             'Test form - did user press QUESTION VALIDATE button
-            If frm.DialogResult <> Windows.Forms.DialogResult.OK Then
+            If frmResult <> Windows.Forms.DialogResult.OK Then
                 'QUESTION VALIDATE BUTTON IS NOT PRESSED - exit sub. 
                 Exit Sub
             End If
