@@ -193,7 +193,7 @@ Public Class frm_Service_Pod_Rest_TOUCH_GROUP_ARTIKLI_FiltriranaTouchGrupa
                 TouchGrupe_Full_obj = var_DatabaseObject.DBase_Get_TOUCH_SCREEN_GRUPE_ARTIKLI(True)
             End If
 
-            Dim selectForm As New frm_Pub_LIST_SELECT_MEDIUM
+            Using selectForm As New frm_Pub_LIST_SELECT_MEDIUM
             selectForm.enum_FormSelectMedData = Enum_SelectListMedium.TOUCH_SCREEN_GRUPE
             Call selectForm.SetData(TouchGrupe_Full_obj.DTable_TOUCHSCREEN_GRUPE.DefaultView())
             selectForm.ShowDialog()
@@ -210,6 +210,7 @@ Public Class frm_Service_Pod_Rest_TOUCH_GROUP_ARTIKLI_FiltriranaTouchGrupa
                 Call DisplayData()
 
             End If
+            End Using
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("435467007" & vbNewLine & ex.ToString)
