@@ -186,11 +186,7 @@ Public Class AdminJobsTests
                               Next
                           End Sub
                    walk(f)
-                   ' the dialog's folder view fills in after it shows; Save is pressed once it has
-                   Dim view = all.OfType(Of ListView).FirstOrDefault(), until = Now.AddSeconds(5)
-                   Do While view IsNot Nothing AndAlso view.Items.Count = 0 AndAlso Now < until
-                       Application.DoEvents() : Thread.Sleep(50)
-                   Loop
+                   FolderViewFilled(f)
                    all.OfType(Of ComboBox).First(Function(c) c.Text.Contains(".")).Text = file
                    all.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
                End Sub

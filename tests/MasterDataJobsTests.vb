@@ -91,6 +91,7 @@ Public Class MasterDataJobsTests
         Public Sub ExpectFileDialog(fullPath As String)
             Steps.Enqueue(Tuple.Create(Of Type, Action(Of Form))(Nothing,
                 Sub(f)
+                    FolderViewFilled(f)
                     Dim all = Controls(f)
                     all.OfType(Of ComboBox).First(Function(c) c.Text.Contains(".")).Text = fullPath
                     all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()

@@ -286,6 +286,7 @@ Public Class ServicesJobsTests
                                                   Click(f, "UltraButton_Cancel")
                                               End Sub),
               W("DialogForm", Sub(d)
+                                  FolderViewFilled(d)
                                   Dim all = d.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control))).ToList()
                                   all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = jpg
                                   all.OfType(Of Button).First(Function(x) x.Text.Replace("&", "") = "Open").PerformClick()

@@ -75,6 +75,21 @@ Friend Module TestSupport
                                       Env("SQLSTANDIN_PASSWORD", "standin"), year)
     End Function
 
+    ''' <summary>The run-time's file dialog (Mono's DialogForm) given time to fill its folder view (at most 5 s): a button
+    ''' pressed before that may leave the dialog open.</summary>
+    Public Sub FolderViewFilled(d As Form)
+        Dim views As New List(Of ListView), walk As Action(Of Control) = Nothing
+        walk = Sub(c)
+                   If TypeOf c Is ListView Then views.Add(CType(c, ListView))
+                   For Each x As Control In c.Controls : walk(x) : Next
+               End Sub
+        walk(d)
+        Dim until = Now.AddSeconds(5)
+        Do While views.Count > 0 AndAlso views(0).Items.Count = 0 AndAlso Now < until
+            Application.DoEvents() : Thread.Sleep(50)
+        Loop
+    End Sub
+
     ''' <summary>
     ''' Hands each open modal window to handle (looked for every 100 ms, handled from the UI thread's message loop) until
     ''' the timer is disposed; a window is not handed on again while handle is still busy with it (e.g. its closing asks a

@@ -221,6 +221,7 @@ Public Class VariantsJobsTests
     ''' <summary>The file dialog answered as a user does: the file name typed (or the one offered kept), Save.</summary>
     Private Sub SaveAs(Optional fileName As String = Nothing)
         U.Answer("DialogForm", Sub(d)
+                                   FolderViewFilled(d)
                                    Dim all = Descendants(d).ToList()
                                    If fileName IsNot Nothing Then
                                        all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = fileName
