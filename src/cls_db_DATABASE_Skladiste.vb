@@ -76,7 +76,7 @@ Partial Public Class cls_db_DATABASE
                 primkaItem.Proknjizeno = BluePOSM.mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(ds.Tables(0).Rows(0).Item("pr_proknjizeno"))
 
                 primkaItem.StornoSign = BluePOSM.mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("pr_storno_sign"))
-                primkaItem.Storno_ID = BluePOSM.mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("pr_storno_sign"))
+                primkaItem.Storno_ID = BluePOSM.mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("pr_storno_id_fk"))
                 primkaItem.Storno_pr_sys_broj = BluePOSM.mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("pr_sys_broj_storno"))
                 primkaItem.Storno_pr_broj = BluePOSM.mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("pr_broj_storno"))
 
