@@ -191,9 +191,7 @@ Partial Public Class cls_print_PRINTER_POS
             API_PRINT_NORMAL_Enter()
             API_PRINT_BOLD_2_Centered(mod_LANGUAGE.str_PRINT_UKUPNE_VRIJEDNOSTI)
             API_PRINT_NORMAL_Enter()
-            ' The total quantity is printed with two decimals, although the rows above print
-            ' quantity with three, so 0.125 + 0.125 shows as "0.25" here.
-            API_PRINT_NORMAL_LeftAndRight_Smart(mod_LANGUAGE.str_PRINT_UKUPNA_KOLICINA, In_Obj.v__T_O_T_A_L__KOLICINA.ToString("####,##0.00"))
+            API_PRINT_NORMAL_LeftAndRight_Smart(mod_LANGUAGE.str_PRINT_UKUPNA_KOLICINA, In_Obj.v__T_O_T_A_L__KOLICINA.ToString("####,###0.000"))
             API_PRINT_NORMAL_LeftAndRight_Smart(mod_LANGUAGE.str_PRINT_POVRATNA_NAKNADA, In_Obj.v__T_O_T_A_L__POV_NAK.ToString("####,##0.00"))
             API_PRINT_NORMAL_LeftAndRight_Smart(mod_LANGUAGE.str_PRINT_OSNOVICA, In_Obj.v__T_O_T_A_L__OSNOVICA.ToString("####,##0.00"))
             ' The VAT line appears only when the business is in the VAT system. The tax recap
