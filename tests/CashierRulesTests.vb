@@ -36,4 +36,21 @@ Public Class CashierRulesTests
         Assert.Equal({"3850001"}, got.ToArray())
     End Sub
 
+    <Fact>
+    Public Sub Rounding_gap_of_the_taxed_base_goes_to_a_taxed_line_not_to_a_larger_pass_through_line()
+        Dim r As New cls_main_RACUN
+        Dim t As New DataTable
+        t.Columns.Add("gpdv_type", GetType(Integer)) : t.Columns.Add("rs_kolicina", GetType(Double))
+        t.Columns.Add("rs_cijena_VPC", GetType(Double)) : t.Columns.Add("rs_iznos_VPC", GetType(Double))
+        t.Rows.Add(1, 1.0, 9.6, 9.6)
+        t.Rows.Add(4, 1.0, 20.0, 20.0)
+        r.StavkeRacunaDTable_Fisk2 = t
+        r.Total_Osnovica = 9.61
+
+        r.Recalculate_STAVKE_FOR_FISKALIZACIJA_2_CHECK()
+
+        Assert.Equal(9.61, CDbl(t.Rows(0)("rs_iznos_VPC")))
+        Assert.Equal(20.0, CDbl(t.Rows(1)("rs_iznos_VPC")))
+    End Sub
+
 End Class

@@ -187,4 +187,21 @@ Public Class ReportFormsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Every_article_of_a_VAT_group_carries_the_group_totals()
+        Dim grupe = Table("gpdv_id_pk:i", "gpdv_name")
+        grupe.Rows.Add(1, "PDV 25%")
+        Dim art = Table("ar_naziv", "rs_gpdv_id_fk:i", "Kolicina:d", "PDV:d", "POV_NAK:d", "TOTAL:d",
+                        "TOT_OSNOVICA:d", "TOT_PDV:d", "TOT_UKUPNO:d", "TOT_POV_NAK:d")
+        art.Rows.Add("Kava", 1, 10.0, 3.0, 0.0, 15.0)
+        art.Rows.Add("Sok", 1, 30.0, 12.0, 0.0, 60.0)
+        Dim rek = Table("gpdv_name", "TOTAL:d", "PDV:d", "POV_NAK:d", "OSNOVICA:d")
+        rek.Rows.Add("PDV 25%", 75.0, 15.0, 0.0, 60.0)
+        Dim obj As New cls_izvj_Mat_PRODANI_ARTIKLI_Po_PDV_Grupama(grupe, art, rek, rek, New Date(2024, 3, 1), New Date(2024, 3, 31))
+        For Each r As DataRow In obj.Artikli_PoPoreznimGrupama_DSet.Tables(1).Rows
+            Assert.Equal(75.0, CDbl(r("TOT_UKUPNO")))
+            Assert.Equal(60.0, CDbl(r("TOT_OSNOVICA")))
+        Next
+    End Sub
+
 End Class
