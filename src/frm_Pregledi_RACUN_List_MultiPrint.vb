@@ -17,6 +17,7 @@ Public Class frm_Pregledi_RACUN_List_MultiPrint
     Private Thread_PRINT As Threading.Thread
 
     Private Return_obj As New cls_main_RACUN
+    Private PrintFailed As Boolean = False
 
     Private v_count_TOTAL As Integer = 0
     Private v_count_CURRENT As Integer = 0
@@ -163,6 +164,7 @@ Public Class frm_Pregledi_RACUN_List_MultiPrint
             CallDelegate_CloseForm()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("35110007" & ControlChars.NewLine & ex.ToString)
+            PrintFailed = True
             ' The close is also posted on failure. Without it, FormClosing would keep refusing and
             ' the dialog would never close.
             CallDelegate_CloseForm() 'exception
@@ -260,7 +262,11 @@ Public Class frm_Pregledi_RACUN_List_MultiPrint
             FormCloseOK = True
             ' FormCloseOK must be set first. Setting DialogResult on a modal form closes it, which
             ' raises FormClosing again, and that handler would cancel the close otherwise.
-            Me.DialogResult = DialogResult.OK
+            If PrintFailed Then
+                Me.DialogResult = DialogResult.Abort
+            Else
+                Me.DialogResult = DialogResult.OK
+            End If
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("35110013" & ControlChars.NewLine & ex.ToString)
         End Try
