@@ -518,7 +518,7 @@ Public Class frm_Osnovno_DJELATNICI_List
                     ' Substring(0, 1) would throw on empty keyboard text, so the jump by first
                     ' letter runs only when something was typed.
                     If memFrm_Touch_Keyboard_FULL.keyboard_string <> "" Then
-                        mod_ultra_grid_SelectRow(UltraGrid_Main, "dj_name", memFrm_Touch_Keyboard_FULL.keyboard_string.Substring(0, 1))
+                        mod_ultra_grid_SelectRow_ByFirstLetter(UltraGrid_Main, "dj_name", memFrm_Touch_Keyboard_FULL.keyboard_string.Substring(0, 1))
                     End If
 
                 End If
