@@ -194,7 +194,7 @@ Public Class frm_Osnovno_ARTIKLI_KPD_List
                     lbl_search.Text = memFrm_Touch_Keyboard_FULL.keyboard_string
                     Grid_START_SEARCH_ADVANCED_MAIN(lbl_search.Text)
                 ElseIf memFrm_Touch_Keyboard_FULL.keyboard_string <> "" Then
-                    mod_ultra_grid_SelectRow(UltraGrid_Main, "ar_naziv", memFrm_Touch_Keyboard_FULL.keyboard_string.Substring(0, 1))
+                    mod_ultra_grid_SelectRow_ByFirstLetter(UltraGrid_Main, "ar_naziv", memFrm_Touch_Keyboard_FULL.keyboard_string.Substring(0, 1))
                 End If
             End If
         Catch ex As Exception
