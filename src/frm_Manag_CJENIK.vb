@@ -608,7 +608,7 @@ Public Class frm_Manag_CJENIK
         Try
             If varConfig_ADVANCED_SEARCH = True Then
                 'ADVANCED SEARCH
-                Dim filter_text As String = Replace(search_text, "'", "''")
+                Dim filter_text As String = Replace(Replace(Replace(Replace(search_text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]")
                 Var_CurrentList_Obj.Lista_DView.RowFilter = "ar_naziv Like'%" & filter_text & "%'" & "OR ar_sifra LIKE'%" & filter_text & "%'"
                 UltraGrid_Main.Text = frm_admin_listSmall_gridCaption_ARTIKLI & " " & UltraGrid_Main.Rows.Count
             Else
