@@ -478,6 +478,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 Me.lbl_nacin_placanja_ID.Text = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(frm_getID.sel_SortByRow.Cells("np_id_pk").Value))
                 Me.txt_placanje.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_getID.sel_SortByRow.Cells("np_name").Value)
             End If
+            frm_getID.Dispose()
 
             Me.txt_placanje.Select()
             Me.txt_placanje.Select()
@@ -503,6 +504,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 Me.lbl_tvrtka_ID.Text = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(frm_getID.sel_Row.Cells("tv_id_pk").Value))
                 Me.txt_tvrtka.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_getID.sel_Row.Cells("tv_ime").Value)
             End If
+            frm_getID.Dispose()
 
             Me.txt_tvrtka.Select()
             Me.txt_tvrtka.Select()
@@ -528,6 +530,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 Me.lbl_narucitelj_ID.Text = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(frm_getID.sel_Row.Cells("na_id_pk").Value))
                 Me.txt_osoba.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_getID.sel_Row.Cells("na_ime").Value)
             End If
+            frm_getID.Dispose()
 
             Me.txt_osoba.Select()
             Me.txt_osoba.Select()
