@@ -42,11 +42,11 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
 
             ' The item list is loaded once, on first use, and then reused for every later pick.
             If Artikli_LIST Is Nothing Then
-                Artikli_LIST = New cls_osn_ARTIKAL_List
+                Dim artikliList As New cls_osn_ARTIKAL_List
                 ' Only items with ar_is_active = 1 are loaded, so inactive items can never be
                 ' chosen as a filter.
-                Artikli_LIST.Query_ar_is_active = 1
-                Artikli_LIST = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(Artikli_LIST)
+                artikliList.Query_ar_is_active = 1
+                Artikli_LIST = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(artikliList)
             End If
             Dim f As New frm_Pub_LIST_SELECT_MEDIUM
             f.enum_FormSelectMedData = Enum_SelectListMedium.ARTIKLI
