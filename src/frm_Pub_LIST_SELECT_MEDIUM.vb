@@ -49,6 +49,7 @@ Public Class frm_Pub_LIST_SELECT_MEDIUM
             ' opens with every row. This also clears the filter on the caller's view.
             If varConfig_ADVANCED_SEARCH Then
                 Var_Current_DView.RowFilter = ""
+                UltraGrid_Main.Text = str_frm_SelListMedium_BROJ_STAVCI_U_LISTI & " " & UltraGrid_Main.Rows.Count
             End If
 
 
