@@ -533,7 +533,7 @@ Public Class frm_Osnovno_DOBAVLJACI_List
             Var_CurrentList_Obj.Filter_Search_Text = search_text
             ' Single quotes are doubled so a text containing an apostrophe does not end the string
             ' literal inside the filter expression.
-            Dim filterText As String = Replace(Var_CurrentList_Obj.Filter_Search_Text, "'", "''")
+            Dim filterText As String = Replace(Replace(Replace(Replace(Var_CurrentList_Obj.Filter_Search_Text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]")
             ' Matches the text anywhere in do_name and searches no other column. The filter and
             ' the sort both sit on Lista_DView, so they combine and stay with the list object.
             Var_CurrentList_Obj.Lista_DView.RowFilter = "do_name LIKE'%" & filterText & "%'"
