@@ -230,7 +230,7 @@ Public Class frm_Osnovno_ARTIKLI_KPD_List
 
     Public Sub Grid_START_SEARCH_ADVANCED_MAIN(ByVal search_text As String)
         Try
-            Dim txt As String = Replace(search_text, "'", "''")
+            Dim txt As String = Replace(Replace(Replace(Replace(search_text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]")
             Var_CurrentList_Obj.Artikli_KPD_Sifre_DView.RowFilter = "ar_naziv LIKE'%" & txt & "%' OR ar_kpd_sifra LIKE'%" & txt & "%'"
             DisplayGridHeaderText()
         Catch ex As Exception
