@@ -613,7 +613,7 @@ Public Class frm_Osnovno_DJELATNICI_List
             ' Apostrophes are doubled so the text cannot close the quoted literal in the RowFilter
             ' expression. For example, O'Brien becomes 'O''Brien'. The filter lives on the
             ' DataView, so it stays in force after a sort change.
-            Var_CurrentList_Obj.Lista_DView.RowFilter = "dj_name LIKE'%" & Replace(Var_CurrentList_Obj.Filter_Search_Text, "'", "''") & "%'"
+            Var_CurrentList_Obj.Lista_DView.RowFilter = "dj_name LIKE'%" & Replace(Replace(Replace(Replace(Var_CurrentList_Obj.Filter_Search_Text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]") & "%'"
             ' The caption count is read after the filter is applied, so it shows only the rows
             ' that pass the current search.
             UltraGrid_Main.Text = str_Admin_ListBig_gridCaption_DJELATNICI & " " & UltraGrid_Main.Rows.Count
