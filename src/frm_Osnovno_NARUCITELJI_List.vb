@@ -257,7 +257,7 @@ Public Class frm_Osnovno_NARUCITELJI_List
     Public Sub Grid_START_SEARCH_ADVANCED_MAIN(ByVal search_text As String)
         Try
             Var_CurrentList_Obj.Filter_Search_Text = search_text
-            Var_CurrentList_Obj.Lista_DView.RowFilter = "na_ime LIKE'%" & Replace(search_text, "'", "''") & "%'"
+            Var_CurrentList_Obj.Lista_DView.RowFilter = "na_ime LIKE'%" & Replace(Replace(Replace(Replace(search_text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]") & "%'"
             DisplayGridHeaderText()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2961943014" & vbNewLine & ex.ToString)
