@@ -43,7 +43,8 @@ Public Class Frm_PREDEF_NAPOMENE_RACUN
                 SaveNewConfigParams()
             End If
         Catch ex As Exception
-            ' A failed save is only logged. e.Cancel is never set, so the form still closes.
+            ' An error here is only logged (a failed save is shown by SaveNewConfigParams). e.Cancel
+            ' is never set, so the form still closes.
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("46599760002" & vbCrLf & ex.ToString)
         End Try
     End Sub
@@ -150,6 +151,9 @@ Public Class Frm_PREDEF_NAPOMENE_RACUN
             modFile_SaveObject_Serialized(varConfig_PREDEF_NAPOMENE_RACUN, app_directory & "\" & str_CONFIG_FILE_NAME_Predef_Napomene_Racun)
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("46599760007" & vbCrLf & ex.ToString)
+            Dim msg As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
+            Dim frm As New frm_Pub_MESSAGEBOX(msg, Enum_MessageBox.MSG_ERROR)
+            frm.ShowDialog()
         End Try
     End Sub
 
