@@ -101,7 +101,7 @@ Partial Public Class UserControl_DJELATNIK_PC
          ' ****************************************************
          v_Current_RACUN.Napomena = varNumNapomena
          Me.lbl_napomena.Text = v_Current_RACUN.Napomena
-         If v_Current_RACUN.Napomena <> "" Or v_Current_RACUN.Napomena Is Nothing Then
+         If v_Current_RACUN.Napomena <> "" Then
             Me.lbl_napomena.Visible = True
          Else
             Me.lbl_napomena.Visible = False
