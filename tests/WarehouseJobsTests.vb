@@ -106,12 +106,16 @@ Public Class WarehouseJobsTests
     ''' for a window that stayed open. While a step runs, the windows it opens modally are answered by a timer of the next
     ''' level (a timer does not tick again inside its own Tick).
     ''' </summary>
+    Private Shared ReadOnly Handling As New HashSet(Of Form)
+
     Private Shared Function Watch(s As Script, busy As HashSet(Of Form)) As System.Windows.Forms.Timer
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         Dim since As Date = Now
         AddHandler t.Tick, Sub()
                                busy.RemoveWhere(Function(x) Not x.Visible)
                                Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                               ' a window whose step is still running (e.g. pumping messages in its OK) gets no next step yet
+                               If top IsNot Nothing AndAlso Handling.Contains(top) Then Return
                                If top Is Nothing OrElse (busy.Contains(top) AndAlso Not s.Wants(top)) Then
                                    ' a window its step left open (the step went wrong): closed after a while, so the run ends
                                    Dim patience = If(top IsNot Nothing AndAlso top.GetType.Name.StartsWith("frm_Pub_WAIT"), 300, 30)
@@ -126,9 +130,11 @@ Public Class WarehouseJobsTests
                                since = Now
                                busy.Add(top)
                                Dim inner = Watch(s, busy)
+                               Handling.Add(top)
                                Try
                                    s.Handle(top)
                                Finally
+                                   Handling.Remove(top)
                                    inner.Dispose()
                                End Try
                            End Sub
