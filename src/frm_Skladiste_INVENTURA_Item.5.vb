@@ -293,10 +293,14 @@ Partial Public Class frm_Skladiste_INVENTURA_Item
                 ' Row values are read from frm_IS.CurrentObject rather than Is_obj, so the figures
                 ' edited in the dialog are the ones stored.
                 Dim RowView As DataRowView = Me.Current_Obj.Result_DView.AddNew
-                ' The new row's ID comes from the clock's millisecond (0 to 999). It only serves
+                ' The new row's ID starts from the clock's millisecond and is raised until no row
+                ' in the count uses it. It only serves
                 ' to find and select this row in the grid after UpdateData. A header link of -1
                 ' marks the row as not yet tied to a stored count.
                 Dim new_stv_ID As Integer = Now.Millisecond
+                While Me.Current_Obj.Result_DView.Table.Select("is_id_pk = " & CStr(new_stv_ID)).Length > 0
+                    new_stv_ID += 1
+                End While
 
                 RowView.Item("is_id_pk") = new_stv_ID
                 RowView.Item("is_iz_id_fk") = -1
