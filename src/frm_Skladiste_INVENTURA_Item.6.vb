@@ -295,7 +295,9 @@ Partial Public Class frm_Skladiste_INVENTURA_Item
             End If
 
         Catch ex As Exception
-            ' An error while saving on exit is only written to the log and not shown.
+            ' An error while saving on exit is shown to the user and written to the log.
+            Dim msgFrame As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
+            msgFrame.ShowDialog()
             mod_log_ErrorFileWrite("212344550023" & vbCrLf & ex.ToString)
         End Try
     End Sub
