@@ -503,7 +503,7 @@ Public Class frm_Skladiste_IZDATNICA_Stavka
                 ValidationDbl = 0.0
             End Try
 
-            If send_me.Name = "txt_kolicina" Then
+            If send_me.Name = "txt_kol_kolicina" Then
                 send_me.Text = ValidationDbl.ToString("####,###0.000") 'FORMAT: string
             End If
 
