@@ -146,8 +146,7 @@ Public Class frm_Skladiste_IZDATNICA_Zaglavlje
                 Dim temp_Minute As Integer = mod_CONVERT_DATA.mod_convert_data_STRING_To_INTEGER(txt_minute.Text.Trim)
 
                 ' New Date needs the hour in 0–23 and the minute in 0–59. The Validating handlers
-                ' enforce this when the fields lose focus. If it throws, the catch logs the error
-                ' and Time keeps only its date part.
+                ' enforce this when the fields lose focus, and OK runs them first.
                 CurIzdatnicaObj.Time = New Date(CurIzdatnicaObj.Time.Year, CurIzdatnicaObj.Time.Month, CurIzdatnicaObj.Time.Day, temp_Hour, temp_Minute, 0)
             End If
 
@@ -192,6 +191,7 @@ Public Class frm_Skladiste_IZDATNICA_Zaglavlje
                 ' The text box shows the same mo_oznaka cell that was stored as the name.
                 txt_mjesto_otpreme.Text = Frm_popup_select_list_with_edit.sel_Row.Cells("mo_oznaka").Value
             End If
+            Frm_popup_select_list_with_edit.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("7901206" & vbNewLine & ex.ToString)
@@ -610,6 +610,7 @@ Public Class frm_Skladiste_IZDATNICA_Zaglavlje
 
     Private Sub UltraButton_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_OK.Click
         Try
+            Me.Validate()
             Call UpdateCurrentIzdatnicaZaglavlje()
             ' Setting DialogResult closes the modal dialog. The caller then reads the edited
             ' CurIzdatnicaObj.
