@@ -193,10 +193,10 @@ Partial Class frm_Skladiste_NARUDZBENICA_Item
         'UltraButton_Redoslijed
         '
         Me.UltraButton_Redoslijed.AcceptsFocus = False
-        Me.UltraButton_Redoslijed.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.UltraButton_Redoslijed.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Appearance10.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
         Me.UltraButton_Redoslijed.Appearance = Appearance10
-        Me.UltraButton_Redoslijed.Location = New System.Drawing.Point(-20, 3)
+        Me.UltraButton_Redoslijed.Location = New System.Drawing.Point(0, 3)
         Me.UltraButton_Redoslijed.Name = "UltraButton_Redoslijed"
         Appearance11.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
         Me.UltraButton_Redoslijed.PressedAppearance = Appearance11
