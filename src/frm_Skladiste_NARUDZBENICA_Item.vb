@@ -25,6 +25,9 @@ Public Class frm_Skladiste_NARUDZBENICA_Item
     ' when user changes anything, set it to True
     Private IsFormDirty = False
 
+    ' Set by StartOption_EXIT when storing the order failed, so the form stays open once.
+    Private ExitSaveFailed As Boolean = False
+
     Public Sub New()
         Try
             ' Ovaj poziv je potreban za dizajnera.
@@ -122,7 +125,10 @@ Public Class frm_Skladiste_NARUDZBENICA_Item
             ' Only OK runs the exit save. Any other answer sets e.Cancel and keeps the form open
             ' with its unsaved edits.
             If FRM.DialogResult = Windows.Forms.DialogResult.OK Then
+                ' A failed exit save keeps the form open once; if it fails again, the form closes.
+                Dim FailedBefore As Boolean = ExitSaveFailed
                 StartOption_EXIT()
+                If ExitSaveFailed And Not FailedBefore Then e.Cancel = True
             Else
                 e.Cancel = True
             End If
@@ -908,6 +914,7 @@ Public Class frm_Skladiste_NARUDZBENICA_Item
             ' The exit save runs only when both flags are set. Posting and cancelling clear
             ' NeedToSaveOnExit, and every edit option sets both flags, so closing without changes
             ' writes nothing.
+            ExitSaveFailed = False
             If Not NeedToSaveOnExit Then Exit Sub
             If IsFormDirty = False Then Exit Sub
 
@@ -925,6 +932,10 @@ Public Class frm_Skladiste_NARUDZBENICA_Item
             End If
 
         Catch ex As Exception
+            ExitSaveFailed = True
+            Dim FRM As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
+            FRM.ShowDialog()
+
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("212344550023" & vbNewLine & ex.ToString)
         End Try
     End Sub
