@@ -351,8 +351,9 @@ Public Class frm_Skladiste_NARUDZBENICA_List
             If Not UltraGrid_Main.ActiveRow Is Nothing Then
 
                 Dim MyMsgObj As New frm_Pub_MESSAGEBOX(frm_Narudzbenice_List_MsgBox_DUPLICIRANJE, Enum_MessageBox.MSG_QUESTION)
-                MyMsgObj.ShowDialog()
-                If MyMsgObj.DialogResult <> Windows.Forms.DialogResult.OK Then Exit Sub
+                Dim MsgResult As Windows.Forms.DialogResult = MyMsgObj.ShowDialog()
+                MyMsgObj.Dispose()
+                If MsgResult <> Windows.Forms.DialogResult.OK Then Exit Sub
 
                 Dim SelItemID As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(Me.UltraGrid_Main.ActiveRow.Cells("nz_id_pk").Value)
 
@@ -465,6 +466,7 @@ Public Class frm_Skladiste_NARUDZBENICA_List
                 FormItemView.enum_FormMode = Enum_DialogMode.VIEW_READONLY
                 Call FormItemView.SetData(SelObj)
                 FormItemView.ShowDialog()
+                FormItemView.Dispose()
             End If
 
         Catch ex As Exception
