@@ -1231,8 +1231,8 @@ Public Class frm_Skladiste_POCETNO_STANJE_List
             ' holds the UI thread.
             System.Windows.Forms.Application.DoEvents()
             ' Adds, edits and deletes made on this form reach the database only here, in one call
-            ' that takes the whole CurObj. If the call throws, the catch only logs it, so the form
-            ' stays open and stays dirty.
+            ' that takes the whole CurObj. If the call throws, the catch shows and logs it, so the
+            ' form stays open and stays dirty.
             var_DatabaseObject.DBase_Skladiste_Update_POCETNO_STANJE(CurObj)
             '
             ' mark form as cleared and exit
@@ -1246,6 +1246,9 @@ Public Class frm_Skladiste_POCETNO_STANJE_List
             ' error
             '
         Catch ex As Exception
+            Dim msgDialog As frm_Pub_MESSAGEBOX
+            msgDialog = New frm_Pub_MESSAGEBOX(ex.Message, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
+            msgDialog.ShowDialog()
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("82547028" & vbNewLine & ex.ToString)
         End Try
     End Sub
