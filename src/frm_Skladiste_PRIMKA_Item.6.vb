@@ -30,7 +30,7 @@ Partial Public Class frm_Skladiste_PRIMKA_Item
                 GRUPE_PDV_dtable = var_DatabaseObject.DBase_Get_PDV_GRUPA()
             End If
 
-            Dim ARTSEL_FORM As New frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
+            Using ARTSEL_FORM As New frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
             ARTSEL_FORM.enum_FormSelectMediumEditData = Enum_SelectListMediumEdit.ARTIKLI
             ARTSEL_FORM.SetData(ARTIKLIlist.Lista_DView)
             ARTSEL_FORM.ShowDialog()
@@ -102,7 +102,7 @@ Partial Public Class frm_Skladiste_PRIMKA_Item
                 NEW_STAVKE_OBJ.Old_MPC = sel_ARTIKAL.cijena_mpc_1
                 NEW_STAVKE_OBJ.Old_VPC = sel_ARTIKAL.cijena_vpc
 
-                Dim NEW_STAVKA_FORM As New frm_Skladiste_PRIMKA_Stavka
+                Using NEW_STAVKA_FORM As New frm_Skladiste_PRIMKA_Stavka
                 NEW_STAVKA_FORM.GRUPE_PDV_dtable = GRUPE_PDV_dtable
                 NEW_STAVKA_FORM.SetData(NEW_STAVKE_OBJ, Enum_DialogMode.VIEW_NEW)
 
@@ -207,8 +207,10 @@ Partial Public Class frm_Skladiste_PRIMKA_Item
 
                     End With
                 End If
+                End Using
 
             End If
+            End Using
         Catch ex As Exception
             ' Any failure in picking, editing or appending shows the full exception text. The same
             ' text is written to the error log under a fixed code.
