@@ -203,6 +203,8 @@ Partial Public Class frm_Skladiste_PRIMKA_Item
                 mod_LOG_POVIJEST_AKTIVNOSTI.mod_activity_INSERT_ACTIVITY("Izmjena stavke primke", "Broj primke: " & CStr(Current_Obj.RedniBrojUSistemu) & ", Artikal: " & ArtikalObj.naziv & ", Količina: " & StavkaObj.Nab_Kolicina.ToString("####,##0.00") & ", Nab.VPC: " & StavkaObj.Nab_VPC.ToString("####,##0.00"))
             End If
 
+            frm.Dispose()
+
         Catch ex As Exception
             Dim frm As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
             frm.ShowDialog()
