@@ -179,7 +179,7 @@ Partial Public Class frm_Skladiste_PRIMKA_Stavka
             Application.DoEvents()
 
             '####
-            Dim NewForm_Select_SMALL As New frm_Pub_LIST_SELECT_SMALL
+            Using NewForm_Select_SMALL As New frm_Pub_LIST_SELECT_SMALL
             NewForm_Select_SMALL.enum_CurFormSelectListSmall = Enum_SelectListSmall.PDV_GRUPE
             NewForm_Select_SMALL.SetData(GRUPE_PDV_dtable)
             NewForm_Select_SMALL.ShowDialog()
@@ -210,6 +210,7 @@ Partial Public Class frm_Skladiste_PRIMKA_Stavka
                 ' Passes the group text box as the source of the change.
                 RecalculateAll_AfrerValidate(txt_nab_pdv_grupa)
             End If
+            End Using
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("744010" & vbNewLine & ex.ToString)
