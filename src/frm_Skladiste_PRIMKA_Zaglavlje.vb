@@ -227,6 +227,8 @@ Public Class frm_Skladiste_PRIMKA_Zaglavlje
 
             End If
 
+            FormEdit.Dispose()
+
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("56340806" & vbNewLine & ex.ToString)
         End Try
@@ -796,6 +798,7 @@ Public Class frm_Skladiste_PRIMKA_Zaglavlje
         Try
             ' The header has to be written back to CurPrimkaObj before DialogResult is set,
             ' because setting it closes the modal dialog.
+            Me.Validate()
             UpdateCurrentPrimkaZaglavlje()
 
             'Set the Result
