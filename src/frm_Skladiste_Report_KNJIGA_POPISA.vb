@@ -717,7 +717,7 @@ Public Class frm_Skladiste_Report_KNJIGA_POPISA
 
         Try
 
-            Dim frm_PrintOptions As New frm_Pub_PRINT_SELECT
+            Using frm_PrintOptions As New frm_Pub_PRINT_SELECT
             Call frm_PrintOptions.ShowDialog()
             Me.Refresh()
             Application.DoEvents()
@@ -734,6 +734,7 @@ Public Class frm_Skladiste_Report_KNJIGA_POPISA
             ElseIf frm_PrintOptions.v_Selected_Index = 5 Then
                 Call StartOption_EMAIL_SEND()
             End If
+            End Using
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("44550076700" & vbNewLine & ex.ToString)
@@ -746,9 +747,10 @@ Public Class frm_Skladiste_Report_KNJIGA_POPISA
 
             ' var_CurrentObj must have been set by SetData before any print or export option. The
             ' POS print form also takes the final balance separately from the report object.
-            Dim frm_Print As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_CurrentObj.Ukupno_SALDO)
+            Using frm_Print As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_CurrentObj.Ukupno_SALDO)
             Call frm_Print.SetPrintObjectAndIndex(var_CurrentObj, Enum_PrintIndex.PRINT_SKLADISTE_KNJIGA_POPISA)
             Call frm_Print.ShowDialog()
+            End Using
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("44550076701" & vbNewLine & ex.ToString)
@@ -759,11 +761,12 @@ Public Class frm_Skladiste_Report_KNJIGA_POPISA
 
         Try
 
-            Dim frm_Print As New frm_Pub_PRINT_A4
+            Using frm_Print As New frm_Pub_PRINT_A4
 
             ' The print job is prepared before the form is shown.
             Call frm_Print.StartPrint(var_CurrentObj, Enum_PrintIndex.PRINT_SKLADISTE_KNJIGA_POPISA)
             Call frm_Print.ShowDialog()
+            End Using
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("44550076702" & vbNewLine & ex.ToString)
