@@ -485,6 +485,7 @@ Public Class frm_Skladiste_Report_RUC_Query
                 Me.lbl_artikal_ID.Text = Artikal_ID
                 Me.txt_artikal.Text = Artikal_Name
             End If
+            Call memFormSelect.Dispose()
 
             Me.txt_artikal.Select()
             Me.txt_artikal.Select()
@@ -516,6 +517,7 @@ Public Class frm_Skladiste_Report_RUC_Query
                 Me.txt_grupa_artikala.Text = GrupaArtikala_Name
                 Me.lbl_grupa_artikala_ID.Text = GrupaArtikala_ID
             End If
+            Call memFormSelect.Dispose()
 
             Me.txt_grupa_artikala.Select()
             Me.txt_grupa_artikala.Select()
