@@ -156,14 +156,15 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_DETALJNO
             ' colouring so the rows are already in their final order.
             var_CurrentObj.SortBy_Index = 1
             Call Apply_SortByCurrentIndex()
-            ' set grid fore color
-            RedisplayGridForeColor()
 
             ' Every new data set also starts unfiltered. Index 0 is the no-filter row from
             ' CreateFilter_DTable, and an empty RowFilter shows all rows.
             var_CurrentObj.Filter_Main_Index = 0
             var_CurrentObj.Filter_Main_Description = frm_StanjeSklad_FilterOption_BEZ_FILTERA
             var_CurrentObj.DView_STANJE_SKLADISTA.RowFilter = ""
+
+            ' set grid fore color
+            RedisplayGridForeColor()
 
             lbl_filter.Text = str_PT_FILTER + " " + var_CurrentObj.Filter_Main_Description
 
