@@ -252,7 +252,7 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_DETALJNO
             If var_CurrentObj.Filter_Search_Text <> "" Then
                 ' Single quotes delimit strings in a RowFilter expression, so each quote in the
                 ' search text is doubled to keep the expression valid.
-                TheFilter = TheFilter & "ar_naziv LIKE'%" & var_CurrentObj.Filter_Search_Text.Replace("'", "''") & "%'"
+                TheFilter = TheFilter & "ar_naziv LIKE'%" & Replace(Replace(Replace(Replace(var_CurrentObj.Filter_Search_Text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]") & "%'"
             End If
 
 
