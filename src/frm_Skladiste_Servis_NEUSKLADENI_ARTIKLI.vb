@@ -88,7 +88,7 @@ Public Class frm_Skladiste_Servis_NEUSKLADENI_ARTIKLI
 
     Public Sub StartOption_REDOSLIJED()
         Try
-            Dim frm As New frm_Pub_LIST_SELECT_SORTBY
+            Using frm As New frm_Pub_LIST_SELECT_SORTBY
             frm.SetData(Me.GetDatatable_REDOSLIJED)
             frm.ShowDialog()
 
@@ -98,6 +98,7 @@ Public Class frm_Skladiste_Servis_NEUSKLADENI_ARTIKLI
                 CurObj.SortBy_Index = CInt(frm.sel_SortByRow.Cells("SortIndex").Value)
                 Call Me.Apply_SortByCurrentIndex()
             End If
+            End Using
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("40671204" & vbNewLine & ex.ToString)
         End Try
