@@ -55,7 +55,9 @@ Public Class frm_Skladiste_ZPC_Artikli_Info
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
-                    Me.DialogResult = Windows.Forms.DialogResult.OK
+                    If Kol_Error_Exists = False Then
+                        Me.DialogResult = Windows.Forms.DialogResult.OK
+                    End If
                 Case Keys.Escape
                     Me.DialogResult = Windows.Forms.DialogResult.Cancel
             End Select
