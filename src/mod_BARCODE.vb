@@ -154,7 +154,7 @@ Public Module mod_BARCODE
 
             Dim kolicina_integer As Integer = 0
 
-            If (in_CodeText.StartsWith("28") Or in_CodeText.StartsWith("29")) And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
+            If (in_CodeText.StartsWith("28") Or in_CodeText.StartsWith("29")) And in_CodeText.Length >= 12 And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
 
                 result_obj.CalculatedBarCode = in_CodeText.Substring(0, 7)
                 kolicina_integer = CInt(in_CodeText.Substring(7, 5))
@@ -189,7 +189,7 @@ Public Module mod_BARCODE
             Dim kolicina_integer As Integer = 0
 
 
-            If in_CodeText.StartsWith("21") And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
+            If in_CodeText.StartsWith("21") And in_CodeText.Length >= 12 And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
                 result_obj.CalculatedBarCode = in_CodeText.Substring(0, 7)
                 kolicina_integer = CInt(in_CodeText.Substring(7, 5))
                 result_obj.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(kolicina_integer / 1000, 3)
@@ -223,7 +223,7 @@ Public Module mod_BARCODE
 
             Dim kolicina_integer As Integer = 0
 
-            If in_CodeText.StartsWith("28") And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
+            If in_CodeText.StartsWith("28") And in_CodeText.Length >= 12 And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
                 Dim plu As String = in_CodeText.Substring(2, 5)
                 Dim kolicina As String = in_CodeText.Substring(7, 5)
                 ' Non-digit characters make CInt throw, and the caught result is returned with
