@@ -279,7 +279,7 @@ Module mod_CONFIGURATION
         Try
             Dim var_exist As Boolean = modFile_FileExist(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix)
             If var_exist Then
-                Dim objReader As New StreamReader(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix)
+                Using objReader As New StreamReader(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix)
                 'Citanje postavki 
 
                 Dim str_prefix As String = objReader.ReadToEnd()
@@ -287,6 +287,7 @@ Module mod_CONFIGURATION
                 If str_prefix.Length > 30 Then str_prefix = str_prefix.Substring(0, 29)
 
                 Get_Config_DB_NAME_PREFIX = str_prefix
+                End Using
             End If
 
         Catch ex As Exception
