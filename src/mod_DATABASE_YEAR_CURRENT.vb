@@ -990,6 +990,10 @@ Module mod_DATABASE_YEAR_CURRENT
             Dim FRM As New frm_Dbase_EXECUTE_SQL_SCRIPS_PROGRESS(In_DBsettings_DESTINATION, lst_sql_execution, "OTVARANJE POSLOVNE GODINE U TIJEKU. PRIČEKAJTE...")
             FRM.ShowDialog()
 
+            If FRM.DialogResult <> Windows.Forms.DialogResult.OK Then
+                Return FRM.Error_Description_Full
+            End If
+
             'Table to table coppy
             Dim str_Beginning_TABLE_Coppying As String
 
@@ -1006,8 +1010,8 @@ Module mod_DATABASE_YEAR_CURRENT
 
             'execute coppy query
             Dim objSQL_database As New cls_db_DATABASE(In_DBsettings_SOURCE)
-            ' The copy runs after the progress dialog closes. The dialog's result is checked only
-            ' afterwards, so a copy error is returned ahead of a creation error.
+            ' The copy runs after the progress dialog closes, and only when the dialog reported
+            ' that the creation succeeded.
             objSQL_database.DBase_EXECUTE_SQL_SCRIPT(str_Beginning_TABLE_Coppying)
 
             If FRM.DialogResult = Windows.Forms.DialogResult.OK Then
