@@ -407,8 +407,8 @@ Module mod_DATATABLE_GET_EMPTY
         dt.Columns.Add("kol_izlaz", Type.GetType("System.Double"))
         dt.Columns.Add("kol_stanje", Type.GetType("System.Double"))
 
-        dt.Columns.Add("ar_cijena_vpc", Type.GetType("System.String"))
-        dt.Columns.Add("ar_cijena_mpc_1", Type.GetType("System.String"))
+        dt.Columns.Add("ar_cijena_vpc", Type.GetType("System.Double"))
+        dt.Columns.Add("ar_cijena_mpc_1", Type.GetType("System.Double"))
 
         Return dt
     End Function
