@@ -59,6 +59,9 @@ Module mod_ERACUN_MOJ_E_RACUN
             End If
             'get the string from the content 
             Dim response_string As String = response_async.Content.ReadAsStringAsync().Result
+            response_async.Dispose()
+            CType(content, HttpContent).Dispose()
+            client.Dispose()
 
             ' A body that is not JSON throws here and is recorded through the catch block, not as
             ' a server error.
