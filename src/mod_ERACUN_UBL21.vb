@@ -325,7 +325,7 @@ Public Module mod_ERACUN_UBL21
                 _e_s.var_Item_ClassifiedTaxCategory_TaxScheme_ID = "VAT"
             End If
             _e_s.var_Price_PriceAmount = mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(row_PriceAmount_double)
-            _e_s.var_Price_BaseQuantity = mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(row_rs_kolicina)
+            _e_s.var_Price_BaseQuantity = mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(1)
 
 
             ' In the VAT case each price carries a zero-amount charge whose BaseAmount is the net
@@ -431,8 +431,8 @@ Public Module mod_ERACUN_UBL21
         End If
 
         sbuilder.AppendLine("<cbc:InvoiceTypeCode>" & inObj.var_InvoiceTypeCode & "</cbc:InvoiceTypeCode>")
-        sbuilder.AppendLine("<cbc:Note>" & inObj.var_Note_1 & "</cbc:Note>")
-        sbuilder.AppendLine("<cbc:Note>" & inObj.var_Note_2 & "</cbc:Note>") 'CIJENA PO JEDINICI: Djelatnik: Ime Prezime
+        sbuilder.AppendLine("<cbc:Note>" & System.Security.SecurityElement.Escape(inObj.var_Note_1) & "</cbc:Note>")
+        sbuilder.AppendLine("<cbc:Note>" & System.Security.SecurityElement.Escape(inObj.var_Note_2) & "</cbc:Note>") 'CIJENA PO JEDINICI: Djelatnik: Ime Prezime
 
         ' TaxPointDate and TaxCurrencyCode appear only for a seller in the VAT system.
         If in_U_Sustavu_PDV = True Then
@@ -483,7 +483,7 @@ Public Module mod_ERACUN_UBL21
         sbuilder.AppendLine("            <cbc:ID>" & inObj.v_PartyIdentification & "</cbc:ID>")
         sbuilder.AppendLine("        </cac:PartyIdentification>")
         sbuilder.AppendLine("        <cac:PartyName>")
-        sbuilder.AppendLine("            <cbc:Name>" & inObj.v_PartyName & "</cbc:Name>")
+        sbuilder.AppendLine("            <cbc:Name>" & System.Security.SecurityElement.Escape(inObj.v_PartyName) & "</cbc:Name>")
         sbuilder.AppendLine("        </cac:PartyName>")
         sbuilder.AppendLine("        <cac:PostalAddress>")
         sbuilder.AppendLine("            <cbc:StreetName>" & inObj.v_PostalAddress_StreetName & "</cbc:StreetName>")
@@ -500,7 +500,7 @@ Public Module mod_ERACUN_UBL21
         sbuilder.AppendLine("            </cac:TaxScheme>")
         sbuilder.AppendLine("        </cac:PartyTaxScheme>")
         sbuilder.AppendLine("        <cac:PartyLegalEntity>")
-        sbuilder.AppendLine("            <cbc:RegistrationName>" & inObj.v_PartyLegalEntity_RegistrationName & "</cbc:RegistrationName>")
+        sbuilder.AppendLine("            <cbc:RegistrationName>" & System.Security.SecurityElement.Escape(inObj.v_PartyLegalEntity_RegistrationName) & "</cbc:RegistrationName>")
         ' The supplier's legal CompanyID reuses the EndpointID, which is the licence OIB. The
         ' customer writer uses its own field.
         sbuilder.AppendLine("            <cbc:CompanyID>" & inObj.v_EndpointID & "</cbc:CompanyID>")
@@ -526,7 +526,7 @@ Public Module mod_ERACUN_UBL21
         sbuilder.AppendLine("            <cbc:ID>" & inObj.v_PartyIdentification & "</cbc:ID>")
         sbuilder.AppendLine("        </cac:PartyIdentification>")
         sbuilder.AppendLine("        <cac:PartyName>")
-        sbuilder.AppendLine("            <cbc:Name>" & inObj.v_PartyName & "</cbc:Name>")
+        sbuilder.AppendLine("            <cbc:Name>" & System.Security.SecurityElement.Escape(inObj.v_PartyName) & "</cbc:Name>")
         sbuilder.AppendLine("        </cac:PartyName>")
         sbuilder.AppendLine("        <cac:PostalAddress>")
         sbuilder.AppendLine("            <cbc:StreetName>" & inObj.v_PostalAddress_StreetName & "</cbc:StreetName>")
@@ -543,7 +543,7 @@ Public Module mod_ERACUN_UBL21
         sbuilder.AppendLine("            </cac:TaxScheme>")
         sbuilder.AppendLine("        </cac:PartyTaxScheme>")
         sbuilder.AppendLine("        <cac:PartyLegalEntity>")
-        sbuilder.AppendLine("            <cbc:RegistrationName>" & inObj.v_PartyLegalEntity_RegistrationName & "</cbc:RegistrationName>")
+        sbuilder.AppendLine("            <cbc:RegistrationName>" & System.Security.SecurityElement.Escape(inObj.v_PartyLegalEntity_RegistrationName) & "</cbc:RegistrationName>")
         sbuilder.AppendLine("            <cbc:CompanyID>" & inObj.v_PartyLegalEntity_CompanyID & "</cbc:CompanyID>")
         sbuilder.AppendLine("        </cac:PartyLegalEntity>")
         sbuilder.AppendLine("    </cac:Party>")
@@ -581,6 +581,7 @@ Public Module mod_ERACUN_UBL21
             sbuilder.AppendLine("    <cbc:AllowanceChargeReason>" & _obj.var_AllowanceChargeReason & "</cbc:AllowanceChargeReason>")
             sbuilder.AppendLine("    <cbc:MultiplierFactorNumeric>" & _obj.var_MultiplierFactorNumeric & "</cbc:MultiplierFactorNumeric>")
             sbuilder.AppendLine("    <cbc:Amount currencyID = ""EUR"">" & _obj.var_Amount & "</cbc:Amount>")
+            sbuilder.AppendLine("    <cbc:BaseAmount currencyID = ""EUR"">" & _obj.var_BaseAmount & "</cbc:BaseAmount>")
             sbuilder.AppendLine("    <cac:TaxCategory>")
             sbuilder.AppendLine("        <cbc:ID schemeID = ""UN/ECE 5305"">" & _obj.var_TaxCategory_ID & "</cbc:ID>")
             sbuilder.AppendLine("        <cbc:Percent>" & _obj.var_TaxCategory_Percent & "</cbc:Percent>")
@@ -663,8 +664,8 @@ Public Module mod_ERACUN_UBL21
                 sbuilder.AppendLine("    </cac:AllowanceCharge>")
             Next
             sbuilder.AppendLine("    <cac:Item>")
-            sbuilder.AppendLine("        <cbc:Description>" & _obj.var_Item_Description & "</cbc:Description>")
-            sbuilder.AppendLine("        <cbc:Name>" & _obj.var_Item_Name & "</cbc:Name>")
+            sbuilder.AppendLine("        <cbc:Description>" & System.Security.SecurityElement.Escape(_obj.var_Item_Description) & "</cbc:Description>")
+            sbuilder.AppendLine("        <cbc:Name>" & System.Security.SecurityElement.Escape(_obj.var_Item_Name) & "</cbc:Name>")
             sbuilder.AppendLine("        <cac:StandardItemIdentification>")
             sbuilder.AppendLine("            <cbc:ID schemeID = ""0141"">" & _obj.var_Item_StandardItemIdentification & "</cbc:ID>") 'GTIN
             sbuilder.AppendLine("        </cac:StandardItemIdentification>")
@@ -765,6 +766,7 @@ Public Module mod_ERACUN_UBL21
         Dim _obj_AllowanceCharge_List As New List(Of cls_Eracun_UBL21_Sub_ALLOWANCE_CHARGE)
 
         For Each _node In r_Nodes_AllowanceCharge
+            If Not _node.ParentNode Is r_Nodes_Invoice(0) Then Continue For
             Dim _obj As New cls_Eracun_UBL21_Sub_ALLOWANCE_CHARGE
             _obj.var_ChargeIndicator = mod_eracun_ubl_XML_GetElementValue_Depth_1(_node, "cbc:ChargeIndicator")
             _obj.var_AllowanceChargeReason = mod_eracun_ubl_XML_GetElementValue_Depth_1(_node, "cbc:AllowanceChargeReason")
