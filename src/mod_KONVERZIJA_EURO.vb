@@ -33,7 +33,7 @@ Public Module mod_KONVERZIJA_EURO
         ' Outside 2023 this returns 1 without asking. 0 comes back only when the dialog is not
         ' confirmed with OK.
         If Now.Year <> 2023 Then Return 1
-        Dim objForm As New Frm_Konverzija_OTVARANJE_GODINE
+        Using objForm As New Frm_Konverzija_OTVARANJE_GODINE
         objForm.ShowDialog()
         If objForm.DialogResult <> DialogResult.OK Then Return 0
         ' An unmatched button name leaves the previous rounding choice in place.
@@ -47,6 +47,7 @@ Public Module mod_KONVERZIJA_EURO
             Case "btn_Option_ZAOKRUZIVAJE_CIJELI_BROJ"
                 var_Enum_KONVERZIJA_TYPE = Enum_KONVERZIJA_TYPE.ZAOKRUZIVANJE_CIJELI_BROJ
         End Select
+        End Using
         Return 1
     End Function
 
