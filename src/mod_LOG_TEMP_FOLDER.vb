@@ -62,19 +62,21 @@ Module mod_LOG_TEMP_FOLDER
     End Sub
 
     ''' <summary>
-    ''' Unlike the subs above, errors here are not caught. Date parts are not zero-padded, and two
+    ''' Unlike the subs above, errors here are not caught. Date parts are zero-padded, and two
     ''' calls in the same second return the same folder.
     ''' </summary>
     Public Function mod_filesystem_temp_folder_CREATE_CURRENT_TEMP_DIRECTORY() As String
 
         Dim str_current_dir_name As String = ""
 
-        str_current_dir_name += Now.Year.ToString
-        str_current_dir_name += Now.Month.ToString
-        str_current_dir_name += Now.Day.ToString
-        str_current_dir_name += Now.Hour.ToString
-        str_current_dir_name += Now.Minute.ToString
-        str_current_dir_name += Now.Second.ToString
+        Dim dt_now As DateTime = Now
+
+        str_current_dir_name += dt_now.Year.ToString("0000")
+        str_current_dir_name += dt_now.Month.ToString("00")
+        str_current_dir_name += dt_now.Day.ToString("00")
+        str_current_dir_name += dt_now.Hour.ToString("00")
+        str_current_dir_name += dt_now.Minute.ToString("00")
+        str_current_dir_name += dt_now.Second.ToString("00")
 
         Dim return_full_path As String = ""
 
