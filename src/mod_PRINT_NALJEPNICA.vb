@@ -73,7 +73,7 @@ Public Module mod_PRINT_NALJEPNICA
         ' continues.
         Try
             Dim str_Font As Font = Infont
-            ' For empty text the input font is returned with its own size.
+            ' For empty text a copy of the input font is returned with its own size.
             If intext.Length > 0 Then
                 Dim MinimumFont As Integer = 3      '2017.02.16 - Problem /Nabijeno tekstom/
                 Dim ma As Integer = MinimumFont
@@ -94,12 +94,15 @@ Public Module mod_PRINT_NALJEPNICA
                     fntStyle_Temp = New Font(Infont.FontFamily, i, fntStyle)
                     benchmark_Var = inGraphic.MeasureString(intext, fntStyle_Temp)
                     drawnSize_Var = inGraphic.MeasureString(intext, fntStyle_Temp)
+                    fntStyle_Temp.Dispose()
                     If benchmark_Var.Height < mh And benchmark_Var.Width < mw Then
                         ma = i
                         Exit For
                     End If
                 Next
                 str_Font = New Font(Infont.FontFamily, ma, fntStyle)
+            Else
+                str_Font = CType(Infont.Clone(), Font)
             End If
             Return str_Font
         Catch ex As Exception
@@ -114,6 +117,12 @@ Public Module mod_PRINT_NALJEPNICA
 
         ' A new document is created on every call, so handlers added on earlier calls stay on the
         ' old document and never run twice.
+        If pub_PrintPreviewDialog_NALJEPNICE IsNot Nothing Then pub_PrintPreviewDialog_NALJEPNICE.Dispose()
+        If pub_PrintDialog_NALJEPNICE IsNot Nothing Then pub_PrintDialog_NALJEPNICE.Dispose()
+        If pub_PrintDocument_NALJEPNICE IsNot Nothing Then pub_PrintDocument_NALJEPNICE.Dispose()
+        If BarCodeObj IsNot Nothing Then BarCodeObj.Dispose()
+        If v_config_Naljepnica_FONT_Normal IsNot Nothing Then v_config_Naljepnica_FONT_Normal.Dispose()
+        If v_config_Naljepnica_FONT_Bold IsNot Nothing Then v_config_Naljepnica_FONT_Bold.Dispose()
         pub_PrintDocument_NALJEPNICE = New PrintDocument
         pub_PrintDialog_NALJEPNICE = New PrintDialog
         pub_PrintPreviewDialog_NALJEPNICE = New PrintPreviewDialog
@@ -392,7 +401,7 @@ Public Module mod_PRINT_NALJEPNICA
                     If v_Rect_Kalkulacija_Image.X + v_Rect_Kalkulacija_Image.Width > e.MarginBounds.Left + e.MarginBounds.Width Then
                         v_Rect_Kalkulacija_Image.X = e.MarginBounds.Left
                         v_Rect_Kalkulacija_Image.Y = v_Rect_Kalkulacija_Image.Y + (v_Rect_Kalkulacija_Image.Height + v_config_Naljepnica_RAZMAK_Y)
-                        If v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
+                        If i + 1 < cnt AndAlso v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
                             ' The item just drawn is done, so the next page starts with the item
                             ' after it.
                             print_cntr = i + 1
@@ -588,7 +597,7 @@ Public Module mod_PRINT_NALJEPNICA
                 If v_Rect_Kalkulacija_Image.X + v_Rect_Kalkulacija_Image.Width > e.MarginBounds.Left + e.MarginBounds.Width Then
                     v_Rect_Kalkulacija_Image.X = e.MarginBounds.Left
                     v_Rect_Kalkulacija_Image.Y = v_Rect_Kalkulacija_Image.Y + (v_Rect_Kalkulacija_Image.Height + v_config_Naljepnica_RAZMAK_Y)
-                    If v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
+                    If i + 1 < cnt AndAlso v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
                         print_cntr = i + 1
                         e.HasMorePages = True
                         Return
@@ -656,6 +665,7 @@ Public Module mod_PRINT_NALJEPNICA
                 pnt = New Point(Rec_BarCode.X + (Rec_BarCode.Width - Rec_BarCode.Width) / 2, Rec_BarCode.Y + (Rec_BarCode.Height - Rec_BarCode.Height) / 2)
                 img_BarCode = mod_PUBLIC_FUNCTIONS.mod_public_Convert_ByteArray_To_Image(BarCodeObj.GetImageBMP())
                 e.Graphics.DrawImage(img_BarCode, pnt)
+                img_BarCode.Dispose()
             End If
             '------------------------------------------------------------------------------------
 
@@ -672,6 +682,7 @@ Public Module mod_PRINT_NALJEPNICA
                 ' single articles.
                 Dim font_KALKULACIJA As Font = mod_public_GetBestLabelFont_ToFit(e.Graphics, str_PRINT_KALK & " " & inBrojKalkulacije & "  ", Rec_BrKalk, v_config_Naljepnica_FONT_Normal, 20)
                 e.Graphics.DrawString(str_PRINT_KALK & " " & inBrojKalkulacije & "  ", font_KALKULACIJA, Brushes.Black, Rec_BrKalk, strFormat_RIGHT)
+                font_KALKULACIJA.Dispose()
             End If
 
             'NAZIV ARTIKLA
@@ -690,6 +701,10 @@ Public Module mod_PRINT_NALJEPNICA
             e.Graphics.DrawRectangle(Pens.Black, Rec_Cijena)
 
             e.Graphics.DrawString(str_final_TEXT, font_cijena, Brushes.Black, Rec_Cijena, strFormat_RIGHT)
+            font.Dispose()
+            font_SIFRA.Dispose()
+            font_NazivArtikla.Dispose()
+            font_cijena.Dispose()
             '------------------------------------------------------------------------------------
 
             ' FRAME FOR LABELs
@@ -742,6 +757,7 @@ Public Module mod_PRINT_NALJEPNICA
                 pnt = New Point(Rec_BarCode.X + (Rec_BarCode.Width - Rec_BarCode.Width) / 2, Rec_BarCode.Y + (Rec_BarCode.Height - Rec_BarCode.Height) / 2)
                 img_BarCode = mod_PUBLIC_FUNCTIONS.mod_public_Convert_ByteArray_To_Image(BarCodeObj.GetImageBMP())
                 e.Graphics.DrawImage(img_BarCode, pnt)
+                img_BarCode.Dispose()
             End If
             '------------------------------------------------------------------------------------
 
@@ -756,6 +772,7 @@ Public Module mod_PRINT_NALJEPNICA
             If inBrojKalkulacije <> "" Then
                 Dim font_KALKULACIJA As Font = mod_public_GetBestLabelFont_ToFit(e.Graphics, str_PRINT_KALK & " " & inBrojKalkulacije & "  ", Rec_BrKalk, v_config_Naljepnica_FONT_Normal, 20)
                 e.Graphics.DrawString(str_PRINT_KALK & " " & inBrojKalkulacije & "  ", font_KALKULACIJA, Brushes.Black, Rec_BrKalk, strFormat_RIGHT)
+                font_KALKULACIJA.Dispose()
             End If
             '------------------------------------------------------------------------------------
 
@@ -770,6 +787,10 @@ Public Module mod_PRINT_NALJEPNICA
             Dim str_final_TEXT As String = inCijena & " " & "EUR/ " & inJMJ & " "                                       'JMJ naljepnice
             Dim font_cijena As Font = mod_public_GetBestLabelFont_ToFit(e.Graphics, str_final_TEXT, Rec_Cijena, v_config_Naljepnica_FONT_Bold, 50)
             e.Graphics.DrawString(str_final_TEXT, font_cijena, Brushes.Black, Rec_Cijena, strFormat_RIGHT)
+            font.Dispose()
+            font_SIFRA.Dispose()
+            font_NazivArtikla.Dispose()
+            font_cijena.Dispose()
 
             ' FRAME FOR LABELs
             e.Graphics.DrawRectangle(Pen_Border, inRectToPrint.DrawRec)
@@ -831,6 +852,7 @@ Public Module mod_PRINT_NALJEPNICA
                 pnt = New Point(Rec_BarCode.X + (Rec_BarCode.Width - Rec_BarCode.Width) / 2, Rec_BarCode.Y + (Rec_BarCode.Height - Rec_BarCode.Height) / 2)
                 img_BarCode = mod_PUBLIC_FUNCTIONS.mod_public_Convert_ByteArray_To_Image(BarCodeObj.GetImageBMP())
                 e.Graphics.DrawImage(img_BarCode, pnt)
+                img_BarCode.Dispose()
             End If
             '------------------------------------------------------------------------------------
             e.Graphics.DrawString("  " & str_PRINT_SIFRA & " " & inSifra, font_SIFRA, Brushes.Black, Rec_NazivArtikla, strFormat_LEFT)
@@ -839,6 +861,9 @@ Public Module mod_PRINT_NALJEPNICA
             e.Graphics.FillRectangle(Brush_Cijena, Rec_Cijena)
             e.Graphics.DrawRectangle(Pens.Black, Rec_Cijena)
             e.Graphics.DrawString(str_final_TEXT, font_cijena, Brushes.Black, Rec_Cijena, strFormat_RIGHT)
+            font_SIFRA.Dispose()
+            font_NazivArtikla.Dispose()
+            font_cijena.Dispose()
             ' FRAME FOR LABELs
             e.Graphics.DrawRectangle(Pen_Border, inRectToPrint.DrawRec)
             '------------------------
@@ -892,11 +917,15 @@ Public Module mod_PRINT_NALJEPNICA
                 pnt = New Point(Rec_BarCode.X + (Rec_BarCode.Width - Rec_BarCode.Width) / 2, Rec_BarCode.Y + (Rec_BarCode.Height - Rec_BarCode.Height) / 2)
                 img_BarCode = mod_PUBLIC_FUNCTIONS.mod_public_Convert_ByteArray_To_Image(BarCodeObj.GetImageBMP())
                 e.Graphics.DrawImage(img_BarCode, pnt)
+                img_BarCode.Dispose()
             End If
             '------------------------------------------------------------------------------------
             e.Graphics.DrawString("  " & str_PRINT_SIFRA & " " & inSifra, font_SIFRA, Brushes.Black, Rec_NazivArtikla, strFormat_LEFT)
             e.Graphics.DrawString(" " & inNazivArtikla, font_NazivArtikla, Brushes.Black, Rec_Sifra, strFormat_LEFT)
             e.Graphics.DrawString(str_final_TEXT, font_cijena, Brushes.Black, Rec_Cijena, strFormat_RIGHT)
+            font_SIFRA.Dispose()
+            font_NazivArtikla.Dispose()
+            font_cijena.Dispose()
             ' FRAME FOR LABELs
             e.Graphics.DrawRectangle(Pen_Border, inRectToPrint.DrawRec)
 
