@@ -95,6 +95,7 @@ Partial Module mod_REPORT_A4
 
                 Report_parameters.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 Report_parameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(chartImage, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If chartImage IsNot Nothing Then chartImage.Dispose()
             Else
                 Report_parameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
