@@ -110,6 +110,8 @@ Partial Module mod_REPORT_A4
 
                 list_report_params.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_DJELATNICI_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(grafik_kasa, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
                 list_report_params.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(grafik_plac, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If grafik_kasa IsNot Nothing Then grafik_kasa.Dispose()
+                If grafik_plac IsNot Nothing Then grafik_plac.Dispose()
 
             Else
                 list_report_params.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_DJELATNICI_HIDDEN", True, True))
