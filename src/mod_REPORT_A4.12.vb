@@ -78,6 +78,7 @@ Partial Module mod_REPORT_A4
 
                 paramList.Add(New ReportParameter("GRAPH_DJELATNICI_HIDDEN", False, True))
                 paramList.Add(New ReportParameter("GRAPH_DJELATNICI_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(img_pie, ImageFormat.Jpeg)), True))
+                If img_pie IsNot Nothing Then img_pie.Dispose()
             Else
                 paramList.Add(New ReportParameter("GRAPH_DJELATNICI_HIDDEN", True, True))
             End If
@@ -97,6 +98,7 @@ Partial Module mod_REPORT_A4
 
                 paramList.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", False, True))
                 paramList.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(img_pie, ImageFormat.Jpeg)), True))
+                If img_pie IsNot Nothing Then img_pie.Dispose()
             Else
                 paramList.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
             End If
