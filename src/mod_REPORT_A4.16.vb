@@ -67,6 +67,7 @@ Partial Module mod_REPORT_A4
                 ' an rdlc default.
                 ReportParameters_list.Add(New ReportParameter("GRAPH_HIDDEN", "False", True))
                 ReportParameters_list.Add(New ReportParameter("GRAPH_IMAGE", System.Convert.ToBase64String(mod_PUBLIC_FUNCTIONS.mod_public_Convert_Image_To_ByteArray(var_Chart_Graf_IMG, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                var_Chart_Graf_IMG.Dispose()
             Else
                 'graph is OFF
                 ReportParameters_list.Add(New ReportParameter("GRAPH_HIDDEN", "True", True))
