@@ -76,6 +76,7 @@ Partial Module mod_REPORT_A4
                 Params.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 Params.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tImage_LINE, _
                                                        System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If tImage_LINE IsNot Nothing Then tImage_LINE.Dispose()
             Else
                 Params.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
@@ -229,6 +230,7 @@ Partial Module mod_REPORT_A4
                 Params.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 Params.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tImage_LINE, _
                                                        System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If tImage_LINE IsNot Nothing Then tImage_LINE.Dispose()
             Else
                 Params.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
