@@ -62,6 +62,7 @@ Partial Module mod_REPORT_A4
                 Dim var_Rep_EJ_GrafImage As Image = temp_REPORT_CHART_IMAGE.GetReport_LINE(800, 216, tobj_Izvj_DnevniPrometPoDanima_PoPlacanjima.ListaPrometaDTable, tobj_Izvj_DnevniPrometPoDanima_PoPlacanjima.ListaPrometaDView, "rz_dan", "TOTAL", "<ITEM_LABEL:dd.MM.yyyy>", "<DATA_VALUE:###,0.00>")
                 myReport_Parameters.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 myReport_Parameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(var_Rep_EJ_GrafImage, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                var_Rep_EJ_GrafImage.Dispose()
             Else
                 myReport_Parameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
