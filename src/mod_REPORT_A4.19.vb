@@ -75,6 +75,7 @@ Partial Module mod_REPORT_A4
 
                 parameters.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 parameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(myImageGRAF, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If myImageGRAF IsNot Nothing Then myImageGRAF.Dispose()
             Else
                 parameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
@@ -241,6 +242,7 @@ Partial Module mod_REPORT_A4
 
                 parameters.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 parameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(myImageGRAF, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If myImageGRAF IsNot Nothing Then myImageGRAF.Dispose()
             Else
                 parameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
