@@ -67,6 +67,7 @@ Partial Module mod_REPORT_A4
                 tmp_Image_Graf = objGraph_Report.GetReport_COLUMN(800, 216, tobj_Izvj_ProdajaPoSatima.ResList_Dtable, tobj_Izvj_ProdajaPoSatima.ResList_Dtable.DefaultView, "Hour_Period", "Total", "<DATA_VALUE:###,0.00>")
                 Param_List.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 Param_List.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_PUBLIC_FUNCTIONS.mod_public_Convert_Image_To_ByteArray(tmp_Image_Graf, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If tmp_Image_Graf IsNot Nothing Then tmp_Image_Graf.Dispose()
             Else
                 Param_List.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
