@@ -78,6 +78,7 @@ Partial Module mod_REPORT_A4
                 '
                 ParamList.Add(New ReportParameter("QRCODE_HIDDEN", False, True))
                 ParamList.Add(New ReportParameter("QRCODE_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(printImg, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                printImg.Dispose()
 
             Else
                 ParamList.Add(New ReportParameter("QRCODE_HIDDEN", True, True))
@@ -99,6 +100,7 @@ Partial Module mod_REPORT_A4
                     '
                     ParamList.Add(New ReportParameter("BARCODE_HIDDEN", False, True))
                     ParamList.Add(New ReportParameter("BARCODE_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(printImg, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                    printImg.Dispose()
 
                     ParamList.Add(New ReportParameter("STAT_HUB3_PLACANJE", str_frmPrintA4_lbl_HUB3_PLACANJE, True))
                 Else
@@ -409,7 +411,6 @@ Partial Module mod_REPORT_A4
 
             ParamList.Add(New ReportParameter("GRID_HEADER_POREZ", str_frmPrintA4_GRID_HEADER_POREZ, True))
             ParamList.Add(New ReportParameter("GRID_HEADER_OSNOVICA", str_frmPrintA4_GRID_HEADER_OSNOVICA, True))
-            ParamList.Add(New ReportParameter("GRID_HEADER_IZNOS", str_frmPrintA4_GRID_HEADER_IZNOS, True))
 
             '
             If var_A4_OPIS_ARTIKLA_SHOW = True Then
