@@ -134,6 +134,7 @@ Partial Module mod_REPORT_A4
                     Dim LocBarCode_image As System.Drawing.Image = LocObj_BarcodeHUB3A.Get_BarCode_Image(LocBarCodeText)
                     paramList.Add(New ReportParameter("BARCODE_HIDDEN", CStr(False), True))
                     paramList.Add(New ReportParameter("BARCODE_IMAGE", Convert.ToBase64String(mod_PUBLIC_FUNCTIONS.mod_public_Convert_Image_To_ByteArray(LocBarCode_image, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                    LocBarCode_image.Dispose()
 
                     paramList.Add(New ReportParameter("STAT_HUB3_PLACANJE", str_frmPrintA4_lbl_HUB3_PLACANJE, True))
                 Else
