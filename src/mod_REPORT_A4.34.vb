@@ -256,6 +256,7 @@ Partial Module mod_REPORT_A4
                 ' The chart goes through the same JPEG and Base64 path as the logo, because the
                 ' report takes images only as text parameters.
                 varListOFParameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(bmp_REPORT_Arua_Chart, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                bmp_REPORT_Arua_Chart.Dispose()
             Else
                 ' With the graph hidden, GRAPH_IMAGE is never set and the RDLC default applies.
                 varListOFParameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
