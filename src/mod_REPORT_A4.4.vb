@@ -99,6 +99,7 @@ Partial Module mod_REPORT_A4
                 myParams.Add(New ReportParameter("GRAPH_IMAGE", _
                                                                 Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(imgBmp_CHART, _
                                                                 System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If imgBmp_CHART IsNot Nothing Then imgBmp_CHART.Dispose()
             Else
                 ''/// ImageGraph je N U L L ///
                 myParams.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
