@@ -105,6 +105,8 @@ Partial Module mod_REPORT_A4
                 ' means swapping both branches together with these two lines.
                 reportParameters.Add(New ReportParameter("GRAPH_DJELATNICI_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(bmp_stacked_VRSTE_PLACANJA, ImageFormat.Jpeg)), True))
                 reportParameters.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(bmp_stacked_DJELATNIK, ImageFormat.Jpeg)), True))
+                bmp_stacked_VRSTE_PLACANJA.Dispose()
+                bmp_stacked_DJELATNIK.Dispose()
             Else
                 reportParameters.Add(New ReportParameter("GRAPH_DJELATNICI_HIDDEN", True, True))
                 reportParameters.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
