@@ -88,6 +88,7 @@ Partial Module mod_REPORT_A4
                 'prikazuj graf
                 List_ReportPARAMETRI.Add(New ReportParameter("GRAPH_HIDDEN", CType(False, String), True))
                 List_ReportPARAMETRI.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(Graf_Image, Imaging.ImageFormat.Jpeg)), True))
+                If Graf_Image IsNot Nothing Then Graf_Image.Dispose()
             Else
                 'ne prikazuj graf
                 List_ReportPARAMETRI.Add(New ReportParameter("GRAPH_HIDDEN", CType(True, String), True))
