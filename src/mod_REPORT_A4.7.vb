@@ -107,6 +107,7 @@ Partial Module mod_REPORT_A4
                 ' option is on.
                 repParams.Add(New ReportParameter("GRAPH_HIDDEN", False))
                 repParams.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(GrafImage, ImageFormat.Jpeg))))
+                If GrafImage IsNot Nothing Then GrafImage.Dispose()
 
             Else
                 repParams.Add(New ReportParameter("GRAPH_HIDDEN", True))
