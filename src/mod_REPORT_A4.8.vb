@@ -78,7 +78,6 @@ Partial Module mod_REPORT_A4
             ' Display Graf
             ' ---------------------------------------------------
             If varConfig_PRINT_OPTIONS.Config_SHOW_GRAF_A4 = True Then
-                If varConfig_COMP_LOGO_BMP IsNot Nothing Then
                     Dim objREPORT_CHART_IMAGE_bar As New cls_rest_REPORT_CHART_IMAGE
                     Dim objREPORT_CHART_IMAGE_pie As New cls_rest_REPORT_CHART_IMAGE
 
@@ -104,10 +103,8 @@ Partial Module mod_REPORT_A4
                     ' logo.
                     List_ReportParameter.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(imageData1, ImageFormat.Jpeg)), True))
                     List_ReportParameter.Add(New ReportParameter("GRAPH_SYS_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(imageData2, ImageFormat.Jpeg)), True))
-                Else
-                    List_ReportParameter.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
-                    List_ReportParameter.Add(New ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", True, True))
-                End If
+                    If imageData1 IsNot Nothing Then imageData1.Dispose()
+                    If imageData2 IsNot Nothing Then imageData2.Dispose()
             Else
                 List_ReportParameter.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
                 List_ReportParameter.Add(New ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", True, True))
