@@ -116,7 +116,6 @@ Partial Module mod_REPORT_A4
             '-------------------------------------------
             'GRAPH IMAGE
             If varConfig_PRINT_OPTIONS.Config_SHOW_GRAF_A4 Then
-                If varConfig_COMP_LOGO_BMP IsNot Nothing Then
 
                     Dim mod_REPORT_CHART_IMAGE As New cls_rest_REPORT_CHART_IMAGE
                     Dim mod_REPORT_CHART_IMAGE_2 As New cls_rest_REPORT_CHART_IMAGE
@@ -145,11 +144,9 @@ Partial Module mod_REPORT_A4
                     paramList.Add(New ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", False, True))
                     paramList.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", System.Convert.ToBase64String(mod_PUBLIC_FUNCTIONS.mod_public_Convert_Image_To_ByteArray(img_placanja_Image, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
                     paramList.Add(New ReportParameter("GRAPH_SYS_PLACANJA_IMAGE", System.Convert.ToBase64String(mod_PUBLIC_FUNCTIONS.mod_public_Convert_Image_To_ByteArray(img_sus_Placanja_Image, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                    If img_placanja_Image IsNot Nothing Then img_placanja_Image.Dispose()
+                    If img_sus_Placanja_Image IsNot Nothing Then img_sus_Placanja_Image.Dispose()
 
-                Else
-                    paramList.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
-                    paramList.Add(New ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", True, True))
-                End If
             Else
                 paramList.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
                 paramList.Add(New ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", True, True))
