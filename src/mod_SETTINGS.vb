@@ -83,7 +83,7 @@ Module mod_SETTINGS
             Else
                 inVal = False
             End If
-            Dim frm As New frm_Input_DA_NE(log_Name, inVal)
+            Using frm As New frm_Input_DA_NE(log_Name, inVal)
             frm.ShowDialog()
             If frm.DialogResult = Windows.Forms.DialogResult.Yes Then
                 inRow.Cells("Settings_Value").Value = str_DA
@@ -94,6 +94,7 @@ Module mod_SETTINGS
             Else
                 Return False
             End If
+            End Using
         Catch ex As Exception
             ' Without a Return in the handler, the function falls through and returns the Boolean
             ' default, False. The same applies to the other insert functions that have no Return
@@ -113,8 +114,8 @@ Module mod_SETTINGS
             Dim log_ID As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_ID").Value)
             Dim log_Name As String = mod_convert_data_DB_To_APP_Get_TEXT(inRow.Cells("Settings_Name").Value)
             Dim log_Type As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Type").Value)
-            Dim log_Value As Double = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Value").Value)
-            Dim frm As New frm_Input_NUMBER(log_Name, log_Value, Enum_InsertNumber.NR_DOUBLE)
+            Dim log_Value As Double = mod_convert_data_DB_To_APP_Get_DOUBLE(inRow.Cells("Settings_Value").Value)
+            Using frm As New frm_Input_NUMBER(log_Name, log_Value, Enum_InsertNumber.NR_DOUBLE)
             frm.ShowDialog()
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim newVal As Double = mod_settings_Check_DOUBLE(log_ID, frm.newValue)
@@ -128,6 +129,7 @@ Module mod_SETTINGS
             Else
                 Return False
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("24309019" & vbNewLine & ex.ToString)
         End Try
@@ -151,7 +153,7 @@ Module mod_SETTINGS
             Else
                 goodNegative = False
             End If
-            Dim frm As New frm_Input_NUMBER(log_Name, log_Value, Enum_InsertNumber.NR_INTEGER)
+            Using frm As New frm_Input_NUMBER(log_Name, log_Value, Enum_InsertNumber.NR_INTEGER)
             frm.ShowDialog()
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim newVal As Integer = mod_settings_Check_INTEGER(log_ID, frm.newValue)
@@ -170,6 +172,7 @@ Module mod_SETTINGS
             Else
                 Return False
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("24309020" & vbNewLine & ex.ToString)
         End Try
@@ -181,7 +184,7 @@ Module mod_SETTINGS
             Dim log_Name As String = mod_convert_data_DB_To_APP_Get_TEXT(inRow.Cells("Settings_Name").Value)
             Dim log_Type As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Type").Value)
             Dim log_Value As String = mod_convert_data_DB_To_APP_Get_TEXT(inRow.Cells("Settings_Value").Value)
-            Dim frm As New frm_Input_TEXT(log_Name, 200, log_Value)
+            Using frm As New frm_Input_TEXT(log_Name, 200, log_Value)
             frm.ShowDialog()
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
                 ' The text goes through mod_settings_Check_STRING, which changes only setting
@@ -191,6 +194,7 @@ Module mod_SETTINGS
             Else
                 Return False
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("24309021" & vbNewLine & ex.ToString)
         End Try
@@ -205,7 +209,7 @@ Module mod_SETTINGS
             Dim log_ID As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_ID").Value)
             Dim log_Name As String = mod_convert_data_DB_To_APP_Get_TEXT(inRow.Cells("Settings_Name").Value)
             Dim log_Type As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Type").Value)
-            Dim log_Value As Double = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Value").Value)
+            Dim log_Value As Double = mod_convert_data_DB_To_APP_Get_DOUBLE(inRow.Cells("Settings_Value").Value)
             ' The number keyboard form is shared between calls. SetData must run before every
             ' ShowDialog so the previous setting's value and name are replaced.
             memFrm_Touch_Keyboard_NUMBER.SetData(log_Value, log_Name, False)
@@ -242,7 +246,7 @@ Module mod_SETTINGS
             Dim log_Name As String = mod_convert_data_DB_To_APP_Get_TEXT(inRow.Cells("Settings_Name").Value)
             Dim log_Type As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Type").Value)
             Dim log_Value As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Value").Value)
-            Dim FRM_NUMBER_TOUCH As New frm_Input_NUMBER_Touch
+            Using FRM_NUMBER_TOUCH As New frm_Input_NUMBER_Touch
             ' Display_GUI runs before SetData and ShowDialog. Keep that order when editing this
             ' sequence.
             FRM_NUMBER_TOUCH.Display_GUI()
@@ -272,6 +276,7 @@ Module mod_SETTINGS
             Else
                 Return False
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("24309023" & vbNewLine & ex.ToString)
         End Try
