@@ -207,12 +207,14 @@ Module mod_TASK
                 If sw IsNot Nothing Then
                     sw.Close()
                 End If
+                Throw
             End Try
 
         Catch ex As Exception
             Dim frmMsg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             frmMsg.ShowDialog()
             mod_log_ErrorFileWrite("450700702" & vbNewLine & ex.ToString)
+            Throw
         End Try
 
     End Sub
