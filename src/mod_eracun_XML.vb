@@ -252,11 +252,11 @@ Public Module mod_eracun_XML
                     stringBuilder.Append("                </hrextac:HRTaxTotal>")
 
                     stringBuilder.Append("                <hrextac:HRLegalMonetaryTotal>")
-                    stringBuilder.Append("                    <cbc:TaxExclusiveAmount currencyID=""EUR"">" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_Osnovica + inObj.Total_Osnovica_NEOPOREZIVO) & "</cbc:TaxExclusiveAmount>")
+                    stringBuilder.Append("                    <cbc:TaxExclusiveAmount currencyID=""" & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_Osnovica + inObj.Total_Osnovica_NEOPOREZIVO) & "</cbc:TaxExclusiveAmount>")
                     ' Deposit and pass-through amounts count as out of scope of VAT here. The
                     ' tax-exclusive amount in this block covers only the taxable base plus untaxed
                     ' items.
-                    stringBuilder.Append("                    <hrextac:OutOfScopeOfVATAmount currencyID=""EUR"">" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_Povratna_Naknada + inObj.Total_Osnovica_PROLAZNA_STAVKA) & "</hrextac:OutOfScopeOfVATAmount>")
+                    stringBuilder.Append("                    <hrextac:OutOfScopeOfVATAmount currencyID=""" & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_Povratna_Naknada + inObj.Total_Osnovica_PROLAZNA_STAVKA) & "</hrextac:OutOfScopeOfVATAmount>")
                     stringBuilder.Append("                </hrextac:HRLegalMonetaryTotal>")
 
 
@@ -565,7 +565,7 @@ Public Module mod_eracun_XML
                 stringBuilder.Append("    <cbc:AllowanceChargeReason>Povratna naknada</cbc:AllowanceChargeReason>")
                 stringBuilder.Append("    <cbc:MultiplierFactorNumeric>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(StopaPostotak) & "</cbc:MultiplierFactorNumeric> ")
                 stringBuilder.Append("    <cbc:Amount currencyID=""" & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_Povratna_Naknada) & "</cbc:Amount>")
-                stringBuilder.Append("    <cbc:BaseAmount currencyID = """ & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(StopaPostotak) & "</cbc:BaseAmount>")
+                stringBuilder.Append("    <cbc:BaseAmount currencyID = """ & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(Total_Osnovica_Neoporezivo) & "</cbc:BaseAmount>")
                 stringBuilder.Append("    <cac:TaxCategory> ")
                 stringBuilder.Append("        <cbc:ID>E</cbc:ID> ")
                 stringBuilder.Append("        <cbc:Name>HR:POVNAK</cbc:Name>")
@@ -819,6 +819,7 @@ Public Module mod_eracun_XML
                 ' In the VAT system they are tagged E with name HR:O at 824.
                 If Racun_StavkaTaxType = 4 Then '4 = Neoporez, nije u sustavu, član 90 stst 1
                     Racun_Stavka_PRODUCT_VPC_STAVKA_MPC_TOTAL_VALUE = 0
+                    Racun_Stavka_PRODUCT_VPC_STAVKA_MPC_TOTAL_VALUE_BEZ_POPUSTA = 0
                     Racun_Stavka_PRODUCT_VPC_JedinicnaCijena = 0
                 End If
 
