@@ -98,7 +98,7 @@ Friend Module TestSupport
     Public Function OnDialogs(handle As Action(Of Form)) As System.Windows.Forms.Timer
         Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
         Dim busy As New HashSet(Of Form)
-        AddHandler t.Tick, Sub()
+        Dim tick As Action = Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If f.Modal AndAlso f.IsHandleCreated AndAlso busy.Add(f) Then
                                        f.BeginInvoke(Sub()
@@ -111,6 +111,21 @@ Friend Module TestSupport
                                    End If
                                Next
                            End Sub
+        ' Mono fires a Forms timer in a modal loop only while DoEvents runs or the modal form is loaded, and its file
+        ' dialog never is; the run-time's idle event comes in every loop, and ticks too when the timer is 100 ms late
+        Dim last = Now
+        AddHandler t.Tick, Sub()
+                               last = Now
+                               tick()
+                           End Sub
+        Dim idle As EventHandler = Sub()
+                                       If t.Enabled AndAlso Now > last.AddMilliseconds(200) Then
+                                           last = Now
+                                           tick()
+                                       End If
+                                   End Sub
+        AddHandler Application.Idle, idle
+        AddHandler t.Disposed, Sub() RemoveHandler Application.Idle, idle
         t.Start()
         Return t
     End Function
