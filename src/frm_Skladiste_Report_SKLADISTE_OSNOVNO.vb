@@ -143,7 +143,7 @@ Public Class frm_Skladiste_Report_SKLADISTE_OSNOVNO
             End Select
             If TheFilter <> "" And var_CurrentObj.Filter_Search_Text <> "" Then TheFilter = TheFilter & " AND "
             If var_CurrentObj.Filter_Search_Text <> "" Then
-                TheFilter = TheFilter & "ar_naziv LIKE'%" & var_CurrentObj.Filter_Search_Text.Replace("'", "''") & "%'"
+                TheFilter = TheFilter & "ar_naziv LIKE'%" & Replace(Replace(Replace(Replace(var_CurrentObj.Filter_Search_Text, "'", "''"), "[", "[[]"), "*", "[*]"), "%", "[%]") & "%'"
             End If
             var_CurrentObj.DView_STANJE_SKLADISTA.RowFilter = TheFilter
 
