@@ -72,10 +72,8 @@ Public Module mod_BARCODE
             Dim kolicina_decimal As Integer = 0
             ' VB `Or` and `And` evaluate both sides. A Nothing code throws here and the empty
             ' result is returned.
-            If (in_CodeText.StartsWith("28") Or in_CodeText.StartsWith("29")) And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
+            If (in_CodeText.StartsWith("28") Or in_CodeText.StartsWith("29")) And in_CodeText.Length >= 12 And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
                 result_obj.CalculatedBarCode = in_CodeText.Substring(0, 6)
-                ' Text shorter than 12 characters throws here. The result then keeps the key but
-                ' has no article lookup.
                 kolicina_integer = CInt(in_CodeText.Substring(7, 2))
                 kolicina_decimal = CInt(in_CodeText.Substring(9, 3))
                 result_obj.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(kolicina_integer + (kolicina_decimal / 1000), 3)
@@ -113,7 +111,7 @@ Public Module mod_BARCODE
 
             Dim kolicina_integer As Integer = 0
             Dim kolicina_decimal As Integer = 0
-            If (in_CodeText.StartsWith("28") Or in_CodeText.StartsWith("29")) And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
+            If (in_CodeText.StartsWith("28") Or in_CodeText.StartsWith("29")) And in_CodeText.Length >= 12 And varConfig_BARCODE_SCANNER.BarCode_IsUsed Then
 
                 result_obj.CalculatedBarCode = in_CodeText.Substring(0, 6)
                 kolicina_integer = CInt(in_CodeText.Substring(6, 3))
