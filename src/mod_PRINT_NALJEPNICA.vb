@@ -360,7 +360,7 @@ Public Module mod_PRINT_NALJEPNICA
                         If v_Rect_Kalkulacija_Image.X + v_Rect_Kalkulacija_Image.Width > e.MarginBounds.Left + e.MarginBounds.Width Then
                             v_Rect_Kalkulacija_Image.X = e.MarginBounds.Left
                             v_Rect_Kalkulacija_Image.Y = v_Rect_Kalkulacija_Image.Y + (v_Rect_Kalkulacija_Image.Height + v_config_Naljepnica_RAZMAK_Y)
-                            If v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
+                            If (j + 1 < int_Kolicina Or i + 1 < cnt) AndAlso v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
                                 ' Resumes on the same item at the next copy. With quantity 5, a
                                 ' page that fills after copy index 2 makes the next page start at
                                 ' copy 3 of this item.
@@ -503,7 +503,7 @@ Public Module mod_PRINT_NALJEPNICA
                 If v_Rect_Kalkulacija_Image.X + v_Rect_Kalkulacija_Image.Width > e.MarginBounds.Left + e.MarginBounds.Width Then
                     v_Rect_Kalkulacija_Image.X = e.MarginBounds.Left
                     v_Rect_Kalkulacija_Image.Y = v_Rect_Kalkulacija_Image.Y + (v_Rect_Kalkulacija_Image.Height + v_config_Naljepnica_RAZMAK_Y)
-                    If v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
+                    If i + 1 < cnt AndAlso v_Rect_Kalkulacija_Image.Y + v_Rect_Kalkulacija_Image.Height > e.MarginBounds.Top + e.MarginBounds.Height Then
                         print_cntr = i + 1
                         e.HasMorePages = True
                         Return
