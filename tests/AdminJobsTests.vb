@@ -341,6 +341,22 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
+    Public Sub SV12_a_decimal_setting_confirmed_unchanged_keeps_its_decimals()
+        Start()
+        Dim logBefore = ErrorLog().Length
+        ' the threshold typed once, then its dialog opened again and confirmed as shown
+        For Each entry In New Object() {"12,75", Choose("UltraButton_OK")}
+            Click("tool_ser_pod_rada_osnovno", CType(Sub(f)
+                                                         PickRow(f, "Settings_ID", 401)
+                                                         Run(Sub() Key(f, Keys.Enter), {entry})
+                                                         Key(f, Keys.Escape)
+                                                     End Sub, Action(Of Form)))
+        Next
+        Assert.Equal(12.75, varConfig_RAD_OSNOVNO.varConfig_SKLADISTE_NEUSKLADENI_ARTIKLI_PRAG_GRESKE)
+        Assert.Equal("", ErrorLog().Substring(logBefore))
+    End Sub
+
+    <Fact>
     Public Sub SV19_tills_are_added_renamed_chosen_for_this_computer_and_removed()
         Start()
         Dim logBefore = ErrorLog().Length
