@@ -343,6 +343,8 @@ Public Class ServicesJobsTests
     Public Sub SV20_with_the_scanner_on_and_the_weight_parser_chosen_a_scale_label_rings_up_its_weight()
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "5", .sifra_KPD = "10.51.40", .barcode = "281234", .naziv = "Sir", .jmj = "kg", .pdv_id = 1,
                                                                             .cijena_mpc_1 = 10, .active = True, .Kategorija_ID = 1})
+        var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "6", .sifra_KPD = "10.71.11", .barcode = "28000015", .naziv = "Kruh", .jmj = "kom", .pdv_id = 1,
+                                                                            .cijena_mpc_1 = 2, .active = True, .Kategorija_ID = 1})
         BackOffice()
         Drive(Sub() ToolClick("tool_ser_pod_ext_uredaji_barcode"),
               W("frm_Service_Pod_ExtUre_BARKOD_SKENER", Sub(f)
@@ -353,12 +355,13 @@ Public Class ServicesJobsTests
               W("frm_Input_DA_NE", Sub(f) f.DialogResult = DialogResult.Yes),
               W("frm_Pub_LIST_SELECT_SMALL", Pick("Index", CInt(Enum_BARCODE_PARSER_TYPE.BARCODE_KOLICINA_1))))
         memfrm_frmMain.UC_BPOS_START___KONTROLNI_CENTAR_EXIT(var_Config_DBASE)
-        ' the label of 1,250 kg of article 281234
-        Dim uc = Cashier("2812345012504")
+        ' the label of 1,250 kg of article 281234, then a shop's own 8-digit code (too short to hold a weight)
+        Dim uc = Cashier("2812345012504", "28000015")
         Dim line = uc.v_Current_RACUN.StavkeRacunaDView(0)
         Assert.Equal("Sir", CStr(line("ar_naziv")))
         Assert.Equal(1.25, CDbl(line("rs_kolicina")), 3)
-        Assert.Equal(12.5, uc.v_Current_RACUN.Total_Ukupno, 2)
+        Assert.Equal("Kruh", CStr(uc.v_Current_RACUN.StavkeRacunaDView(1)("ar_naziv")))
+        Assert.Equal(14.5, uc.v_Current_RACUN.Total_Ukupno, 2)
         Assert.Equal(Enum_BARCODE_PARSER_TYPE.BARCODE_KOLICINA_1, varConfig_BARCODE_SCANNER.BarCode_Type_Enum)
         Assert.Equal("", ErrorLog())
     End Sub
