@@ -781,28 +781,48 @@ Public Class MasterDataJobsTests
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "N1", .naziv = "Naljepnica mlijeko", .jmj = "kom", .pdv_id = 2,
                                                                                .cijena_mpc_1 = 1.29, .barcode = "3850000000018", .active = True, .Kategorija_ID = 1})
         Dim pages As List(Of Bitmap) = Nothing
-        Button(Admin.btn_manag_NALJEPNICE_ISPIS,
-            Sub(d)
-                d.Expect(Of frm_Manag_NALJEPNICE_ISPIS)(
-                    Sub(n)
-                        d.Expect(Of frm_Input_TWO_OPTIONS)(Sub(o) Click(Field(Of Control)(o, "UltraButton_OPCIJA_2")))
-                        d.Expect(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(m)
-                                                                          SelectRow(m, "ar_naziv", "Naljepnica mlijeko")
-                                                                          Key(m, Keys.Enter)
-                                                                          Key(m, Keys.F9)
-                                                                      End Sub)
-                        d.Expect(Of frm_Input_NALJEPNICA_TIP)(Sub(t) Click(Field(Of Control)(t, "UltraButton_TIP_1")))
-                        TypesNumber(d, "1")
-                        d.Expect(Of PrintPreviewDialog)(Sub(p)
-                                                            pages = PreviewPages(p)
-                                                            p.Close()
-                                                        End Sub)
-                        Key(n, Keys.F7)
-                        Key(n, Keys.Escape)
-                    End Sub)
-            End Sub)
+        ' one label of each article named, in the print preview
+        Dim print = Sub(names As String())
+                        Button(Admin.btn_manag_NALJEPNICE_ISPIS,
+                            Sub(d)
+                                d.Expect(Of frm_Manag_NALJEPNICE_ISPIS)(
+                                    Sub(n)
+                                        d.Expect(Of frm_Input_TWO_OPTIONS)(Sub(o) Click(Field(Of Control)(o, "UltraButton_OPCIJA_2")))
+                                        d.Expect(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(m)
+                                                                                          For Each name In names
+                                                                                              SelectRow(m, "ar_naziv", name)
+                                                                                              Key(m, Keys.Enter)
+                                                                                          Next
+                                                                                          Key(m, Keys.F9)
+                                                                                      End Sub)
+                                        d.Expect(Of frm_Input_NALJEPNICA_TIP)(Sub(t) Click(Field(Of Control)(t, "UltraButton_TIP_1")))
+                                        TypesNumber(d, "1")
+                                        d.Expect(Of PrintPreviewDialog)(Sub(p)
+                                                                            pages = PreviewPages(p)
+                                                                            p.Close()
+                                                                        End Sub)
+                                        Key(n, Keys.F7)
+                                        Key(n, Keys.Escape)
+                                    End Sub)
+                            End Sub)
+                    End Sub
+        print({"Naljepnica mlijeko"})
         Assert.Single(pages)
         Assert.InRange(Ink(pages(0)), 0.0005, 0.5)
+
+        ' labels of 500 x 400 fit one column of two rows on the page: two labels fill it, and no blank page follows
+        var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "N2", .naziv = "Naljepnica jogurt", .jmj = "kom", .pdv_id = 2,
+                                                                               .cijena_mpc_1 = 0.99, .barcode = "3850000000025", .active = True, .Kategorija_ID = 1})
+        Dim size = {varConfig_PRINT_NALJEPNICE.var_CONFIG_BarCode_Image_Width, varConfig_PRINT_NALJEPNICE.var_CONFIG_BarCode_Image_Heigth}
+        varConfig_PRINT_NALJEPNICE.var_CONFIG_BarCode_Image_Width = 500
+        varConfig_PRINT_NALJEPNICE.var_CONFIG_BarCode_Image_Heigth = 400
+        Try
+            print({"Naljepnica mlijeko", "Naljepnica jogurt"})
+        Finally
+            varConfig_PRINT_NALJEPNICE.var_CONFIG_BarCode_Image_Width = size(0)
+            varConfig_PRINT_NALJEPNICE.var_CONFIG_BarCode_Image_Heigth = size(1)
+        End Try
+        Assert.Single(pages)
     End Sub
 
     <Fact>
