@@ -162,4 +162,29 @@ Public Class ExternalTests
         Assert.Equal("HR1210010051863000160", back.var_Obj_PAYMENT_MEANS.var_PayeeFinancialAccount_ID)
     End Sub
 
+    <Fact>
+    Public Sub A_UBL_invoice_with_an_ampersand_in_a_name_and_a_line_discount_is_written_back_as_it_was_read()
+        Dim xml As New Xml.XmlDocument
+        xml.LoadXml("<?xml version=""1.0"" encoding=""UTF-8""?><Invoice xmlns:cbc=""urn:oasis:names:specification:ubl:schema:xsd:CommonBasicComponents-2"" xmlns:cac=""urn:oasis:names:specification:ubl:schema:xsd:CommonAggregateComponents-2"" xmlns=""urn:oasis:names:specification:ubl:schema:xsd:Invoice-2"">" &
+            "<cbc:ID>16-PP1-2</cbc:ID><cbc:IssueDate>2026-12-01</cbc:IssueDate><cbc:InvoiceTypeCode>380</cbc:InvoiceTypeCode>" &
+            "<cac:AccountingSupplierParty><cac:Party><cbc:EndpointID schemeID=""9934"">11111111111</cbc:EndpointID><cac:PartyName><cbc:Name>Dobavljač d.o.o.</cbc:Name></cac:PartyName></cac:Party></cac:AccountingSupplierParty>" &
+            "<cac:AccountingCustomerParty><cac:Party><cbc:EndpointID schemeID=""9934"">22222222222</cbc:EndpointID><cac:PartyName><cbc:Name>Kovač &amp; Sin d.o.o.</cbc:Name></cac:PartyName></cac:Party></cac:AccountingCustomerParty>" &
+            "<cac:PaymentMeans><cbc:PaymentMeansCode>30</cbc:PaymentMeansCode></cac:PaymentMeans>" &
+            "<cac:TaxTotal><cbc:TaxAmount currencyID=""EUR"">2.25</cbc:TaxAmount></cac:TaxTotal>" &
+            "<cac:LegalMonetaryTotal><cbc:LineExtensionAmount currencyID=""EUR"">9.00</cbc:LineExtensionAmount><cbc:PayableAmount currencyID=""EUR"">11.25</cbc:PayableAmount></cac:LegalMonetaryTotal>" &
+            "<cac:InvoiceLine><cbc:ID>1</cbc:ID><cbc:InvoicedQuantity unitCode=""H87"">1.00</cbc:InvoicedQuantity><cbc:LineExtensionAmount currencyID=""EUR"">9.00</cbc:LineExtensionAmount>" &
+            "<cac:AllowanceCharge><cbc:ChargeIndicator>false</cbc:ChargeIndicator><cbc:MultiplierFactorNumeric>10.00</cbc:MultiplierFactorNumeric><cbc:Amount currencyID=""EUR"">1.00</cbc:Amount><cbc:BaseAmount currencyID=""EUR"">10.00</cbc:BaseAmount></cac:AllowanceCharge>" &
+            "<cac:Item><cbc:Name>Kava &amp; mlijeko</cbc:Name></cac:Item><cac:Price><cbc:PriceAmount currencyID=""EUR"">10.00</cbc:PriceAmount></cac:Price></cac:InvoiceLine></Invoice>")
+
+        Dim inv As cls_Eracun_UBL21 = mod_eracun_ubl_Get_ERACUN_UBL21_From_XML(xml)
+        Dim again As New Xml.XmlDocument
+        again.LoadXml(mod_eracun_ubl_Get_XML_From_ERACUN_UBL21(inv, ""))
+        Dim back As cls_Eracun_UBL21 = mod_eracun_ubl_Get_ERACUN_UBL21_From_XML(again)
+        Assert.Equal("Kovač & Sin d.o.o.", back.var_Obj_ACCOUNTING_CUSTOMER_PARTY.v_PartyName)
+        Assert.Equal("Kava & mlijeko", back.var_Obj_INVOICE_LINE_List.Single().var_Item_Name)
+        ' the line's discount stays on the line and is no document-level allowance
+        Assert.Empty(back.var_Obj_ALLOWANCE_CHARGE_List)
+        Assert.Equal({"1.00"}, back.var_Obj_INVOICE_LINE_List.Single().InvoiceLIne_ALLOWANCE_CHARGE_List.Select(Function(a) a.var_Amount).ToArray())
+    End Sub
+
 End Class
