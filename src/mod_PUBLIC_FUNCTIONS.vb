@@ -666,6 +666,7 @@ Module mod_PUBLIC_FUNCTIONS
             Dim vLenght As Long
             ms = New MemoryStream()
             ImgBitmap.Save(ms, in_ImageFormat)
+            ImgBitmap.Dispose()
             ms.Position = 0
             vLenght = ms.Length
             Dim br As BinaryReader
