@@ -78,6 +78,12 @@ Friend Module TestSupport
     ''' <summary>The run-time's file dialog (Mono's DialogForm) given time to fill its folder view (at most 5 s): a button
     ''' pressed before that may leave the dialog open.</summary>
     Public Sub FolderViewFilled(d As Form)
+        ' it opens in the folder it used last (kept in ~/.mono/mwf_config), which a test may have deleted since: Save and
+        ' Open would then only say that the folder does not exist, and no test answers that
+        Const any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim view = GetType(FileDialog).GetField("mwfFileView", any).GetValue(d.GetType.GetField("owner", any).GetValue(d))
+        Dim folder = CStr(view.GetType.GetProperty("CurrentRealFolder", any).GetValue(view))
+        If folder IsNot Nothing Then Directory.CreateDirectory(folder)
         Dim views As New List(Of ListView), walk As Action(Of Control) = Nothing
         walk = Sub(c)
                    If TypeOf c Is ListView Then views.Add(CType(c, ListView))
