@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Opcije QR koda (razina ispravka greške, tihi rub, format slike) koje nosi cls_rest_QRCODE_RACUN.
-''' Slike QR kodova za ispis su u mod_QRCODE.2.vb.
+''' Slike QR kodova za ispis su u mod_QRCODE.IMAGE_FOR_PRINT.vb.
 ''' </summary>
 Partial Public Module mod_QRCODE
 
