@@ -2702,7 +2702,7 @@
     Public frm_lic_regInfo_Keyboard_INSERT As String = "UNESITE PODATAK LICENCE"
     Public frm_lic_stat_main_6 As String = "Aktivacijski broj:"
 
-    ' ---------- Kartica artikla (ElveRen) ----------
+    ' ---------- Kartica artikla ----------
     Public frm_MatKartica_gbox_artikal As String = "Podaci o artiklu"
     Public frm_MatKartica_gbox_podaci_kolicina As String = "Podaci o količinama"
     Public frm_MatKartica_gbox_podaci_saldo As String = "Podaci o saldu"
