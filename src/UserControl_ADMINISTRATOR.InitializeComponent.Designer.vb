@@ -1,6 +1,6 @@
 ' Designer part of UserControl_ADMINISTRATOR: the controls, the toolbar manager with every tool key that
-' UltraToolbarsManager_ToolClick (.10.vb) handles and every popup that .5.vb hands to the drop-down buttons (with the
-' tools each popup lists), and the group boxes whose Resize handlers (.7.vb, .8.vb) lay the buttons out. Captions are replaced by SetAllStaticStrings.
+' UltraToolbarsManager_ToolClick (.ToolClick.vb) handles and every popup that .DBSettings_DropDownButtonsToolItems.vb hands to the drop-down buttons (with the
+' tools each popup lists), and the group boxes whose Resize handlers (.Display_GUI_Resize.vb, .Resize_SetView_FiskalizacijaInfo.vb) lay the buttons out. Captions are replaced by SetAllStaticStrings.
 Partial Class UserControl_ADMINISTRATOR
     Inherits System.Windows.Forms.UserControl
 
@@ -1920,7 +1920,7 @@ Partial Class UserControl_ADMINISTRATOR
         'UltraToolbarsManager
         '
         ' Popup menus: every PopupMenuTool is a tool of the manager and lists its tools in menu order; a listed
-        ' PopupMenuTool opens as a submenu. MainToolBar_Set_DropDownButtonsToolItems_BasedOnConfig (.5.vb) hands the
+        ' PopupMenuTool opens as a submenu. MainToolBar_Set_DropDownButtonsToolItems_BasedOnConfig (.DBSettings_DropDownButtonsToolItems.vb) hands the
         ' drop-down buttons their popup as PopupItem; a click raises ToolClick with the tool's key.
         Dim tool_osn_artikli As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("tool_osn_artikli")
         Dim tool_racuni_fis As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("tool_racuni_fis")

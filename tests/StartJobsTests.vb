@@ -67,7 +67,7 @@ Public Class StartJobsTests
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
         Dim manager = CType(admin.GetType.GetProperty("UltraToolbarsManager", flags).GetValue(admin), UltraToolbarsManager)
         Dim tools = CType(GetType(ToolsCollection).GetProperty("All", flags).GetValue(manager.Tools), List(Of ToolBase))
-        Dim handled = Regex.Matches(File.ReadAllText(Path.Combine(Root(), "src", "UserControl_ADMINISTRATOR.10.vb")), "Case ""(tool_[^""]+)""").Cast(Of Match).Select(Function(m) m.Groups(1).Value)
+        Dim handled = Regex.Matches(File.ReadAllText(Path.Combine(Root(), "src", "UserControl_ADMINISTRATOR.ToolClick.vb")), "Case ""(tool_[^""]+)""").Cast(Of Match).Select(Function(m) m.Groups(1).Value)
         Dim leaves = tools.Where(Function(t) TypeOf t IsNot PopupMenuTool).Select(Function(t) t.Key)
         Assert.Equal(handled.OrderBy(Function(k) k), leaves.OrderBy(Function(k) k))
         Assert.True(tools.All(Function(t) Not String.IsNullOrEmpty(t.SharedProps.Caption)))
