@@ -219,7 +219,7 @@ Public Class AdminJobsTests
     ' ---- the jobs ----
 
     <Fact>
-    Public Sub SV09_administrators_are_added_changed_and_removed()
+    Public Sub Administrators_are_added_changed_and_removed()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim names As String() = Nothing
@@ -287,7 +287,7 @@ Public Class AdminJobsTests
     <InlineData("tool_ser_pod_touch_grupe_artikli_top", 8200, "12")>
     <InlineData("tool_ser_pod_touch_grupe_artikli_main", 32202, "20")>
     <InlineData("tool_ser_dbase_backup_csv", 52200, "6")>
-    Public Sub SV11_SV23_a_setting_changed_in_its_dialog_is_saved_and_read_again_after_a_restart(tool As String, id As Integer, typed As String)
+    Public Sub A_setting_changed_in_its_dialog_is_saved_and_read_again_after_a_restart(tool As String, id As Integer, typed As String)
         Start()
         Dim logBefore = ErrorLog().Length
         Dim before = Shown(tool, id)
@@ -304,7 +304,7 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV12_SV18_the_automatic_float_is_kept_for_the_day_and_the_float_list_is_kept()
+    Public Sub The_automatic_float_is_kept_for_the_day_and_the_float_list_is_kept()
         Start()
         Dim logBefore = ErrorLog().Length
         Click("tool_ser_pod_rada_osnovno", CType(Sub(f)
@@ -341,7 +341,7 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV12_a_decimal_setting_confirmed_unchanged_keeps_its_decimals()
+    Public Sub A_decimal_setting_confirmed_unchanged_keeps_its_decimals()
         Start()
         Dim logBefore = ErrorLog().Length
         ' the threshold typed once, then its dialog opened again and confirmed as shown
@@ -357,7 +357,7 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV19_tills_are_added_renamed_chosen_for_this_computer_and_removed()
+    Public Sub Tills_are_added_renamed_chosen_for_this_computer_and_removed()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim names As String() = Nothing
@@ -388,7 +388,7 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV10_RP36_the_start_log_and_the_activity_log_list_what_was_done()
+    Public Sub The_start_log_and_the_activity_log_list_what_was_done()
         Start()
         Dim logBefore = ErrorLog().Length
         ' the program is started again (splash step 10 writes the start with this computer's till)
@@ -442,7 +442,7 @@ Public Class AdminJobsTests
 
 
     <Fact>
-    Public Sub SV21_SV22_a_touch_layout_and_a_quick_key_change_the_cashier_screen()
+    Public Sub A_touch_layout_and_a_quick_key_change_the_cashier_screen()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim grupa As New cls_osn_GRUPA_TOUCH_SCREEN_Item With {.Naziv = "Topli napitci"}
@@ -475,7 +475,7 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV25_an_automatic_task_runs_at_the_next_start_and_is_listed_as_finished()
+    Public Sub An_automatic_task_runs_at_the_next_start_and_is_listed_as_finished()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim task = Path.Combine(app_directory, "tasks", "AdminJobs_" & Guid.NewGuid.ToString("N") & ".txt")
@@ -519,7 +519,7 @@ Public Class AdminJobsTests
     End Function
 
     <Fact>
-    Public Sub SV04_a_BAK_backup_and_a_gzip_backup_are_written_to_the_chosen_folder()
+    Public Sub A_BAK_backup_and_a_gzip_backup_are_written_to_the_chosen_folder()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim folder = Path.Combine(Path.GetTempPath(), "AdminJobs_bak_" & Guid.NewGuid.ToString("N"))
@@ -550,7 +550,7 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV05_a_CSV_backup_writes_every_table_with_its_rows()
+    Public Sub A_CSV_backup_writes_every_table_with_its_rows()
         Start()
         Dim logBefore = ErrorLog().Length
         Click("tool_ser_dbase_backup_csv", CType(Sub(f)
@@ -573,7 +573,7 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV02_SV03_SV06_SV07_database_information_service_reindex_and_update()
+    Public Sub Database_information_service_reindex_and_update()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim info As String() = Nothing
@@ -616,14 +616,14 @@ Public Class AdminJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV14_the_super_administrator_settings_stay_closed_to_a_wrong_password()
+    Public Sub The_super_administrator_settings_stay_closed_to_a_wrong_password()
         Start()
         Click("tool_ser_pod_sys_osnovno", "1234", "OK")
         Assert.Equal(frm_SistPos_MsgBox_WRONG_PASSWORD, Messages.Last)
     End Sub
 
     <Fact>
-    Public Sub SV16_a_receipt_printer_model_from_the_database_gives_its_control_characters()
+    Public Sub A_receipt_printer_model_from_the_database_gives_its_control_characters()
         Start()
         Dim logBefore = ErrorLog().Length
         Click("tool_ser_pod_ispisa_printer", CType(Sub(f)
@@ -641,7 +641,7 @@ Public Class AdminJobsTests
 
 
     <Fact>
-    Public Sub SV01_a_new_business_year_is_opened_with_the_warehouse_carried_over_and_the_old_year_can_be_opened()
+    Public Sub A_new_business_year_is_opened_with_the_warehouse_carried_over_and_the_old_year_can_be_opened()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim year = Now.Year
@@ -715,7 +715,7 @@ Public Class AdminJobsTests
 
 
     <Fact>
-    Public Sub SV08_the_update_window_reads_the_version_server_and_says_a_newer_version_is_there()
+    Public Sub The_update_window_reads_the_version_server_and_says_a_newer_version_is_there()
         Start()
         Dim logBefore = ErrorLog().Length
         Dim proxy = WebRequest.DefaultWebProxy
@@ -772,7 +772,7 @@ Public Class AdminJobsTests
 
 
     <Fact>
-    Public Sub SV05_ST20_with_the_archive_on_exit_switched_on_leaving_the_program_writes_a_CSV_archive()
+    Public Sub With_the_archive_on_exit_switched_on_leaving_the_program_writes_a_CSV_archive()
         Start()
         Dim logBefore = ErrorLog().Length
         Click("tool_ser_dbase_backup_csv", CType(Sub(f)

@@ -83,7 +83,7 @@ Public Class CashierMenusJobsTests
     End Function
 
     <Fact>
-    Public Sub SA13_the_drawer_button_sends_a_job_to_the_receipt_printers_Windows_driver()
+    Public Sub The_drawer_button_sends_a_job_to_the_receipt_printers_Windows_driver()
         ' the receipt printer's driver: the machine's print service with its PDF printer (started here when it is not running)
         If Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 AndAlso File.Exists("/usr/sbin/cupsd") Then
             Cups = Process.Start(New ProcessStartInfo("/usr/sbin/cupsd", "-f") With {.UseShellExecute = False})
@@ -135,7 +135,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub SA21_each_entry_of_the_cashier_warehouse_menu_opens_its_window()
+    Public Sub Each_entry_of_the_cashier_warehouse_menu_opens_its_window()
         Dim uc = Cashier("3850001")
         Dim shown As New List(Of String)
         Dim entries = {({"btn_Option_STANJE_SKLADISTA"}, {W("frm_Input_TWO_OPTIONS", Sub(f) Answer(f, DialogResult.Yes)), W("frm_Skladiste_Report_SKLADISTE_DETALJNO", Seen(shown))}),
@@ -158,7 +158,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub SA22_each_entry_of_the_extra_options_menu_opens_its_window_by_the_employees_rights()
+    Public Sub Each_entry_of_the_extra_options_menu_opens_its_window_by_the_employees_rights()
         Company()
         var_DatabaseObject.DBase_Insert_DJELATNIK(New cls_osn_DJELATNIK_Item With {.Naziv = "Ivo", .Lozinka = "22", .OIB = Oib, .Oznaka = "I", .Aktivan = True, .Status = "V"})
         memfrm_frmMain.UC_BPOS_START___KONTROLNI_CENTAR_EXIT(var_Config_DBASE)
@@ -192,7 +192,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub SA25_the_customer_display_on_a_virtual_serial_port_gets_the_sale()
+    Public Sub The_customer_display_on_a_virtual_serial_port_gets_the_sale()
         Dim dev = Path.Combine(Dir, "dev")
         BackOffice()
         Drive(Sub() ToolClick("tool_ser_pod_ext_uredaji_display_kupac"),
@@ -230,7 +230,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub FI07_the_fiscal_settings_stay_closed_to_a_wrong_password()
+    Public Sub The_fiscal_settings_stay_closed_to_a_wrong_password()
         BackOffice()
         Dim said = Drive(Sub() ToolClick("tool_ser_pod_fisk_postavke"), W("frm_Input_NUMBER_Touch", Typed("1234")))
         Assert.Equal({"frm_Input_NUMBER_Touch", "frm_Pub_MESSAGEBOX_TIMER: " & frm_SistPos_MsgBox_WRONG_PASSWORD}, said.ToArray())
@@ -242,7 +242,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub FI09_the_server_certificate_window_shows_the_file_and_installs_it()
+    Public Sub The_server_certificate_window_shows_the_file_and_installs_it()
         ' the installation's file, put there by stubs/Fiskalizacija/point-program: the stand-in's server certificate
         Dim certFile = Path.Combine(app_directory, "cert_posl", "cis.porezna-uprava.hr.cer")
         Dim cert As New X509Certificate2(Path.Combine(FiskDir(), "cis.porezna-uprava.hr.cer"))
@@ -282,7 +282,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub FI10_the_fiscal_status_window_echoes_the_tax_authority_and_shows_a_stopped_service()
+    Public Sub The_fiscal_status_window_echoes_the_tax_authority_and_shows_a_stopped_service()
         Dim logFile = Path.Combine(FiskDir(), "fiskalizacija.log")
         BackOffice()
         Dim status = Function() As String
@@ -330,7 +330,7 @@ Public Class CashierMenusJobsTests
     End Function
 
     <Fact>
-    Public Sub FI12_the_e_invoice_lists_show_waiting_sent_and_company_receipts_and_follow_the_sending()
+    Public Sub The_e_invoice_lists_show_waiting_sent_and_company_receipts_and_follow_the_sending()
         MojERacun()
         Company()
         Dim r = CompanyReceipt("3850001", "3850002")
@@ -371,7 +371,7 @@ Public Class CashierMenusJobsTests
     End Sub
 
     <Fact>
-    Public Sub FI13_the_intermediary_workspace_opens_by_the_provider_setting_and_sends_from_there()
+    Public Sub The_intermediary_workspace_opens_by_the_provider_setting_and_sends_from_there()
         MojERacun()
         Company()
         Dim r = CompanyReceipt("3850002")
@@ -433,7 +433,7 @@ Public Class CashierMenusJobsTests
     End Function
 
     <Fact>
-    Public Sub FI15_the_unsigned_e_invoice_and_tip_counters_show_on_every_screen()
+    Public Sub The_unsigned_e_invoice_and_tip_counters_show_on_every_screen()
         Dim none = String.Join(" / ", {strMAIN_BrojNefiskERacuna_NE_POSTOJI, strMAIN_BrojNefiskERacuna_NE_POSTOJI, strMAIN_BrojNefiskERacuna_NE_POSTOJI,
                                        strMAIN_BrojNefiskNapojnica_NE_POSTOJI, strMAIN_BrojNefiskNapojnica_NE_POSTOJI, strMAIN_BrojNefiskNapojnica_NE_POSTOJI})
         Assert.Equal(none, Counters())

@@ -283,7 +283,7 @@ Public Class ManagementJobsTests
     End Sub
 
     <Fact>
-    Public Sub MG01_MG02_MG03_an_offer_is_made_printed_listed_counted_and_deleted_in_the_back_office()
+    Public Sub An_offer_is_made_printed_listed_counted_and_deleted_in_the_back_office()
         NewOffer("1", "2")
         Dim saved = var_DatabaseObject.Management_Get_PONUDA_BY_ID(CInt(Offers().Ponude_DTable.Rows(0)("pnz_id_pk")))
         Assert.Equal({"Kava", "Sendvic"}, saved.Stavke_Ponuda_DTable.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ar_naziv"))).OrderBy(Function(n) n).ToArray())
@@ -340,7 +340,7 @@ Public Class ManagementJobsTests
     End Sub
 
     <Fact>
-    Public Sub SA12_SA11_an_offer_becomes_a_receipt_at_the_cashier_and_a_bill_is_closed_as_an_offer()
+    Public Sub An_offer_becomes_a_receipt_at_the_cashier_and_a_bill_is_closed_as_an_offer()
         NewOffer("1", "2")
         Dim uc = Cashier()
         Dim load = Sub() Drive(Sub() memfrm_frmMain.UC_Djelatnik_TOUCH.StartSelectedOption_IZBORNIK(),
@@ -372,7 +372,7 @@ Public Class ManagementJobsTests
     End Sub
 
     <Fact>
-    Public Sub FI02_FI06_receipts_saved_while_the_tax_authority_is_stopped_are_delivered_later_and_get_their_JIR()
+    Public Sub Receipts_saved_while_the_tax_authority_is_stopped_are_delivered_later_and_get_their_JIR()
         StandIn("Fiskalizacija", "stop")
         Dim r As cls_main_RACUN
         Try
@@ -414,7 +414,7 @@ Public Class ManagementJobsTests
     End Sub
 
     <Fact>
-    Public Sub FI04_FI03_a_paragon_number_is_stored_and_a_signed_receipt_is_delivered_again()
+    Public Sub A_paragon_number_is_stored_and_a_signed_receipt_is_delivered_again()
         Dim r = Close(Cashier("3850002"), "btn_Option_ZAKLJUCAK_GOTOVINA")
         BackOffice()
         Drive(Sub() ToolClick("tool_manag_fisk_unos_paragon_brojeva"), W("frm_Pub_SELECT_PERIOD", AddressOf Period),
@@ -446,7 +446,7 @@ Public Class ManagementJobsTests
     End Sub
 
     <Fact>
-    Public Sub FI05_a_tip_given_while_the_tax_authority_is_stopped_is_delivered_later()
+    Public Sub A_tip_given_while_the_tax_authority_is_stopped_is_delivered_later()
         Dim r = Close(Cashier("3850001"), "btn_Option_ZAKLJUCAK_GOTOVINA")
         BackOffice()
         StandIn("Fiskalizacija", "stop")

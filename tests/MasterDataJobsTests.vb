@@ -309,7 +309,7 @@ Public Class MasterDataJobsTests
     End Function
 
     <Fact>
-    Public Sub MD11_Companies_are_added_edited_printed_and_deleted()
+    Public Sub Companies_are_added_edited_printed_and_deleted()
         Dim names As String() = Nothing, after As String() = Nothing, report As String = Nothing
         Dim pdf = Path.Combine(Path.GetTempPath(), "tvrtke_" & Guid.NewGuid().ToString("N") & ".pdf")
         InList(Of frm_Osnovno_TVRTKE_List)(Admin.btn_osn_tvrtke,
@@ -344,7 +344,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD10_Suppliers_are_added_edited_printed_and_deleted()
+    Public Sub Suppliers_are_added_edited_printed_and_deleted()
         Dim names As String() = Nothing, after As String() = Nothing, report As String = Nothing
         InList(Of frm_Osnovno_DOBAVLJACI_List)(Admin.btn_osn_dobavljaci,
             Sub(d, l)
@@ -367,7 +367,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD13_Dispatch_places_are_added_edited_and_deleted()
+    Public Sub Dispatch_places_are_added_edited_and_deleted()
         Dim names As String() = Nothing, after As String() = Nothing
         InList(Of frm_Osnovno_MJESTA_OTPREME_List)(Admin.btn_osn_mjesta_otpreme,
             Sub(d, l)
@@ -385,7 +385,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD06_Article_groups_are_added_edited_deleted_and_a_group_in_use_only_after_asking()
+    Public Sub Article_groups_are_added_edited_deleted_and_a_group_in_use_only_after_asking()
         Dim names As String() = Nothing, after As String() = Nothing, asked As String = Nothing
         InList(Of frm_Osnovno_GRUPE_ARTIKALA_List)(Admin.btn_osn_grupe_artikala,
             Sub(d, l)
@@ -414,7 +414,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD14_Payment_methods_are_added_edited_and_deleted()
+    Public Sub Payment_methods_are_added_edited_and_deleted()
         Dim names As String() = Nothing, after As String() = Nothing
         InList(Of frm_Osnovno_NACINI_PLACANJA_List)(Admin.btn_osn_nacini_placanja,
             Sub(d, l)
@@ -462,7 +462,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD08_VAT_groups_are_added_edited_deleted_and_one_in_use_is_refused()
+    Public Sub VAT_groups_are_added_edited_deleted_and_one_in_use_is_refused()
         Dim names As String() = Nothing, after As String() = Nothing, refusal As String = Nothing
         ' an article keeps the 13 % group in use
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "PDV13", .naziv = "Knjiga", .jmj = "kom", .pdv_id = 2,
@@ -506,7 +506,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD12_Persons_are_added_with_their_company_edited_and_deleted_and_their_company_cannot_be()
+    Public Sub Persons_are_added_with_their_company_edited_and_deleted_and_their_company_cannot_be()
         Dim names As String() = Nothing, after As String() = Nothing, refusal As String = Nothing
         var_DatabaseObject.DBase_Insert_TVRTKE(New cls_osn_TVRTKA_Item With {.Naziv = "Veza d.o.o."})
         InList(Of frm_Osnovno_NARUCITELJI_List)(Admin.btn_osn_narucitelji,
@@ -542,7 +542,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD07_Touch_groups_are_added_filled_with_articles_and_deleted()
+    Public Sub Touch_groups_are_added_filled_with_articles_and_deleted()
         Dim kava = var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "T1", .naziv = "Espresso", .jmj = "kom", .pdv_id = 1,
                                                                                           .cijena_mpc_1 = 1.5, .active = True, .Kategorija_ID = 1}).id
         Dim names As String() = Nothing, inGroup As String() = Nothing, after As String() = Nothing
@@ -623,7 +623,7 @@ Public Class MasterDataJobsTests
     End Function
 
     <Fact>
-    Public Sub MD01_to_MD04_Articles_get_VAT_group_KPD_code_touch_group_and_price_levels_are_printed_and_deleted()
+    Public Sub Articles_get_VAT_group_KPD_code_touch_group_and_price_levels_are_printed_and_deleted()
         var_DatabaseObject.DBase_Insert_GRUPA_ARTIKALA("SOKOVI", 3)
         Dim bar = var_DatabaseObject.DBase_Insert_TOUCH_SCREEN_GRUPA(New cls_osn_GRUPA_TOUCH_SCREEN_Item With {.Naziv = "BAR", .ShowIndex = 1, .Aktivna = True, .ColorIndex = -1})
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "STARI", .naziv = "Stari sok", .jmj = "kom", .pdv_id = 1,
@@ -714,7 +714,7 @@ Public Class MasterDataJobsTests
     End Function
 
     <Fact>
-    Public Sub MD15_MD16_Price_list_changes_prices_and_VAT_groups_and_the_bulk_VAT_change_retaxes_every_matching_article()
+    Public Sub Price_list_changes_prices_and_VAT_groups_and_the_bulk_VAT_change_retaxes_every_matching_article()
         NewArticle("C1", "Cjenik pivo", 1, 10)
         NewArticle("C2", "Cjenik vino", 1, 5)
         NewArticle("C3", "Cjenik kruh", 2, 4)
@@ -777,7 +777,7 @@ Public Class MasterDataJobsTests
     End Function
 
     <Fact>
-    Public Sub MD17_Shelf_labels_of_chosen_articles_print_with_their_barcodes()
+    Public Sub Shelf_labels_of_chosen_articles_print_with_their_barcodes()
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "N1", .naziv = "Naljepnica mlijeko", .jmj = "kom", .pdv_id = 2,
                                                                                .cijena_mpc_1 = 1.29, .barcode = "3850000000018", .active = True, .Kategorija_ID = 1})
         Dim pages As List(Of Bitmap) = Nothing
@@ -826,7 +826,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD05_KPD_codes_are_given_to_articles_in_the_KPD_register_and_printed()
+    Public Sub KPD_codes_are_given_to_articles_in_the_KPD_register_and_printed()
         NewArticle("K1", "KPD kava", 1, 3)
         Dim withCode As String() = Nothing, narrowed As String() = Nothing, report As String = Nothing
         Tool("tool_osn_artikli_kpd_sifrarnik",
@@ -861,7 +861,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD03_An_article_on_a_receipt_is_not_deleted_and_the_list_says_why()
+    Public Sub An_article_on_a_receipt_is_not_deleted_and_the_list_says_why()
         Dim id = NewArticle("R1", "Prodani sok", 1, 2)
         Dim r As New cls_main_RACUN
         Dim row = r.StavkeRacunaDTable.NewRow()
@@ -894,7 +894,7 @@ Public Class MasterDataJobsTests
     End Sub
 
     <Fact>
-    Public Sub MD09_Employees_are_added_edited_printed_and_deleted()
+    Public Sub Employees_are_added_edited_printed_and_deleted()
         Dim names As String() = Nothing
         Dim report As String = Nothing
         Dim pdf As String = Path.Combine(Path.GetTempPath(), "djelatnici_" & Guid.NewGuid().ToString("N") & ".pdf")

@@ -436,7 +436,7 @@ Public Class ReportJobsTests
     <Theory>
     <InlineData("tool_izv_fin_dnev_Osnovno", "#18.5;#3.32;#15.18;1-P1-1;2-P1-1", "#18.5;#3.32;#8.5")>
     <InlineData("tool_izv_fin_period_Osnovno", "#24.5;#4.52;3-P1-1", "#24.5;#4.52")>
-    Public Sub RP01_Financial_basic(key As String, shows As String, pdf As String)
+    Public Sub Financial_basic(key As String, shows As String, pdf As String)
         Dim r = Check(key, "Rep_izvj_fin_Osnovno", shows, pdf)
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, Value(pdf.Split(";"c)(0)))
     End Sub
@@ -453,7 +453,7 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_fin_period_Po_Vrstama_Placanja_Porezi", "Rep_izvj_fin_PoVrstamaPlacanja_Porezi", "Gotovina;#14.5;#24.5", "Gotovina")>
     <InlineData("tool_izv_fin_dnev_Po_Kasama", "Rep_izvj_fin_PoKasama", "#18.5", "")>
     <InlineData("tool_izv_fin_period_Po_Kasama_Placanja", "Rep_izvj_fin_PoKasama_Placanja", "#24.5;#14.5", "")>
-    Public Sub RP02_09_Financial_breakdowns(key As String, report As String, shows As String, pdf As String)
+    Public Sub Financial_breakdowns(key As String, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf)
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(If(key.Contains("_dnev_"), 18.5, 24.5)))
     End Sub
@@ -464,7 +464,7 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_Napojnice_PeriodicniIzvjestaj_Djelatnik", 1, "Rep_izvj_fin_NapojniceDjelatnik", "Ivo;#1", "Ivo")>
     <InlineData("tool_izv_Promet_I_Napojnice_Dnevno", 0, "Rep_izvj_fin_Promet_Napojnice_Zbirno", "#18.5;#19.5", "#19.5")>
     <InlineData("tool_izv_Promet_I_Napojnice_Djelatnik_Period", 1, "", "Ivo;#11", "")>
-    Public Sub RP11_14_Tips(key As String, pick As Integer, report As String, shows As String, pdf As String)
+    Public Sub Tips(key As String, pick As Integer, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf, pick)
         If report <> "" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(If(report.EndsWith("Zbirno"), 19.5, 1)))
         ' cash in the till with tips: the day's cash receipt (8.50) and no float
@@ -486,7 +486,7 @@ Public Class ReportJobsTests
     <InlineData("tool_izv_prodaja_artikla_po_danima", "Rep_izvj_ProdajaArtiklaPoDanima", "#4;#6", "")>
     <InlineData("tool_izv_PrometPoMjesecima", "Rep_izvj_PrometiPoMjesecima", "#24.5;#4.52", "")>
     <InlineData("tool_izv_popust_financijsko", "Rep_izvj_popusti", "#0.5;#24.5", "")>
-    Public Sub RP15_29_Sales_reports(key As String, report As String, shows As String, pdf As String)
+    Public Sub Sales_reports(key As String, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf)
         If key = "tool_izv_mat_dnev_ProdaniArtikli" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(18.5))
         ' a period's report (the PDF's default name) is named after the period's last day
@@ -501,7 +501,7 @@ Public Class ReportJobsTests
     ' RP-27: the top list up to today: Sendvic sold at 4.50 (less 10 %) and at 7.00 stands once, 2 for 11.50, between
     ' Kava (5) and Servis (1), on screen and on A4.
     <Fact>
-    Public Sub RP27_Top_list_sums_each_article()
+    Public Sub Top_list_sums_each_article()
         Dim r = Run("tool_izv_top_artikli", periodEnd:=Today)
         Assert.Equal("", r.Errors & String.Join(vbLf, r.Messages))
         Assert.Contains("BluePOSM.Rep_izvj_Pos_TopListaArtikala.rdlc", r.Reports)
@@ -515,7 +515,7 @@ Public Class ReportJobsTests
 
     ' RP-20: the daily sold-articles report of each day of the period goes to the receipt printer by itself.
     <Fact>
-    Public Sub RP20_Automatic_print_runs_through_the_period()
+    Public Sub Automatic_print_runs_through_the_period()
         Dim r = Run("tool_izv_mat_dnev_ProdaniArtikli_AutoPrint")
         Assert.Equal("", r.Errors)
         Assert.Equal({str_UC_Admin_MsgBox_Mat_AutoPrint_Complete}, r.Messages)
@@ -524,7 +524,7 @@ Public Class ReportJobsTests
     ' RP-30 needs the warehouse, which this licence does not hold; RP-31 lists each day's turnover as one invoice
     ' and the receipt for a company on its own.
     <Fact>
-    Public Sub RP30_31_Invoice_books()
+    Public Sub Invoice_books()
         Assert.Single(Run("btn_izvj_ulazni_racuni").Messages)
         Dim r = Check("btn_izvj_izlazni_racuni", "Rep_izvj_KnjigaIzlaznihRacuna", "#8.5;#6;Firma d.o.o.;2-P1-1;#10;#24.5", "2-P1-1")
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(24.5))
@@ -539,7 +539,7 @@ Public Class ReportJobsTests
     <InlineData("btn_preg_posebna_lista", 0, "Rep_preg_Racuni_list_Posebna", "1-P1-1;3-P1-1", "3-P1-1")>
     <InlineData("tool_racuni_detail_period", 1, "Rep_preg_Racuni_list_Details_SaStavkama", "1-P1-1;3-P1-1;#24.5;#4.52", "1-P1-1;3-P1-1;Sendvic")>
     <InlineData("tool_racuni_detail_brojevi", 0, "Rep_preg_Racuni_list_Details_BezStavki", "2-P1-1;3-P1-1;#16;#3.2", "2-P1-1;3-P1-1")>
-    Public Sub RP32_34_Receipt_lists(key As String, pick As Integer, report As String, shows As String, pdf As String)
+    Public Sub Receipt_lists(key As String, pick As Integer, report As String, shows As String, pdf As String)
         Dim r = Check(key, report, shows, pdf, pick)
         If key = "tool_racuni_detail_period" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_OSNOVICA, N(19.98))
     End Sub
@@ -547,7 +547,7 @@ Public Class ReportJobsTests
     ' RP-34: the detailed list's receipts reprinted one by one (with their lines) on the POS printer (log/bcprint.txt),
     ' each marked as a copy.
     <Fact>
-    Public Sub RP34_Multi_reprint_marks_each_receipt_a_copy()
+    Public Sub Multi_reprint_marks_each_receipt_a_copy()
         Dim printFile = Path.Combine(Directory.CreateDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log")).FullName, "bcprint.txt")
         Dim start = If(File.Exists(printFile), New FileInfo(printFile).Length, 0)
         Dim r = Run("tool_racuni_detail_period", act:=Sub(f, res)
@@ -562,7 +562,7 @@ Public Class ReportJobsTests
 
     ' RP-32: the storno list of a period without reversals is empty.
     <Fact>
-    Public Sub RP32_Storno_list_of_a_period_without_reversals_is_empty()
+    Public Sub Storno_list_of_a_period_without_reversals_is_empty()
         Dim r = Run("btn_preg_stornirani_racuni")
         Assert.Equal("", r.Errors)
         Assert.DoesNotContain("P1-1", r.Form)
@@ -570,7 +570,7 @@ Public Class ReportJobsTests
 
     ' RP-35: one receipt opened from the day's list and its copy printed on A4: marked as a copy, on one page.
     <Fact>
-    Public Sub RP35_Receipt_copy_from_the_list()
+    Public Sub Receipt_copy_from_the_list()
         Dim r = Run("btn_preg_dnevna_lista", act:=Sub(f, res)
                                                         If TypeOf f Is frm_Pregledi_RACUN_List_Main Then
                                                             DirectCast(Member(f, "UltraGrid_Main"), UltraGrid).Rows(1).Activate()
@@ -597,7 +597,7 @@ Public Class ReportJobsTests
 
     ' RP-10: the cashier's own daily turnover from the cashier's report menu: today's receipt of Ivo.
     <Fact>
-    Public Sub RP10_Cashier_own_daily_report()
+    Public Sub Cashier_own_daily_report()
         ' Ivo signed in as a cashier (not a manager): UserControl_LOGIN gives him the cashier's rights
         varConfig_DJELATNIK_VODITELJ_USED = varConfig_DJELATNIK_DIO
         Dim r = Run("", start:=Sub() mod_StartOpt_StartOption_IZVJESTAJI_IZBORNIK(2, "Ivo"),
@@ -614,7 +614,7 @@ Public Class ReportJobsTests
 
     ' RP-36: the start-up of this test run is in the start log of a period that reaches today.
     <Fact>
-    Public Sub RP36_Start_log()
+    Public Sub Start_log()
         Dim r = Run("btn_ser_pokretanje_programa", periodEnd:=Today)
         Assert.Equal("", r.Errors & String.Join(vbLf, r.Messages))
         Assert.Contains(Today.ToString("dd.MM.yyyy"), r.Form)

@@ -140,7 +140,7 @@ Public Class ServicesJobsTests
     ' ---- the jobs ----
 
     <Fact>
-    Public Sub SV26_a_system_discount_by_percentage_and_by_price_level_changes_the_cashiers_prices_until_stopped()
+    Public Sub A_system_discount_by_percentage_and_by_price_level_changes_the_cashiers_prices_until_stopped()
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "3", .sifra_KPD = "56.30.10", .barcode = "3850003", .naziv = "Sok", .jmj = "kom", .pdv_id = 1,
                                                                             .cijena_mpc_1 = 4, .cijena_mpc_2 = 3, .active = True, .Kategorija_ID = 2})
         Dim shown = ""
@@ -211,7 +211,7 @@ Public Class ServicesJobsTests
     End Function
 
     <Fact>
-    Public Sub SV15_the_receipt_and_offer_layouts_put_their_texts_and_document_name_on_the_printouts()
+    Public Sub The_receipt_and_offer_layouts_put_their_texts_and_document_name_on_the_printouts()
         BackOffice()
         Drive(Sub() ToolClick("tool_ser_pod_ispisa_izgled_racuna"),
               W("frm_Service_Pod_Izgled_RACUN", Sub(f)
@@ -259,7 +259,7 @@ Public Class ServicesJobsTests
     End Function
 
     <Fact>
-    Public Sub SV17_a_company_logo_chosen_for_printouts_appears_on_the_A4_offer_and_deleting_it_brings_back_the_default()
+    Public Sub A_company_logo_chosen_for_printouts_appears_on_the_A4_offer_and_deleting_it_brings_back_the_default()
         ' Mono's file dialog opens on the desktop folder and stops with a message where the user has none
         Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Desktop"))
         Dim jpg = Path.Combine(Dir, "logo.jpg")
@@ -313,7 +313,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV20_the_customer_display_is_switched_on_its_model_chosen_and_its_test_reaches_the_display()
+    Public Sub The_customer_display_is_switched_on_its_model_chosen_and_its_test_reaches_the_display()
         StandIn("Devices", "start", "DEVICES_DIR=" & Path.Combine(Dir, "dev"), "DEVICES_APPDIR=" & app_directory, "DEVICES_SCALE_COM=", "DEVICES_DISPLAY_COM=4", "DEVICES_LPT=")
         BackOffice()
         Dim said = Drive(Sub() ToolClick("tool_ser_pod_ext_uredaji_display_kupac"),
@@ -340,7 +340,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV20_with_the_scanner_on_and_the_weight_parser_chosen_a_scale_label_rings_up_its_weight()
+    Public Sub With_the_scanner_on_and_the_weight_parser_chosen_a_scale_label_rings_up_its_weight()
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "5", .sifra_KPD = "10.51.40", .barcode = "281234", .naziv = "Sir", .jmj = "kg", .pdv_id = 1,
                                                                             .cijena_mpc_1 = 10, .active = True, .Kategorija_ID = 1})
         var_DatabaseObject.DBase_Insert_ARTIKLI(New cls_osn_ARTIKAL_Item With {.sifra = "6", .sifra_KPD = "10.71.11", .barcode = "28000015", .naziv = "Kruh", .jmj = "kom", .pdv_id = 1,
@@ -379,7 +379,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub ST21_ST20_the_unsigned_receipt_counter_is_refreshed_by_the_timer_and_warns_once_after_the_hour_limit_and_the_receipt_is_delivered_at_exit()
+    Public Sub The_unsigned_receipt_counter_is_refreshed_by_the_timer_and_warns_once_after_the_hour_limit_and_the_receipt_is_delivered_at_exit()
         StandIn("Fiskalizacija", "stop")
         Dim r As cls_main_RACUN
         Try
@@ -422,7 +422,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub ST26_with_the_automatic_CSV_archive_switched_on_the_main_windows_timer_writes_an_archive_after_the_interval()
+    Public Sub With_the_automatic_CSV_archive_switched_on_the_main_windows_timer_writes_an_archive_after_the_interval()
         Dim list = Path.Combine(mod_backup_restore_csv_Get_BACKUP_FOLDER(), str_BACKREST_CSV_XML_FILE_NAME).Replace("\", "/")
         Dim archives = Function() As DataRow()
                            If Not File.Exists(list) Then Return New DataRow() {}
@@ -484,7 +484,7 @@ Public Class ServicesJobsTests
     End Function
 
     <Fact>
-    Public Sub SV24_the_mail_text_recipients_and_sender_settings_shape_the_mail_the_SMTP_server_receives()
+    Public Sub The_mail_text_recipients_and_sender_settings_shape_the_mail_the_SMTP_server_receives()
         Close(Cashier("3850001", "3850002"), "btn_Option_ZAKLJUCAK_GOTOVINA")
         BackOffice()
         Drive(Sub() ToolClick("tool_ser_pod_email_text"),
@@ -536,7 +536,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV29_the_chosen_accounting_reports_are_mailed_to_the_bookkeeper_as_PDF_files()
+    Public Sub The_chosen_accounting_reports_are_mailed_to_the_bookkeeper_as_PDF_files()
         Close(Cashier("3850001", "3850002"), "btn_Option_ZAKLJUCAK_GOTOVINA")
         MailSettings("knjigovodja@ured.example")
         BackOffice()
@@ -567,7 +567,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV27_the_card_terminal_settings_are_saved_and_the_QR_price_list_is_tested_and_uploaded()
+    Public Sub The_card_terminal_settings_are_saved_and_the_QR_price_list_is_tested_and_uploaded()
         ' the card terminal: in use, paid as Kartica, its cloud key and one device
         BackOffice()
         Drive(Sub() ToolClick("tool_ser_pod_ext_kartice_m2pay"),
@@ -622,7 +622,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV28_the_card_terminals_transactions_are_listed_for_a_period_and_printed_on_A4()
+    Public Sub The_card_terminals_transactions_are_listed_for_a_period_and_printed_on_A4()
         Dim r = Close(Cashier("3850002"), "btn_Option_ZAKLJUCAK_KARTICA")
         ' what the terminal reported for the card payment, stored with the receipt as the program stores it
         var_DatabaseObject.DBase_Custom_M2PAY_Insert_Transakcija(New cls_M2PAY_TRANSACTION_RESULT With {
@@ -651,7 +651,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV30_the_licence_is_shown_edited_and_its_online_registration_is_refused_and_nothing_is_saved()
+    Public Sub The_licence_is_shown_edited_and_its_online_registration_is_refused_and_nothing_is_saved()
         Dim licFile = Path.Combine(app_directory, str_CONFIG_FILE_NAME_Licence.Replace("\", "/"))
         Dim licBefore = If(File.Exists(licFile), File.ReadAllBytes(licFile), Nothing)
         Dim requests = Path.Combine(F.Dir, "requests.log")
@@ -694,7 +694,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV31_the_working_licence_is_offered_to_bookkeeping_users_only_and_shows_the_clients_licence()
+    Public Sub The_working_licence_is_offered_to_bookkeeping_users_only_and_shows_the_clients_licence()
         BackOffice()
         Dim tool = Function() memfrm_frmMain.UC_Admin.UltraToolbarsManager.Tools("tool_ser_info_licenca_work").SharedProps.Visible
         Assert.NotEqual(Enum_KORISNIK_INDEX.KNJIGOVODSTVO, varConfig_LICENCE_MAIN.var_PROGRAM_KORISNIK_TYPE_ENUM)
@@ -728,7 +728,7 @@ Public Class ServicesJobsTests
     End Sub
 
     <Fact>
-    Public Sub SV32_about_and_the_terms_of_use_are_shown_from_the_back_office_and_the_cashier()
+    Public Sub About_and_the_terms_of_use_are_shown_from_the_back_office_and_the_cashier()
         Dim about = "", terms = "", cashierAbout = ""
         BackOffice()
         Drive(Sub() ToolClick("tool_ser_info_O_Programu"),

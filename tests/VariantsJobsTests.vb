@@ -240,7 +240,7 @@ Public Class VariantsJobsTests
     End Function
 
     <Fact>
-    Public Sub CV01_Calvatec_functions_work_on_saved_receipts()
+    Public Sub Calvatec_functions_work_on_saved_receipts()
         Dim csvDir = Path.Combine(Work, "csv") & "/"
         Directory.CreateDirectory(csvDir)
         Dim backup = Path.Combine(Work, "backup.sh")
@@ -414,7 +414,7 @@ Public Class VariantsJobsTests
     End Sub
 
     <Fact>
-    Public Sub CV02_Solsato_bakery_menu_of_the_cashier_and_the_bakery_module_with_the_programs_settings()
+    Public Sub Solsato_bakery_menu_of_the_cashier_and_the_bakery_module_with_the_programs_settings()
         Dim ext = "BPT_pekara_" & Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim master As New cls_db_DATABASE_API(DbSettings("master", 0).v_CONNECTION_STRING) With {.SQL = "CREATE DATABASE " & ext}
         master.InitializeCommand_SQLscript() : master.ExecuteStoredProcedure() : master.Dispose()
@@ -485,7 +485,7 @@ Public Class VariantsJobsTests
     End Sub
 
     <Fact>
-    Public Sub CV03_Belnerio_receipt_is_saved_with_the_chosen_date()
+    Public Sub Belnerio_receipt_is_saved_with_the_chosen_date()
         Custom("v_Belnerio_OdabirNadnevkaRacun = True")
         StartCashier()
         Dim chosen = Today.AddDays(-3)

@@ -595,11 +595,11 @@ Public Class WarehouseJobsTests
 
 #Region "documents"
     <Fact>
-    Public Sub WH01_goods_receipt_with_two_lines_is_entered_posted_and_printed()
-        Ui(AddressOf WH01_goods_receipt_with_two_lines_is_entered_posted_and_printed_)
+    Public Sub Goods_receipt_with_two_lines_is_entered_posted_and_printed()
+        Ui(AddressOf Goods_receipt_with_two_lines_is_entered_posted_and_printed_)
     End Sub
 
-    Private Shared Sub WH01_goods_receipt_with_two_lines_is_entered_posted_and_printed_()
+    Private Shared Sub Goods_receipt_with_two_lines_is_entered_posted_and_printed_()
         Dim s = Receipt()
         Clean(s)
         Holds(s.Values("item"), "R-1;Veletrgovina;ar_naziv=Kava;ps_ar_kolicina=10,0000;ar_naziv=Sok;ps_ar_kolicina=5,0000;75,00;18,75;93,75")
@@ -622,11 +622,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH02_receipts_of_a_supplier_are_listed_printed_and_one_is_reopened_and_posted_again()
-        Ui(AddressOf WH02_receipts_of_a_supplier_are_listed_printed_and_one_is_reopened_and_posted_again_)
+    Public Sub Receipts_of_a_supplier_are_listed_printed_and_one_is_reopened_and_posted_again()
+        Ui(AddressOf Receipts_of_a_supplier_are_listed_printed_and_one_is_reopened_and_posted_again_)
     End Sub
 
-    Private Shared Sub WH02_receipts_of_a_supplier_are_listed_printed_and_one_is_reopened_and_posted_again_()
+    Private Shared Sub Receipts_of_a_supplier_are_listed_printed_and_one_is_reopened_and_posted_again_()
         AllDocuments()
         Dim s As New Script
         s.ThisYear()
@@ -652,11 +652,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH03_WH04_goods_issue_is_posted_at_the_average_purchase_price_listed_and_printed()
-        Ui(AddressOf WH03_WH04_goods_issue_is_posted_at_the_average_purchase_price_listed_and_printed_)
+    Public Sub Goods_issue_is_posted_at_the_average_purchase_price_listed_and_printed()
+        Ui(AddressOf Goods_issue_is_posted_at_the_average_purchase_price_listed_and_printed_)
     End Sub
 
-    Private Shared Sub WH03_WH04_goods_issue_is_posted_at_the_average_purchase_price_listed_and_printed_()
+    Private Shared Sub Goods_issue_is_posted_at_the_average_purchase_price_listed_and_printed_()
         Dim s = Issue()
         Clean(s)
         Holds(s.Values("item"), "Reprezentacija;ar_naziv=Kava;is_kolicina=3")
@@ -682,11 +682,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH05_WH06_stocktaking_records_the_shortage_against_the_book_stock_and_is_listed_and_printed()
-        Ui(AddressOf WH05_WH06_stocktaking_records_the_shortage_against_the_book_stock_and_is_listed_and_printed_)
+    Public Sub Stocktaking_records_the_shortage_against_the_book_stock_and_is_listed_and_printed()
+        Ui(AddressOf Stocktaking_records_the_shortage_against_the_book_stock_and_is_listed_and_printed_)
     End Sub
 
-    Private Shared Sub WH05_WH06_stocktaking_records_the_shortage_against_the_book_stock_and_is_listed_and_printed_()
+    Private Shared Sub Stocktaking_records_the_shortage_against_the_book_stock_and_is_listed_and_printed_()
         Dim s = Stocktaking()
         Clean(s)
         Assert.Equal("25,000", s.Values("knjizno"))
@@ -706,11 +706,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH07_price_change_sets_the_new_price_once_and_charges_the_stock_at_the_difference()
-        Ui(AddressOf WH07_price_change_sets_the_new_price_once_and_charges_the_stock_at_the_difference_)
+    Public Sub Price_change_sets_the_new_price_once_and_charges_the_stock_at_the_difference()
+        Ui(AddressOf Price_change_sets_the_new_price_once_and_charges_the_stock_at_the_difference_)
     End Sub
 
-    Private Shared Sub WH07_price_change_sets_the_new_price_once_and_charges_the_stock_at_the_difference_()
+    Private Shared Sub Price_change_sets_the_new_price_once_and_charges_the_stock_at_the_difference_()
         Dim s = PriceChange()
         Clean(s)
         Assert.Equal("24", s.Values("kolicina"))
@@ -730,11 +730,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH08_purchase_order_is_posted_and_a_goods_receipt_is_made_from_it()
-        Ui(AddressOf WH08_purchase_order_is_posted_and_a_goods_receipt_is_made_from_it_)
+    Public Sub Purchase_order_is_posted_and_a_goods_receipt_is_made_from_it()
+        Ui(AddressOf Purchase_order_is_posted_and_a_goods_receipt_is_made_from_it_)
     End Sub
 
-    Private Shared Sub WH08_purchase_order_is_posted_and_a_goods_receipt_is_made_from_it_()
+    Private Shared Sub Purchase_order_is_posted_and_a_goods_receipt_is_made_from_it_()
         Dim s = PurchaseOrder()
         Clean(s)
         Holds(s.Values("item"), "ar_naziv=Kava;ns_kolicina=7")
@@ -764,11 +764,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH09_opening_stock_is_saved_and_printed()
-        Ui(AddressOf WH09_opening_stock_is_saved_and_printed_)
+    Public Sub Opening_stock_is_saved_and_printed()
+        Ui(AddressOf Opening_stock_is_saved_and_printed_)
     End Sub
 
-    Private Shared Sub WH09_opening_stock_is_saved_and_printed_()
+    Private Shared Sub Opening_stock_is_saved_and_printed_()
         Dim s = OpeningStock()
         Clean(s)
         Holds(s.Values("list"), "ar_naziv=Sok;ps_kolicina=20")
@@ -784,11 +784,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH23_an_article_is_replaced_by_another_in_all_warehouse_documents()
-        Ui(AddressOf WH23_an_article_is_replaced_by_another_in_all_warehouse_documents_)
+    Public Sub An_article_is_replaced_by_another_in_all_warehouse_documents()
+        Ui(AddressOf An_article_is_replaced_by_another_in_all_warehouse_documents_)
     End Sub
 
-    Private Shared Sub WH23_an_article_is_replaced_by_another_in_all_warehouse_documents_()
+    Private Shared Sub An_article_is_replaced_by_another_in_all_warehouse_documents_()
         Dim s = Replacement()
         Clean(s)
         Holds(s.Values("main"), "Čaj;Čaj novi;Kolicina=4")
@@ -847,11 +847,11 @@ Public Class WarehouseJobsTests
 
 #Region "stock reports"
     <Fact>
-    Public Sub WH11_basic_stock_now_and_at_a_past_time()
-        Ui(AddressOf WH11_basic_stock_now_and_at_a_past_time_)
+    Public Sub Basic_stock_now_and_at_a_past_time()
+        Ui(AddressOf Basic_stock_now_and_at_a_past_time_)
     End Sub
 
-    Private Shared Sub WH11_basic_stock_now_and_at_a_past_time_()
+    Private Shared Sub Basic_stock_now_and_at_a_past_time_()
         AllDocuments()
         Dim s As New Script
         s.Report(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)("now")
@@ -876,11 +876,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH12_detailed_stock_with_values_now_and_at_a_past_time()
-        Ui(AddressOf WH12_detailed_stock_with_values_now_and_at_a_past_time_)
+    Public Sub Detailed_stock_with_values_now_and_at_a_past_time()
+        Ui(AddressOf Detailed_stock_with_values_now_and_at_a_past_time_)
     End Sub
 
-    Private Shared Sub WH12_detailed_stock_with_values_now_and_at_a_past_time_()
+    Private Shared Sub Detailed_stock_with_values_now_and_at_a_past_time_()
         AllDocuments()
         Dim s As New Script
         s.Report(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)("now")
@@ -906,11 +906,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH13_article_card_shows_every_movement_and_balance()
-        Ui(AddressOf WH13_article_card_shows_every_movement_and_balance_)
+    Public Sub Article_card_shows_every_movement_and_balance()
+        Ui(AddressOf Article_card_shows_every_movement_and_balance_)
     End Sub
 
-    Private Shared Sub WH13_article_card_shows_every_movement_and_balance_()
+    Private Shared Sub Article_card_shows_every_movement_and_balance_()
         AllDocuments()
         Dim s As New Script
         s.Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("ar_naziv", "Sok")
@@ -947,11 +947,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH14_inventory_book_balance_equals_the_stock_at_retail()
-        Ui(AddressOf WH14_inventory_book_balance_equals_the_stock_at_retail_)
+    Public Sub Inventory_book_balance_equals_the_stock_at_retail()
+        Ui(AddressOf Inventory_book_balance_equals_the_stock_at_retail_)
     End Sub
 
-    Private Shared Sub WH14_inventory_book_balance_equals_the_stock_at_retail_()
+    Private Shared Sub Inventory_book_balance_equals_the_stock_at_retail_()
         AllDocuments()
         Dim s As New Script
         s.ThisYear()
@@ -964,11 +964,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH15_margin_report_of_the_period()
-        Ui(AddressOf WH15_margin_report_of_the_period_)
+    Public Sub Margin_report_of_the_period()
+        Ui(AddressOf Margin_report_of_the_period_)
     End Sub
 
-    Private Shared Sub WH15_margin_report_of_the_period_()
+    Private Shared Sub Margin_report_of_the_period_()
         AllDocuments()
         Dim s As New Script
         s.On(Of frm_Skladiste_Report_RUC_Query)(Sub(f)
@@ -985,11 +985,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH16_price_changes_of_one_article()
-        Ui(AddressOf WH16_price_changes_of_one_article_)
+    Public Sub Price_changes_of_one_article()
+        Ui(AddressOf Price_changes_of_one_article_)
     End Sub
 
-    Private Shared Sub WH16_price_changes_of_one_article_()
+    Private Shared Sub Price_changes_of_one_article_()
         AllDocuments()
         Dim s As New Script
         s.Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("ar_naziv", "Sok")
@@ -1002,11 +1002,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH17_material_journal_counts_the_outgoing_quantities_and_values()
-        Ui(AddressOf WH17_material_journal_counts_the_outgoing_quantities_and_values_)
+    Public Sub Material_journal_counts_the_outgoing_quantities_and_values()
+        Ui(AddressOf Material_journal_counts_the_outgoing_quantities_and_values_)
     End Sub
 
-    Private Shared Sub WH17_material_journal_counts_the_outgoing_quantities_and_values_()
+    Private Shared Sub Material_journal_counts_the_outgoing_quantities_and_values_()
         AllDocuments()
         Dim s As New Script
         s.ThisYear()
@@ -1022,11 +1022,11 @@ Public Class WarehouseJobsTests
 
 #Region "services"
     <Fact>
-    Public Sub WH18_WH19_a_price_set_outside_the_warehouse_is_listed_as_mismatched_and_documented_by_the_automatic_price_change()
-        Ui(AddressOf WH18_WH19_a_price_set_outside_the_warehouse_is_listed_as_mismatched_and_documented_by_the_automatic_price_change_)
+    Public Sub A_price_set_outside_the_warehouse_is_listed_as_mismatched_and_documented_by_the_automatic_price_change()
+        Ui(AddressOf A_price_set_outside_the_warehouse_is_listed_as_mismatched_and_documented_by_the_automatic_price_change_)
     End Sub
 
-    Private Shared Sub WH18_WH19_a_price_set_outside_the_warehouse_is_listed_as_mismatched_and_documented_by_the_automatic_price_change_()
+    Private Shared Sub A_price_set_outside_the_warehouse_is_listed_as_mismatched_and_documented_by_the_automatic_price_change_()
         AllDocuments()
         Dim s = MismatchAndAutoZpc()
         Clean(s)
@@ -1039,11 +1039,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH20_warehouse_analysis_finds_nothing_to_check()
-        Ui(AddressOf WH20_warehouse_analysis_finds_nothing_to_check_)
+    Public Sub Warehouse_analysis_finds_nothing_to_check()
+        Ui(AddressOf Warehouse_analysis_finds_nothing_to_check_)
     End Sub
 
-    Private Shared Sub WH20_warehouse_analysis_finds_nothing_to_check_()
+    Private Shared Sub Warehouse_analysis_finds_nothing_to_check_()
         AllDocuments()
         Dim s As New Script
         s.Report(Of frm_Skladiste_Servis_ANALIZA_SKLADISTA)("analiza", print:=False)
@@ -1054,11 +1054,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH21_stock_and_inventory_book_agree_every_day()
-        Ui(AddressOf WH21_stock_and_inventory_book_agree_every_day_)
+    Public Sub Stock_and_inventory_book_agree_every_day()
+        Ui(AddressOf Stock_and_inventory_book_agree_every_day_)
     End Sub
 
-    Private Shared Sub WH21_stock_and_inventory_book_agree_every_day_()
+    Private Shared Sub Stock_and_inventory_book_agree_every_day_()
         AllDocuments()
         Dim s As New Script
         ' the service compares day by day: the last two days keep the run short
@@ -1088,11 +1088,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH22_availability_of_the_articles_on_the_current_bill()
-        Ui(AddressOf WH22_availability_of_the_articles_on_the_current_bill_)
+    Public Sub Availability_of_the_articles_on_the_current_bill()
+        Ui(AddressOf Availability_of_the_articles_on_the_current_bill_)
     End Sub
 
-    Private Shared Sub WH22_availability_of_the_articles_on_the_current_bill_()
+    Private Shared Sub Availability_of_the_articles_on_the_current_bill_()
         AllDocuments()
         Dim s As New Script
         ' the cashier Ana logs in and puts 7 Kava (5 in stock) and 2 Sok (24 in stock) on the bill
@@ -1154,11 +1154,11 @@ Public Class WarehouseJobsTests
     End Sub
 
     <Fact>
-    Public Sub WH10_the_year_opening_carries_the_stock_over_and_opening_stock_is_made_again_from_the_archived_year()
-        Ui(AddressOf WH10_the_year_opening_carries_the_stock_over_and_opening_stock_is_made_again_from_the_archived_year_)
+    Public Sub The_year_opening_carries_the_stock_over_and_opening_stock_is_made_again_from_the_archived_year()
+        Ui(AddressOf The_year_opening_carries_the_stock_over_and_opening_stock_is_made_again_from_the_archived_year_)
     End Sub
 
-    Private Shared Sub WH10_the_year_opening_carries_the_stock_over_and_opening_stock_is_made_again_from_the_archived_year_()
+    Private Shared Sub The_year_opening_carries_the_stock_over_and_opening_stock_is_made_again_from_the_archived_year_()
         ' a program of its own: last year's database with stock, this year's not made yet
         Main = Nothing
         Start()
