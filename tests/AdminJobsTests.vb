@@ -1,4 +1,4 @@
-' The administration jobs (shared/ref/jobs.md §8 SV-*) run as a user runs them: the program started behind the licence
+' The administration jobs run as a user runs them: the program started behind the licence
 ' check (TestSupport), logged into the back office, its service tools and buttons clicked
 ' (UserControl_ADMINISTRATOR.UltraToolbarsManager_ToolClick / UltraButton clicks), and every window that opens answered
 ' through its keys, fields and buttons: typed values go to the touch keyboards in the order they are asked for.
@@ -460,7 +460,7 @@ Public Class AdminJobsTests
                                                               Run(Sub() Press(f, "UltraButton_Opcija_1"), {"Index=" & CInt(Enum_CUSTOM_OPTIONS.KALKULATOR)})
                                                               Key(f, Keys.Escape)
                                                           End Sub, Action(Of Form)))
-        ' out of the back office to the cashier's screen (ST-20)
+        ' out of the back office to the cashier's screen
         ClickButton("btn_exit", "OK")
         Try
             Dim touch = Main.UC_Djelatnik_TOUCH

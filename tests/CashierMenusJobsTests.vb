@@ -1,5 +1,4 @@
-' The cashier's drawer, menus and customer display and the fiscal windows (shared/ref/jobs.md
-' SA-13, SA-21, SA-22, SA-25, FI-07, FI-09, FI-10, FI-12, FI-13, FI-15), run as a user runs them: the program started
+' The cashier's drawer, menus and customer display and the fiscal windows, run as a user runs them: the program started
 ' behind the licence check as in ManagementJobsTests (JobsUi), the touch cashier's buttons and menus, the back office's
 ' tools, every window answered as the user answers it. Stand-ins: the tax authority (stubs/Fiskalizacija), the
 ' e-invoice intermediary (stubs/MojERacun, through the HTTPS proxy setting), the customer display (stubs/Devices) and

@@ -1,4 +1,5 @@
-' The management jobs as a user runs them (shared/ref/jobs.md MG-01..03, SA-11/12, FI-02..06, receipt corrections):
+' The management jobs as a user runs them (offers in the back office and at the cashier, receipts and tips delivered
+' to the tax authority later, receipt corrections):
 ' the program started behind the licence check (TestSupport), frm_MAIN shown, receipts
 ' rung up at the (touch) cashier by the bar code scanner and closed there, the back office's tools clicked on
 ' UserControl_ADMINISTRATOR's toolbar, every window answered as the user answers it. The tax authority is

@@ -1,5 +1,5 @@
-' Tests of the master-data pieces that work without the database: the KPD list of articles (MD-05), the touch
-' groups of an article (MD-02/MD-07) and the cashier's touch panel built from the touch groups (MD-07).
+' Tests of the master-data pieces that work without the database: the KPD list of articles, the touch
+' groups of an article and the cashier's touch panel built from the touch groups.
 Imports System.Data
 Imports System.Linq
 

@@ -1,4 +1,4 @@
-' The master-data jobs (MD-01 ... MD-17) run as a user runs them: from the back office (UserControl_ADMINISTRATOR)
+' The master-data jobs run as a user runs them: from the back office (UserControl_ADMINISTRATOR)
 ' behind the licence check, on a database the program made itself under the SQL Server stand-in; every dialog the
 ' program opens is answered by Dialogs below, and the program's error log must stay empty.
 Imports System.Data

@@ -1,4 +1,4 @@
-' The report and receipt-review jobs (shared/ref/jobs.md §5 RP-*) as a user runs them: the back office's own tool
+' The report and receipt-review jobs as a user runs them: the back office's own tool
 ' or button (UserControl_ADMINISTRATOR), the day or period picker answered, the report window read, then its print
 ' key with A4 chosen, and the A4 preview's report rendered to PDF and read back with pdftotext. The program is
 ' started behind the licence check (TestSupport) on its own new database, with three receipts saved through
@@ -432,7 +432,7 @@ Public Class ReportJobsTests
         Return If(v.StartsWith("#"), N(Double.Parse(v.Substring(1), Globalization.CultureInfo.InvariantCulture)), v)
     End Function
 
-    ' RP-01: day 1 has two receipts for 18.50 (VAT 3.32), the period three for 24.50 (VAT 4.52).
+    ' The basic financial report: day 1 has two receipts for 18.50 (VAT 3.32), the period three for 24.50 (VAT 4.52).
     <Theory>
     <InlineData("tool_izv_fin_dnev_Osnovno", "#18.5;#3.32;#15.18;1-P1-1;2-P1-1", "#18.5;#3.32;#8.5")>
     <InlineData("tool_izv_fin_period_Osnovno", "#24.5;#4.52;3-P1-1", "#24.5;#4.52")>
@@ -441,7 +441,7 @@ Public Class ReportJobsTests
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, Value(pdf.Split(";"c)(0)))
     End Sub
 
-    ' RP-02 … RP-09: the same turnover cut by employee, payment, group, category, till (daily and period).
+    ' Financial breakdowns: the same turnover cut by employee, payment, group, category, till (daily and period).
     <Theory>
     <InlineData("tool_izv_fin_dnev_Po_Djelatnicima", "Rep_izvj_fin_PoDjelatnicima", "Ana;Ivo;#8.5;#10;#18.5", "Ana;Ivo")>
     <InlineData("tool_izv_fin_period_Po_Djelatnicima", "Rep_izvj_fin_PoDjelatnicima", "#14.5;#24.5", "Ana")>
@@ -458,7 +458,7 @@ Public Class ReportJobsTests
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(If(key.Contains("_dnev_"), 18.5, 24.5)))
     End Sub
 
-    ' RP-11 … RP-14: Ivo's tip of 1.00 by card on day 1, alone and with the turnover (18.50 + 1.00; Ivo 10.00 + 1.00).
+    ' Tip reports: Ivo's tip of 1.00 by card on day 1, alone and with the turnover (18.50 + 1.00; Ivo 10.00 + 1.00).
     <Theory>
     <InlineData("tool_izv_Napojnice_DnevniIzvjestaj", 0, "Rep_izvj_fin_Napojnice", "Ivo;Kartica;#1", "Ivo")>
     <InlineData("tool_izv_Napojnice_PeriodicniIzvjestaj_Djelatnik", 1, "Rep_izvj_fin_NapojniceDjelatnik", "Ivo;#1", "Ivo")>
@@ -471,7 +471,7 @@ Public Class ReportJobsTests
         If report.EndsWith("Zbirno") Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO_U_KASI_PROMET_NAPOJNICE, N(8.5))
     End Sub
 
-    ' RP-15 … RP-29: sold articles in all cuts, daily books, by hour, article by day, months, discounts.
+    ' Sales reports: sold articles in all cuts, daily books, by hour, article by day, months, discounts.
     <Theory>
     <InlineData("tool_izv_mat_dnev_ProdaniArtikli", "Rep_izvj_mat_ProdaniArtikli", "Kava;Sendvic;Servis;#4.5;#18.5", "Kava;Servis")>
     <InlineData("tool_izv_mat_period_ProdaniArtikli_Filtrirani", "Rep_izvj_mat_PosebnoIzvjesce", "Ana;Kava;Sendvic", "Kava")>
@@ -492,13 +492,13 @@ Public Class ReportJobsTests
         ' a period's report (the PDF's default name) is named after the period's last day
         If key.Contains("_period_") Then Assert.All(r.Names, Sub(n) Assert.EndsWith(Day2.ToString("yyyyMMdd"), n))
         If key.StartsWith("tool_izv_dnevniPrometPoDanima_Po") Then
-            ' RP-22 … RP-24: day 1 (cash at 25 % and 13 %, card at 25 %) prints its own figures once, its tax or payment lines theirs
+            ' Daily payment and tax reports: day 1 (cash at 25 % and 13 %, card at 25 %) prints its own figures once, its tax or payment lines theirs
             Assert.Single(r.Pdf.Split(ChrW(10)), Function(l) l.Contains(N(18.5)))
             If key.EndsWith("PoPorezima") Then AssertOnOneLine(r.Pdf, "PDV 25%", N(14)) Else AssertOnOneLine(r.Pdf, "Gotovin", N(8.5))
         End If
     End Sub
 
-    ' RP-27: the top list up to today: Sendvic sold at 4.50 (less 10 %) and at 7.00 stands once, 2 for 11.50, between
+    ' The top list up to today: Sendvic sold at 4.50 (less 10 %) and at 7.00 stands once, 2 for 11.50, between
     ' Kava (5) and Servis (1), on screen and on A4.
     <Fact>
     Public Sub Top_list_sums_each_article()
@@ -513,7 +513,7 @@ Public Class ReportJobsTests
         Next
     End Sub
 
-    ' RP-20: the daily sold-articles report of each day of the period goes to the receipt printer by itself.
+    ' The daily sold-articles report of each day of the period goes to the receipt printer by itself.
     <Fact>
     Public Sub Automatic_print_runs_through_the_period()
         Dim r = Run("tool_izv_mat_dnev_ProdaniArtikli_AutoPrint")
@@ -521,8 +521,8 @@ Public Class ReportJobsTests
         Assert.Equal({str_UC_Admin_MsgBox_Mat_AutoPrint_Complete}, r.Messages)
     End Sub
 
-    ' RP-30 needs the warehouse, which this licence does not hold; RP-31 lists each day's turnover as one invoice
-    ' and the receipt for a company on its own.
+    ' The book of incoming invoices needs the warehouse, which this licence does not hold; the book of outgoing invoices
+    ' lists each day's turnover as one invoice and the receipt for a company on its own.
     <Fact>
     Public Sub Invoice_books()
         Assert.Single(Run("btn_izvj_ulazni_racuni").Messages)
@@ -530,7 +530,7 @@ Public Class ReportJobsTests
         AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_UKUPNO, N(24.5))
     End Sub
 
-    ' RP-32 … RP-34: receipt lists by day, card, company, payment, storno; special and detailed lists with their lines.
+    ' Receipt lists by day, card, company, payment, storno; special and detailed lists with their lines.
     <Theory>
     <InlineData("btn_preg_dnevna_lista", 0, "Rep_preg_Racuni_list", "1-P1-1;2-P1-1;#18.5", "1-P1-1")>
     <InlineData("btn_preg_racuni_za_kred_kartice", 0, "Rep_preg_Racuni_list", "2-P1-1;Ivo;#10", "2-P1-1")>
@@ -544,7 +544,7 @@ Public Class ReportJobsTests
         If key = "tool_racuni_detail_period" Then AssertOnOneLine(r.Pdf, str_frmPrintA4_lbl_OSNOVICA, N(19.98))
     End Sub
 
-    ' RP-34: the detailed list's receipts reprinted one by one (with their lines) on the POS printer (log/bcprint.txt),
+    ' The detailed list's receipts reprinted one by one (with their lines) on the POS printer (log/bcprint.txt),
     ' each marked as a copy.
     <Fact>
     Public Sub Multi_reprint_marks_each_receipt_a_copy()
@@ -560,7 +560,7 @@ Public Class ReportJobsTests
         Assert.Equal(3, printed.Split({str_PRINT_Cap_KOPIJA}, StringSplitOptions.None).Length - 1)
     End Sub
 
-    ' RP-32: the storno list of a period without reversals is empty.
+    ' The storno list of a period without reversals is empty.
     <Fact>
     Public Sub Storno_list_of_a_period_without_reversals_is_empty()
         Dim r = Run("btn_preg_stornirani_racuni")
@@ -568,7 +568,7 @@ Public Class ReportJobsTests
         Assert.DoesNotContain("P1-1", r.Form)
     End Sub
 
-    ' RP-35: one receipt opened from the day's list and its copy printed on A4: marked as a copy, on one page.
+    ' One receipt opened from the day's list and its copy printed on A4: marked as a copy, on one page.
     <Fact>
     Public Sub Receipt_copy_from_the_list()
         Dim r = Run("btn_preg_dnevna_lista", act:=Sub(f, res)
@@ -595,7 +595,7 @@ Public Class ReportJobsTests
         Assert.Equal(1, r.Pdf.Count(Function(c) c = ChrW(12)))
     End Sub
 
-    ' RP-10: the cashier's own daily turnover from the cashier's report menu: today's receipt of Ivo.
+    ' The cashier's own daily turnover from the cashier's report menu: today's receipt of Ivo.
     <Fact>
     Public Sub Cashier_own_daily_report()
         ' Ivo signed in as a cashier (not a manager): UserControl_LOGIN gives him the cashier's rights
@@ -612,7 +612,7 @@ Public Class ReportJobsTests
         Assert.Contains(N(7), r.Forms(1))
     End Sub
 
-    ' RP-36: the start-up of this test run is in the start log of a period that reaches today.
+    ' The start-up of this test run is in the start log of a period that reaches today.
     <Fact>
     Public Sub Start_log()
         Dim r = Run("btn_ser_pokretanje_programa", periodEnd:=Today)

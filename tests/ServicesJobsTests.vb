@@ -1,5 +1,5 @@
-' The back office's service and settings jobs (shared/ref/jobs.md SV-15..SV-32) and the main window's timers (ST-21,
-' ST-26) and the exit (ST-20) as a user runs them: the program started behind the licence check as in ManagementJobsTests (JobsUi), the
+' The back office's service and settings jobs and the main window's timers and the exit as a user runs them: the
+' program started behind the licence check as in ManagementJobsTests (JobsUi), the
 ' tools of UserControl_ADMINISTRATOR clicked, every window answered as the user answers it. The e-mail goes to the
 ' SMTP stand-in (stubs/SmtpServer), the customer display is the device stand-in (stubs/Devices), the licence and QR
 ' price-list server is stubs/MasterServer (it always refuses a registration), the tax authority stubs/Fiskalizacija.
@@ -406,7 +406,7 @@ Public Class ServicesJobsTests
             PubVar_NEFISK_RACUNI_COUNT_SATI_POPUP = limit
         End Try
 
-        ' ST-20: the exit command at the login delivers it (Fiskalizacija kod pokretanja i izlaza) before the program ends
+        ' The exit command at the login delivers it (Fiskalizacija kod pokretanja i izlaza) before the program ends
         memfrm_frmMain.UC_BPOS_START___M_A_I_N()
         memfrm_frmMain.UC_Login.TextBox_password.Text = varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_NAREDBA_IZLAZ
         Try

@@ -1,4 +1,4 @@
-' The start-up jobs (shared/ref/jobs.md §1 ST-*), behind the licence check: the splash's steps create the year database
+' The start-up jobs, behind the licence check: the splash's steps create the year database
 ' and write the start log, frm_MAIN shows the login, the administrator (system data, 1234) reaches the back office and
 ' its toolbar, an employee the cashier screen of the work settings' kind.
 Imports System.IO

@@ -1,4 +1,4 @@
-' The customer variants' jobs (shared/ref/jobs.md §9 CV-*), run as their users run them: custom\cust.txt edited as the
+' The customer variants' jobs, run as their users run them: custom\cust.txt edited as the
 ' customer's installation sets it, the program started behind the licence check (TestSupport), the back office's tool
 ' clicked or the cashier's key pressed, and every window that opens answered through its fields, keys and buttons.
 Imports System.IO

@@ -1,4 +1,4 @@
-' The warehouse jobs (shared/ref/jobs.md §4 WH-01…WH-23) run as a user runs them: the program started behind the licence
+' The warehouse jobs run as a user runs them: the program started behind the licence
 ' check (TestSupport), the warehouse and the keyboard program type set on the working licence in memory (as the start-up's
 ' development dialog sets them) before the main window is built, the back office's tools and buttons clicked, and every
 ' window that opens answered through its keys, fields and buttons. The documents are entered once per program start,
@@ -1192,7 +1192,7 @@ Public Class WarehouseJobsTests
             Assert.Contains(msgbox_startup_PrenosSkladista_OK, o.Messages)
             Assert.Equal("Kava 7.000 6.00 12.50", One("SELECT CONCAT(ar_naziv, ' ', ps_kolicina, ' ', ps_vpc_nabavna, ' ', ps_mpc) FROM POCETNO_STANJE JOIN ARTIKLI ON ar_id_pk = ps_ar_id_fk"))
 
-            ' two more Kava issued in the archived year, then the opening stock made again from it (WH-10)
+            ' two more Kava issued in the archived year, then the opening stock made again from it
             LastYearsDocuments(old, New Date(y - 1, 12, 2), 2.0)
             Dim a As New Script
             a.Pick(Of frm_Dbase_DATABASE_List)("DbaseName", prefix & (y - 1))
