@@ -69,8 +69,8 @@ Public Class frm_Service_Pod_ExtSus_ERACUN_POSTAVKE_2
     Public Sub FillSettingsValues(ByVal inObj As cls_settings_ext_sust_eracun_postavke)
         Try
             Settings_DTable.Rows.Add(456201, 0, "Poslovni proces (zadani)", "", inObj.var_CONFIG_ERacun_POSLOVNI_PROCES_DEFAULT)
-            Settings_DTable.Rows.Add(456202, 2, "Datum dospijeća - broj dana od izdavanja", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.var_CONFIG_ERacun_DATUM_DOSPJECA_BROJ_DANA)))
-            Settings_DTable.Rows.Add(456203, 2, "Datum isporuke - broj dana od izdavanja", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.var_CONFIG_ERacun_DATUM_ISPORUKE_BROJ_DANA)))
+            Settings_DTable.Rows.Add(456202, 2, "Datum dospijeća - broj dana od izdavanja", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.var_CONFIG_ERacun_DATUM_DOSPJECA_BROJ_DANA))
+            Settings_DTable.Rows.Add(456203, 2, "Datum isporuke - broj dana od izdavanja", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.var_CONFIG_ERacun_DATUM_ISPORUKE_BROJ_DANA))
             Settings_DTable.Rows.Add(456204, 4, "Opis stavke u XML-u", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.var_CONFIG_ERacun_OPIS_STAVKE_U_XML))
             Settings_DTable.Rows.Add(456205, 4, "Prikaz opcija eRačuna prije slanja", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.var_CONFIG_ERacun_PRIKAZ_OPCIJA))
         Catch ex As Exception
