@@ -71,11 +71,11 @@ Public Class frm_Service_Pod_ExtSus_Kartice_M2PAY_Rad
         Try
             Sel_KORISTENJE_NAPOJNICA = inObj.M2Pay_KORISTENJE_NAPOJNICA
             Settings_DTable.Rows.Add(60400, 0, "Korištenje napojnice", "", Get_NAPOJNICA_Name(inObj.M2Pay_KORISTENJE_NAPOJNICA))
-            Settings_DTable.Rows.Add(60401, 2, "Napojnica - postotak 1", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_1)))
-            Settings_DTable.Rows.Add(60402, 2, "Napojnica - postotak 2", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_2)))
-            Settings_DTable.Rows.Add(60403, 2, "Napojnica - postotak 3", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_3)))
-            Settings_DTable.Rows.Add(60404, 2, "Napojnica - postotak 4", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_4)))
-            Settings_DTable.Rows.Add(60405, 2, "Napojnica - postotak 5", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_5)))
+            Settings_DTable.Rows.Add(60401, 2, "Napojnica - postotak 1", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_1))
+            Settings_DTable.Rows.Add(60402, 2, "Napojnica - postotak 2", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_2))
+            Settings_DTable.Rows.Add(60403, 2, "Napojnica - postotak 3", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_3))
+            Settings_DTable.Rows.Add(60404, 2, "Napojnica - postotak 4", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_4))
+            Settings_DTable.Rows.Add(60405, 2, "Napojnica - postotak 5", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.M2Pay_KORISTENJE_NAPOJNICA_POSTOTAK_5))
             Settings_DTable.Rows.Add(60406, 0, "Unos napojnice na terminalu", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.M2Pay_KORISTENJE_NAPOJNICA_UNOS_NAPOJNICE = 1))
             Settings_DTable.Rows.Add(60407, 1, "Tekst na dnu potvrde", "", inObj.M2Pay_FOOTER_TEXT)
         Catch ex As Exception
