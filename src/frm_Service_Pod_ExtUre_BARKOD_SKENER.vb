@@ -72,8 +72,8 @@ Public Class frm_Service_Pod_ExtUre_BARKOD_SKENER
             Sel_BarCode_Type = CInt(inObj.BarCode_Type_Enum)
             Settings_DTable.Rows.Add(9202, 4, "Korištenje čitača bar kodova", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.BarCode_IsUsed))
             Settings_DTable.Rows.Add(9203, 0, "Vrsta bar koda", "", Get_BarCode_Type_Name(CInt(inObj.BarCode_Type_Enum)))
-            Settings_DTable.Rows.Add(9200, 2, "Minimalna duljina koda", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.BarCode_MinCodeLength)))
-            Settings_DTable.Rows.Add(9201, 2, "Vrijeme očitanja koda (ms)", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.BarCode_ReadCodeTimeout_MiliSec)))
+            Settings_DTable.Rows.Add(9200, 2, "Minimalna duljina koda", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.BarCode_MinCodeLength))
+            Settings_DTable.Rows.Add(9201, 2, "Vrijeme očitanja koda (ms)", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.BarCode_ReadCodeTimeout_MiliSec))
             Settings_DTable.Rows.Add(9204, 4, "Zvučni signal", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.BarCode_SoundSignal))
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("9200006" & vbNewLine & ex.ToString)
