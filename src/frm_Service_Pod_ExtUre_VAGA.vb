@@ -73,9 +73,9 @@ Public Class frm_Service_Pod_ExtUre_VAGA
         Try
             Settings_DTable.Rows.Add(61200, 4, "Korištenje vage", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.USE_VAGA))
             Settings_DTable.Rows.Add(61201, 0, "Model vage", "", inObj.VagaType_Name)
-            Settings_DTable.Rows.Add(61202, 2, "COM port (broj)", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.com_port_NUMBER)))
+            Settings_DTable.Rows.Add(61202, 2, "COM port (broj)", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.com_port_NUMBER))
             Settings_DTable.Rows.Add(61203, 0, "Brzina COM porta", "", inObj.com_port_SPEED)
-            Settings_DTable.Rows.Add(61204, 2, "Broj bita podatka", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(CInt(inObj.com_port_DATA_BITS)))
+            Settings_DTable.Rows.Add(61204, 2, "Broj bita podatka", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_INTEGER(inObj.com_port_DATA_BITS))
             Settings_DTable.Rows.Add(61205, 1, "Naredba za očitanje težine", "", inObj.sending_TEXT)
             Settings_DTable.Rows.Add(61206, 4, "Slanje naredbe kao linije (WriteLine)", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.sending_USE_WRITE_LINE))
             Settings_DTable.Rows.Add(61207, 4, "Enter na kraju naredbe", "", mod_SETTINGS.mod_settings_Get_Value_ForGrid_BOOLEAN(inObj.sending_USE_ENTER))
