@@ -255,7 +255,7 @@ Public Class cls_tds_TYPE
                 ' SQL Server's datetime starts at 1753; MariaDB's zero date comes as DateTime.MinValue
                 If isNull OrElse dt.Year < 1753 Then w.Write(CByte(0)) : Return
                 Dim days = CInt((dt.Date - New DateTime(1900, 1, 1)).TotalDays)
-                Dim ticks = (CLng(dt.TimeOfDay.Ticks \ 10000) * 3 + 5) \ 10
+                Dim ticks = ((dt.TimeOfDay.Ticks \ 10000) * 3 + 5) \ 10
                 If ticks >= 25920000 Then days += 1 : ticks = 0
                 w.Write(CByte(8)) : w.Write(days) : w.Write(CUInt(ticks))
             Case TIMEN
