@@ -715,6 +715,8 @@ Public Class MasterDataJobsTests
 
     <Fact>
     Public Sub Price_list_changes_prices_and_VAT_groups_and_the_bulk_VAT_change_retaxes_every_matching_article()
+        ' active 25 % articles that other tests of this class left in the database move to 5 % as well
+        Dim others = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(New cls_osn_ARTIKAL_List With {.Query_ar_is_active = 1}).Lista_DTable.Select("ar_pdv_fk = 1").Length
         NewArticle("C1", "Cjenik pivo", 1, 10)
         NewArticle("C2", "Cjenik vino", 1, 5)
         NewArticle("C3", "Cjenik kruh", 2, 4)
@@ -754,7 +756,7 @@ Public Class MasterDataJobsTests
         Assert.Equal({3, 3, 3}, {CInt(pivo("ar_pdv_fk")), CInt(vino("ar_pdv_fk")), CInt(kruh("ar_pdv_fk"))})
         Assert.Equal({12.5, 5.0, 4.0}, {CDbl(pivo("ar_cijena_mpc_1")), CDbl(vino("ar_cijena_mpc_1")), CDbl(kruh("ar_cijena_mpc_1"))})
         Assert.Equal({11.9, 4.76, 3.81}, {CDbl(pivo("ar_cijena_vpc")), CDbl(vino("ar_cijena_vpc")), CDbl(kruh("ar_cijena_vpc"))})
-        Assert.EndsWith(" 3. | ", saved)
+        Assert.EndsWith($" {3 + others}. | ", saved)
     End Sub
 
     ''' <summary>The pages a print preview shows, drawn again the way the preview draws them.</summary>
