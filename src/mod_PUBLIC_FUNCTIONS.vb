@@ -274,8 +274,9 @@ Module mod_PUBLIC_FUNCTIONS
     Public Function mod_public_Get_Image_From_file(ByVal path As String) As Image
         Try
             Using fs As New System.IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read)
-                Dim img As Image = Image.FromStream(fs)
-                Return img
+                Using img As Image = Image.FromStream(fs)
+                    Return New Bitmap(img)
+                End Using
             End Using
         Catch ex As Exception
 
