@@ -791,9 +791,9 @@ Module mod_PUBLIC_FUNCTIONS
     ''' </summary>
     Public Sub mod_public_DotNetZIP_DECOMPRESS_ZIP_FILE(ByVal in_FileZipPath As String, _
                                                         ByVal in_OutputFolder As String)
-        Dim zip As New ZipFile
-        zip = ZipFile.Read(in_FileZipPath)
-        zip.ExtractAll(in_OutputFolder)
+        Using zip As ZipFile = ZipFile.Read(in_FileZipPath)
+            zip.ExtractAll(in_OutputFolder)
+        End Using
     End Sub
 
     'OK,24.02.2016

@@ -568,6 +568,12 @@ Public Class AdminJobsTests
             End Using
             Assert.Contains(z.Entries, Function(e) Path.GetFileName(e.FileName) = "ARTIKLI.csv")
         End Using
+        ' unpacked by the program, the archive is let go: it opens for writing with no one else on it
+        Dim unpacked = Path.Combine(Path.GetTempPath(), "AdminJobs_csv_" & Guid.NewGuid.ToString("N"))
+        mod_public_DotNetZIP_DECOMPRESS_ZIP_FILE(zip, unpacked)
+        Assert.Single(Directory.GetFiles(unpacked, "ARTIKLI.csv", SearchOption.AllDirectories))
+        Directory.Delete(unpacked, True)
+        File.Open(zip, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
         Assert.True((Now - varConfig_WORK_VARIABLES.var_Work_LAST_CSV_ARCHIVE).TotalMinutes < 5)
         Assert.Equal("", ErrorLog().Substring(logBefore))
     End Sub
