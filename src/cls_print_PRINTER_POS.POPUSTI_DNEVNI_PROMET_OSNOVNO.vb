@@ -32,7 +32,7 @@ Partial Public Class cls_print_PRINTER_POS
             If varConfig_PRINT_OPTIONS.Config_SHOW_VRIJEME_ISPISA Then : API_PRINT_NORMAL_Centered(str_PRINT_VRIJEME_ISPISA & " " & Now.ToString("dd.MM.yyyy HH:mm")) : End If
 
             API_PRINT_BOLD_2_Centered(str_PRINT_Caption_IZVJESTAJ_POPUSTA)
-            API_PRINT_BOLD_1_Centered(In_Obj.Query_Date_Start.ToString("dd.MM.yyyy") & "-" & In_Obj.Query_Date_Start.ToString("dd.MM.yyyy"))
+            API_PRINT_BOLD_1_Centered(In_Obj.Query_Date_Start.ToString("dd.MM.yyyy") & "-" & In_Obj.Query_Date_End.ToString("dd.MM.yyyy"))
             API_PRINT_NORMAL_Enter()
             API_PRINT_NORMAL_Enter()
 

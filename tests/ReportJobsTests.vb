@@ -560,6 +560,23 @@ Public Class ReportJobsTests
         Assert.Equal(3, printed.Split({str_PRINT_Cap_KOPIJA}, StringSplitOptions.None).Length - 1)
     End Sub
 
+    ' The discounts report of the two days on the POS printer (log/bcprint.txt): its period from the first day to the
+    ' last, and the totals without discounts (25.00), with them (24.50) and the discount (0.50 on Sendvic).
+    <Fact>
+    Public Sub Discounts_report_prints_its_period_on_the_POS_printer()
+        Dim printFile = Path.Combine(Directory.CreateDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "log")).FullName, "bcprint.txt")
+        Dim start = If(File.Exists(printFile), New FileInfo(printFile).Length, 0)
+        Dim r = Run("tool_izv_popust_financijsko", act:=Sub(f, res)
+                                                            If TypeOf f Is frm_Izvj_Rest_POPUSTI_IZVJESTAJ Then DirectCast(f, frm_Izvj_Rest_POPUSTI_IZVJESTAJ).StartOption_PRINT_POS()
+                                                        End Sub)
+        Assert.Equal("", r.Errors & String.Join(vbLf, r.Messages))
+        Dim printed = Encoding.UTF8.GetString(File.ReadAllBytes(printFile).Skip(CInt(start)).ToArray)
+        Assert.Contains(Day1.ToString("dd.MM.yyyy") & "-" & Day2.ToString("dd.MM.yyyy"), printed)
+        For Each v In {25, 24.5, 0.5}
+            AssertOnOneLine(printed, str_PRINT_UKUPNO, N(v))
+        Next
+    End Sub
+
     ' The storno list of a period without reversals is empty.
     <Fact>
     Public Sub Storno_list_of_a_period_without_reversals_is_empty()
