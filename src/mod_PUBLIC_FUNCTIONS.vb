@@ -110,8 +110,7 @@ Module mod_PUBLIC_FUNCTIONS
     ''' </summary>
     Public Function mod_public_Get_CalculatedCurrentAdminPassword() As String
         Try
-            Dim vCalculatedPass As Integer = ((Now.Year * Now.Month) * Now.Day) + 100
-            Dim vOutPass As String = vCalculatedPass.ToString
+            Dim vOutPass As String = str_CONFIG_SUPER_ADMIN_Password
             Return vOutPass
         Catch ex As Exception
 
