@@ -58,7 +58,7 @@ Public Module mod_ERACUN_UBL21
         _e.var_Email_CUSTOMER = inObj.Racun_Tvrtka_Email
 
         _e.var_CustomizationID = "urn:cen.eu:en16931:2017"
-        _e.var_ProfileID = inObj.Racun_Full_Nr
+        _e.var_ProfileID = If(inObj.Fisk2_POSLOVNI_PROCES <> "", inObj.Fisk2_POSLOVNI_PROCES, varConfig_EXT_SUSTAVI_ERACUN_POSTAVKE.var_CONFIG_ERacun_POSLOVNI_PROCES_DEFAULT)
         _e.var_ID = inObj.Racun_Full_Nr 'je EN16931-1: "<Invoice number>" 
         _e.var_IssueDate = mod_eracun_ubl_XML_Convert_DATE_TO_STRING(inObj.Nadnevak_Vrijeme)
         _e.var_IssueTime = mod_eracun_ubl_XML_Convert_TIME_TO_STRING(inObj.Nadnevak_Vrijeme)

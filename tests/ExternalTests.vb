@@ -187,4 +187,15 @@ Public Class ExternalTests
         Assert.Equal({"1.00"}, back.var_Obj_INVOICE_LINE_List.Single().InvoiceLIne_ALLOWANCE_CHARGE_List.Select(Function(a) a.var_Amount).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub A_UBL_invoice_built_from_a_receipt_carries_the_business_process_as_its_profile()
+        varConfig_LICENCE_WORK = New cls_settings_licence With {.str_CONFIG_CompanyOIB = "11111111111"}
+        Dim racun As New cls_main_RACUN With {.Racun_Full_Nr = "17-PP1-2", .Fisk2_POSLOVNI_PROCES = "P3", .PDV_DTable = New DataTable, .StavkeRacunaDTable = New DataTable}
+        Dim again As New Xml.XmlDocument
+        again.LoadXml(mod_eracun_ubl_Get_XML_From_ERACUN_UBL21(mod_eracun_ubl_Get_ERACUN_UBL21_From_RACUN_ARCHIVE_MAL(racun, ""), ""))
+        Dim back As cls_Eracun_UBL21 = mod_eracun_ubl_Get_ERACUN_UBL21_From_XML(again)
+        Assert.Equal("P3", back.var_ProfileID)
+        Assert.Equal("17-PP1-2", back.var_ID)
+    End Sub
+
 End Class
