@@ -2,8 +2,8 @@
 ' host demo.moj-eracun.hr). An HTTP/1.1 server on 127.0.0.1:Port that the program reaches as its HTTP proxy (http_proxy
 ' setting of this machine): a request for http://demo.moj-eracun.hr/... is answered here (cls_mer_SEND); a CONNECT to
 ' one of the TLS hosts (the program's production address is https) is answered over TLS with the stand-in's own
-' certificate for that host (made and made trusted by ./start); requests for other hosts go to the upstream proxy
-' named in the settings, if any, else get 502.
+' certificate for that host (made and made trusted by ./start); requests for other hosts (a CONNECT too, as a tunnel)
+' go to the upstream proxy named in the settings, if any, else get 502 (a CONNECT 403).
 Imports System.IO
 Imports System.Net
 Imports System.Net.Security
@@ -41,7 +41,7 @@ Public Module mod_MOJERACUN_MAIN
                 If req.Method = "CONNECT" AndAlso Settings.TlsHosts.Contains(req.HostName) AndAlso Settings.TlsPfx <> "" Then
                     ServeTls(req.HostName, stream)
                     Return
-                ElseIf req.Method = "CONNECT" Then
+                ElseIf req.Method = "CONNECT" AndAlso Settings.UpstreamProxy = "" Then
                     resp = cls_http_RESPONSE.Json(403, "{""Error"":""HTTPS to " & req.HostName & " is not served by this stand-in""}")
                 ElseIf String.Equals(req.HostName, Settings.Host, StringComparison.OrdinalIgnoreCase) OrElse req.HostName = "127.0.0.1" OrElse req.HostName = "localhost" Then
                     resp = cls_mer_SEND.Handle(req)
@@ -73,7 +73,7 @@ Public Module mod_MOJERACUN_MAIN
         End Using
     End Sub
 
-    ''' <summary>Hands a request for another host to the upstream proxy and copies its answer back.</summary>
+    ''' <summary>Hands a request for another host to the upstream proxy and copies its answer back (a CONNECT tunnel both ways).</summary>
     Private Sub Forward(req As cls_http_REQUEST, stream As NetworkStream)
         Dim hp = Settings.UpstreamProxy.Split(":"c)
         Using up As New TcpClient(hp(0), CInt(hp(1)))
@@ -87,6 +87,7 @@ Public Module mod_MOJERACUN_MAIN
             Dim hb = Encoding.ASCII.GetBytes(head.ToString)
             us.Write(hb, 0, hb.Length)
             us.Write(req.Body, 0, req.Body.Length)
+            If req.Method = "CONNECT" Then stream.CopyToAsync(us)
             us.CopyTo(stream)
         End Using
     End Sub
