@@ -7,8 +7,8 @@ Module mod_UPDATE
 
     Public str_Version_PACKAGE_NAME As String = "BluePOS_Web_MAL.zip"
     Public str_Version_PACKAGE_SUBFOLDER_NAME As String = "update"
-    Public str_Version_WebPath_PACKAGE_NAME As String = "http://version.example/" + str_Version_PACKAGE_NAME
-    Public str_Version_WebPath_DESCRIPTION_TXT As String = "http://version.example/bpos_version_MAL_readme.txt"
+    Public str_Version_WebPath_PACKAGE_NAME As String = "https://version.example/" + str_Version_PACKAGE_NAME
+    Public str_Version_WebPath_DESCRIPTION_TXT As String = "https://version.example/bpos_version_MAL_readme.txt"
 
     Public var_NEW_VERSION_DOWNLOAD_IN_PROGRESS As Boolean = False
 

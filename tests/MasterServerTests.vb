@@ -210,6 +210,8 @@ Public Class MasterServerTests
                 Dim frm As New frm_Service_Info_AZURIRANJE_Main
                 frm.SetData(ver)
                 Assert.Equal("Dostupna je nova verzija programa.", frm.lbl_status.Text)
+                ' over HTTPS: the stand-in logs what it served inside the TLS tunnel as https://...
+                Assert.Contains("GET https://version.example/" & MasterServerFixture.Readme & " -> 200", File.ReadAllText(Path.Combine(F.Dir, "requests.log")))
 
                 Dim readme = Path.Combine(F.VersionDir, MasterServerFixture.Readme)
                 Dim text = File.ReadAllText(readme)
@@ -242,6 +244,7 @@ Public Class MasterServerTests
                 Try
                     Download_In_Background()
                     Assert.Equal(bytes, File.ReadAllBytes(local))
+                    Assert.Contains("GET https://version.example/" & str_Version_PACKAGE_NAME & " -> 200", File.ReadAllText(Path.Combine(F.Dir, "requests.log")))
                     Assert.Equal(-1, varConfig_MASTER.v_master_Index_UPDATE)
                 Finally
                     File.Delete(package)

@@ -3,10 +3,14 @@
 ' classes honour): requests for the master host (v_master_WEB_SERVICE_HOST in src/mod_MASTER.vb) are answered by
 ' cls_master_LICENCA (always refuses registration, pings get "no action"), requests for the version host
 ' (src/mod_UPDATE.vb) by cls_master_VERZIJA (files of a folder); other hosts go to the upstream proxy named in the
-' settings (e.g. the moj-eRačun stand-in), else get 502. Every request is logged.
+' settings (e.g. the moj-eRačun stand-in), else get 502. The version host is reached over HTTPS: its CONNECT is answered
+' here, and the tunnel ends in TLS with the test certificate ./start makes for that host (logged as https://...). Every
+' request is logged.
 Imports System.IO
 Imports System.Net
+Imports System.Net.Security
 Imports System.Net.Sockets
+Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
 Imports System.Threading
 
@@ -37,13 +41,23 @@ Public Module mod_MASTERSERVER_MAIN
     Private Sub Serve(client As TcpClient)
         Try
             Using client
-                Dim stream = client.GetStream()
+                Dim stream As Stream = client.GetStream()
                 stream.ReadTimeout = 30000
                 Dim req = cls_http_REQUEST.Read(stream)
                 If req Is Nothing Then Return
+                If req.Method = "CONNECT" AndAlso req.HostName = Settings.VersionHost Then
+                    Dim ok = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                    stream.Write(ok, 0, ok.Length)
+                    Dim tls As New SslStream(stream)
+                    tls.AuthenticateAsServer(X509Certificate2.CreateFromPemFile(Settings.VersionCert, Settings.VersionKey))
+                    stream = tls
+                    req = cls_http_REQUEST.Read(stream)
+                    If req Is Nothing Then Return
+                    req.Target = "https://" & req.HostName & req.Target
+                End If
                 Dim resp As cls_http_RESPONSE
                 If req.Method = "CONNECT" Then
-                    resp = cls_http_RESPONSE.Text(403, "HTTPS is not served by this stand-in")
+                    resp = cls_http_RESPONSE.Text(403, "HTTPS is served by this stand-in for the version host alone")
                 ElseIf req.HostName = Settings.MasterHost Then
                     resp = cls_master_LICENCA.Handle(req)
                 ElseIf req.HostName = Settings.VersionHost Then
@@ -64,7 +78,7 @@ Public Module mod_MASTERSERVER_MAIN
     End Sub
 
     ''' <summary>Hands a request for another host to the upstream proxy and copies its answer back.</summary>
-    Private Sub Forward(req As cls_http_REQUEST, stream As NetworkStream)
+    Private Sub Forward(req As cls_http_REQUEST, stream As Stream)
         Dim hp = Settings.UpstreamProxy.Split(":"c)
         Using up As New TcpClient(hp(0), CInt(hp(1)))
             Dim us = up.GetStream()
@@ -103,6 +117,8 @@ Public Class cls_master_SETTINGS
     Public VersionDir As String = "masterserver/version"
     Public VersionReadme As String = "bpos_version_MAL_readme.txt"
     Public UpstreamProxy As String = ""
+    Public VersionCert As String = ""
+    Public VersionKey As String = ""
 
     Public Sub Load(file As String)
         For Each line In IO.File.ReadAllLines(file)
@@ -117,6 +133,8 @@ Public Class cls_master_SETTINGS
                 Case "VersionDir" : VersionDir = v
                 Case "VersionReadme" : VersionReadme = v
                 Case "UpstreamProxy" : UpstreamProxy = v
+                Case "VersionCert" : VersionCert = v
+                Case "VersionKey" : VersionKey = v
             End Select
         Next
     End Sub
